@@ -1,0 +1,66 @@
+Partial Class frmDash_Org
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblQuotCount As System.Windows.Forms.Label
+    Friend WithEvents lblQuotation As System.Windows.Forms.Label
+    Friend WithEvents lblLostAmount As System.Windows.Forms.Label
+    Friend WithEvents lblLostLeads As System.Windows.Forms.Label
+    Friend WithEvents lblLost As System.Windows.Forms.Label
+    Friend WithEvents lblWonAmount As System.Windows.Forms.Label
+    Friend WithEvents lblWonLeads As System.Windows.Forms.Label
+    Friend WithEvents lblWon As System.Windows.Forms.Label
+    Friend WithEvents lblCurrMonth As System.Windows.Forms.Label
+    Friend WithEvents lbltitle As System.Windows.Forms.Label
+    Friend WithEvents picRefresh As System.Windows.Forms.PictureBox
+    Friend WithEvents btnDashExit As System.Windows.Forms.Button
+    Friend WithEvents picMyDash As System.Windows.Forms.PictureBox
+    Friend WithEvents ttDash_Org As System.Windows.Forms.ToolTip
+    Friend WithEvents lblPchartQuotation As System.Windows.Forms.Label
+    Friend WithEvents cmsEnquiry As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiLeadType As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiRegion As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiSource As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiPriority As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiStage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiLeadZoom As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsQuotation As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiQuotationType As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiProduct As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents utcTeamDashboard As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Private WithEvents ucPieChartTeams As Infragistics.Win.UltraWinChart.UltraChart
+    Private WithEvents ucPieChartQuotation As Infragistics.Win.UltraWinChart.UltraChart
+    Friend WithEvents ugbSub3 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents ugbSub4 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents ugbSub8 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblOverviewChart As System.Windows.Forms.Label
+    Friend WithEvents cmsOverview As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiMontlhy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiDaily As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UltraTabPageControl5 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Private WithEvents chtOverview As Infragistics.Win.UltraWinChart.UltraChart
+    Friend WithEvents UltraGroupBox2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblCancelLeads As System.Windows.Forms.Label
+    Friend WithEvents lblCancel As System.Windows.Forms.Label
+    Friend WithEvents lblCancelAmount As System.Windows.Forms.Label
+    Friend WithEvents lblPchartClosure As System.Windows.Forms.Label
+    Friend WithEvents lblQuotAmount As System.Windows.Forms.Label
+    Private WithEvents ucPcClosure As Infragistics.Win.UltraWinChart.UltraChart
+    Friend WithEvents tsmiProducts As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmsClosure As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiClosure As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiWon As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiLost As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCancel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiClosureZoom As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiBrand As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCustomer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblPchartEmployee As System.Windows.Forms.Label
+    Private WithEvents ucPieChartEmployee As Infragistics.Win.UltraWinChart.UltraChart
+    Friend WithEvents ugbTeams As Infragistics.Win.Misc.UltraGroupBox
+
+End Class

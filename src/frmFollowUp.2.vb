@@ -1,0 +1,5 @@
+Partial Public Class frmFollowUp
+    Inherits System.Windows.Forms.Form
+    Implements ITransaction
+
+End Class

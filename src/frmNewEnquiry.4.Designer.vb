@@ -1,0 +1,62 @@
+Partial Class frmNewEnquiry
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tsmiViewFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiAddFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiDeleteFile As System.Windows.Forms.ToolStripMenuItem
+
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents grdLeadContact As System.Windows.Forms.DataGridView
+    Friend WithEvents lblLeadContact As System.Windows.Forms.Label
+    Friend WithEvents btnmnuContact As System.Windows.Forms.Button
+    Friend WithEvents cmsContact As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiAddCon As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiEditCon As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiDeleteCon As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsddOptions As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents tsmiSMS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiMail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnRefreshLead As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsptitle As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tspIcon As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents btnRefreshEnqStage As System.Windows.Forms.Button
+    Friend WithEvents btnAddEnqStage As System.Windows.Forms.Button
+    Friend WithEvents cboEnqStage As System.Windows.Forms.ComboBox
+    Friend WithEvents lblLeadStage As System.Windows.Forms.Label
+    Friend WithEvents lblSearchText As System.Windows.Forms.Label
+    Friend WithEvents txtSearchValue As System.Windows.Forms.TextBox
+    Friend WithEvents cboSearchValue As System.Windows.Forms.ComboBox
+    Friend WithEvents cboSearchCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents cboSearchText As System.Windows.Forms.ComboBox
+    Friend WithEvents lblSearchCombo As System.Windows.Forms.Label
+    Friend WithEvents picCustomer As System.Windows.Forms.PictureBox
+    Friend WithEvents btnRefreshEnqType As System.Windows.Forms.Button
+    Friend WithEvents btnAddEnqType As System.Windows.Forms.Button
+    Friend WithEvents cboEnqType As System.Windows.Forms.ComboBox
+    Friend WithEvents lblEnqType As System.Windows.Forms.Label
+    Friend WithEvents lblClosureDate As System.Windows.Forms.Label
+    Friend WithEvents dtpClosureDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents tsmiSmsExec As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiSmsMe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiMailExec As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiMailMe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblLeadGridLabel As System.Windows.Forms.Label
+    Friend WithEvents btnRefreshTeam As System.Windows.Forms.Button
+    Friend WithEvents btnAddTeam As System.Windows.Forms.Button
+    Friend WithEvents cboTeam As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTeam As System.Windows.Forms.Label
+    Friend WithEvents btnSearchClose As System.Windows.Forms.Button
+    Friend WithEvents tsmiSMSCustomer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiMailCustomer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UltraTabPageControl5 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents lblNotifyEmployee As System.Windows.Forms.Label
+    Friend WithEvents chkEmpMail As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEmpSMS As System.Windows.Forms.CheckBox
+    Friend WithEvents lblNotifyCustomer As System.Windows.Forms.Label
+    Friend WithEvents chkCusMail As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCusSMS As System.Windows.Forms.CheckBox
+    Friend WithEvents pbClosure As System.Windows.Forms.PictureBox
+    Friend WithEvents lblClosureStatus As System.Windows.Forms.Label
+    Friend WithEvents tsmiWhatsUp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiWhatsUpExecutive As System.Windows.Forms.ToolStripMenuItem
+End Class

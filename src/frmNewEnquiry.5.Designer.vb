@@ -1,0 +1,53 @@
+Partial Class frmNewEnquiry
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tsmiWhatsUpCustomer As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UltraTabPageControl6 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents lblNotesCount As System.Windows.Forms.Label
+    Friend WithEvents tsddbPrint As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents tsmiWon As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiWonPlainPaper As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiWonLetterHead As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiHistory As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiHistoryPlainPaper As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiHistoryLetterHead As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbFilter As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents cmsQuickDateQ As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiQPrevious As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiQPreviousWeek As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiQPreviousMonth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiQPreviousYear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiQCurrent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiQCurrentToday As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiQCurrentWeek As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiQCurrentMonth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiQCurrentYear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiQNext As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiQNextWeek As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiQNextMonth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiQNextYear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiQFinancialYear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiQFinancialYearPrevious As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiQFinancialYearCurrent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiQFinancialYearNext As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiQAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Cmsquickdates As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiPrevious As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiPreWeek As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiPreMonth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiPreYear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCurrent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCurToday As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCurWeek As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCurMonth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCurYear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNext As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNextWeek As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNextMonth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNextYear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiFinancialYear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiFinanPrevious As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiFinanCurrent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiFinanNext As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiAll As System.Windows.Forms.ToolStripMenuItem
+End Class

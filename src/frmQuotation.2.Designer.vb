@@ -1,0 +1,66 @@
+Partial Class frmQuotation
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TlStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents btnNew As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnMainDelete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnPrint As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnClose As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnShowSearch As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsptitle As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tspIcon As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents utcQuotation As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents utpcGeneral As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents cboQuotType As System.Windows.Forms.ComboBox
+    Friend WithEvents lblQuotType As System.Windows.Forms.Label
+    Friend WithEvents txtTaxNumber As System.Windows.Forms.TextBox
+    Friend WithEvents lblTaxNumber As System.Windows.Forms.Label
+    Friend WithEvents txtAddress As System.Windows.Forms.TextBox
+    Friend WithEvents lblAddress As System.Windows.Forms.Label
+    Friend WithEvents txtCusName As System.Windows.Forms.TextBox
+    Friend WithEvents lblCusName As System.Windows.Forms.Label
+    Friend WithEvents cboCustomer As System.Windows.Forms.ComboBox
+    Friend WithEvents lblCustomer As System.Windows.Forms.Label
+    Friend WithEvents dtpQuotDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblQdate As System.Windows.Forms.Label
+    Friend WithEvents txtQuotno As System.Windows.Forms.TextBox
+    Friend WithEvents lblQuotNo As System.Windows.Forms.Label
+    Friend WithEvents utpcProducts As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents grdProducts As System.Windows.Forms.DataGridView
+    Friend WithEvents txtGrossTotal As System.Windows.Forms.TextBox
+    Friend WithEvents lblGrandTotal As System.Windows.Forms.Label
+    Friend WithEvents lblProducts As System.Windows.Forms.Label
+    Friend WithEvents btnMnuProducts As System.Windows.Forms.Button
+    Friend WithEvents lblNetAmount As System.Windows.Forms.Label
+    Friend WithEvents btnAddTax As System.Windows.Forms.Button
+    Friend WithEvents btnTermConds As System.Windows.Forms.Button
+    Friend WithEvents txtBilledAmount As System.Windows.Forms.TextBox
+    Friend WithEvents txtTaxAmount As System.Windows.Forms.TextBox
+    Friend WithEvents lblTax As System.Windows.Forms.Label
+
+    Friend WithEvents grdQuotation As System.Windows.Forms.DataGridView
+    Friend WithEvents ultraSearchBox As Infragistics.Win.Misc.UltraExpandableGroupBox
+    Friend WithEvents UltraExpandableGroupBoxPanel1 As Infragistics.Win.Misc.UltraExpandableGroupBoxPanel
+    Friend WithEvents lblSearchBy As System.Windows.Forms.Label
+    Friend WithEvents lblSearchBy2 As System.Windows.Forms.Label
+    Friend WithEvents txtSearchValue As System.Windows.Forms.TextBox
+    Friend WithEvents cboSearchValue As System.Windows.Forms.ComboBox
+    Friend WithEvents cboSearchCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents cboSearchText As System.Windows.Forms.ComboBox
+    Friend WithEvents btnShowAll As System.Windows.Forms.Button
+    Friend WithEvents btnSerach As System.Windows.Forms.Button
+    Friend WithEvents txtSCustomerName As System.Windows.Forms.TextBox
+    Friend WithEvents lblSCustomerName As System.Windows.Forms.Label
+    Friend WithEvents errProvider As System.Windows.Forms.ErrorProvider
+    Friend WithEvents cmsProducts As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmProductsAdd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmProductsEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmProductsDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolTipQuotation As System.Windows.Forms.ToolTip
+    Friend WithEvents txtContactPerson As System.Windows.Forms.TextBox
+    Friend WithEvents lblcontactPerson As System.Windows.Forms.Label
+    Friend WithEvents txtDescription As System.Windows.Forms.TextBox
+    Friend WithEvents lblDescription As System.Windows.Forms.Label
+End Class

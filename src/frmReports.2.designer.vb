@@ -1,0 +1,61 @@
+Partial Class frmReports
+	Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ultragrdReports As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents excelExportsReports As Infragistics.Win.UltraWinGrid.ExcelExport.UltraGridExcelExporter
+	Friend WithEvents btnExportToExcel As System.Windows.Forms.Button
+	Friend WithEvents tvReports As System.Windows.Forms.TreeView
+    Friend WithEvents TlStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents btnClose As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsddbOptions As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents tsmiFilter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiGroup As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiAggregate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbFieldChooser As System.Windows.Forms.ToolStripButton
+	Friend WithEvents udmOrgReport As Infragistics.Win.UltraWinDock.UltraDockManager
+	Friend WithEvents _frmReportsAutoHideControl As Infragistics.Win.UltraWinDock.AutoHideControl
+	Friend WithEvents _frmReportsUnpinnedTabAreaTop As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+	Friend WithEvents _frmReportsUnpinnedTabAreaBottom As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+	Friend WithEvents _frmReportsUnpinnedTabAreaLeft As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+	Friend WithEvents _frmReportsUnpinnedTabAreaRight As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+    Friend WithEvents btnDates As System.Windows.Forms.Button
+    Friend WithEvents dtpFromDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblToDate As System.Windows.Forms.Label
+    Friend WithEvents dtpToDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents btnShow As System.Windows.Forms.Button
+    Friend WithEvents lblFromDate As System.Windows.Forms.Label
+    Friend WithEvents Cmsquickdates As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents tsmiAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCustom As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tooltipReport As System.Windows.Forms.ToolTip
+    Friend WithEvents lblFilteredBy As System.Windows.Forms.Label
+    Friend WithEvents uegbSearchBox As Infragistics.Win.Misc.UltraExpandableGroupBox
+    Friend WithEvents UltraExpandableGroupBoxPanel1 As Infragistics.Win.Misc.UltraExpandableGroupBoxPanel
+    Friend WithEvents lblCustomTitle As System.Windows.Forms.Label
+    Friend WithEvents btnSearch As System.Windows.Forms.Button
+    Friend WithEvents tsbFilter As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents lblHeading As System.Windows.Forms.Label
+    Friend WithEvents tsmiPrevious As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiPreWeek As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiPreMonth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiPreYear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCurrent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNext As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCurToday As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCurWeek As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCurMonth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCurYear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNextWeek As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNextMonth As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiNextYear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiFinancialYear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiFinanPrevious As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiFinanCureent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiFinanNext As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsptitle As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents tspIcon As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents btncusClose As System.Windows.Forms.Button
+    Friend WithEvents pnlReportsTitle As System.Windows.Forms.Panel
+    Friend WithEvents pbReports As System.Windows.Forms.PictureBox
+
+End Class

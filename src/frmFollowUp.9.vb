@@ -2,7 +2,6 @@ Partial Public Class frmFollowUp
     Inherits System.Windows.Forms.Form
     Implements ITransaction
 
-    Public Property CallingFrm As String
 
     Private Sub grdEnquiry_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles grdEnquiry.KeyUp
         Try

@@ -1,0 +1,86 @@
+' Common helpers every screen uses: window title, search-combo rows, search-text check, colours,
+' the main window, module rights and the licence object.
+Public Module BasCommon
+
+    ''' <summary>Background colour of the screens and their tool strips.</summary>
+    Public ReadOnly gc_BackColor As Color = Color.White
+
+    ''' <summary>The main MDI window; child windows use it as MdiParent.</summary>
+    Public ow_Main As frmMain
+
+    ''' <summary>The licence of this copy, set by gf_SetLicenseObject.</summary>
+    Public og_License As LicenceStandIn
+
+    ''' <summary>Rights of the signed-in profile on one module.</summary>
+    Public Class ModuleRights
+        Public Property CanView As Boolean
+        Public Property CanAdd As Boolean
+        Public Property CanEdit As Boolean
+        Public Property canDelete As Boolean
+        Public Property canExportExcel As Boolean
+    End Class
+
+    ''' <summary>Sets the caption of a window (called again on every client size change).</summary>
+    Public Sub gp_SetFormTitle(ByVal po_Form As Form, ByVal ps_Title As String)
+        po_Form.Text = ps_Title
+    End Sub
+
+    ''' <summary>Removes from a search-combo table the row whose ID equals pl_ID.</summary>
+    Public Sub gp_RemoveRow_SearchCombo(ByVal po_Table As DataTable, ByVal pl_ID As Integer)
+        For li_Row As Integer = po_Table.Rows.Count - 1 To 0 Step -1
+            Dim lo_ID As Object = po_Table.Rows(li_Row)("ID")
+            If Not IsDBNull(lo_ID) AndAlso CStr(lo_ID) = CStr(pl_ID) Then
+                po_Table.Rows.RemoveAt(li_Row)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>True when a search text holds any of ' * [ ].</summary>
+    Public Function HasSpecialChr(ByVal ps_Text As String) As Boolean
+        If ps_Text Is Nothing Then Return False
+        Return ps_Text.IndexOfAny(New Char() {"'"c, "*"c, "["c, "]"c}) >= 0
+    End Function
+
+    ''' <summary>Reads the rights of the signed-in profile on one module from ProfileRights. The
+    ''' system administrator (gl_ProfileID = -1) has every right; no row means no right.</summary>
+    Public Function gf_GetModuleRights(ByVal pe_Module As eModules) As ModuleRights
+        Dim lo_Rights As New ModuleRights
+        If ObjectForm.gl_ProfileID = -1 Then
+            lo_Rights.CanView = True
+            lo_Rights.CanAdd = True
+            lo_Rights.CanEdit = True
+            lo_Rights.canDelete = True
+            lo_Rights.canExportExcel = True
+            Return lo_Rights
+        End If
+        Dim ls_SQL As String = "SELECT prCanView, prCanAdd, prCanEdit, prCanDelete, prCanExport FROM ProfileRights WHERE modID = " & CInt(pe_Module).ToString() & " AND profID = " & CLng(ObjectForm.gl_ProfileID).ToString()
+        Dim lo_Table As DataTable = clsDataStore.Access.FillStatement(ls_SQL)
+        If lo_Table IsNot Nothing AndAlso lo_Table.Rows.Count > 0 Then
+            Dim lo_Row As DataRow = lo_Table.Rows(0)
+            lo_Rights.CanView = wf_Flag(lo_Row("prCanView"))
+            lo_Rights.CanAdd = wf_Flag(lo_Row("prCanAdd"))
+            lo_Rights.CanEdit = wf_Flag(lo_Row("prCanEdit"))
+            lo_Rights.canDelete = wf_Flag(lo_Row("prCanDelete"))
+            lo_Rights.canExportExcel = wf_Flag(lo_Row("prCanExport"))
+        End If
+        Return lo_Rights
+    End Function
+
+    Private Function wf_Flag(ByVal po_Value As Object) As Boolean
+        If IsDBNull(po_Value) Then Return False
+        Return CBool(po_Value)
+    End Function
+
+    ''' <summary>Creates the licence object of this copy. The licence library is not available, so
+    ''' the object is a stand-in that refuses (see stubs/Libraries/License.vb).</summary>
+    Public Function gf_SetLicenseObject() As Boolean
+        Try
+            og_License = New LicenceStandIn()
+            Return True
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+            Return False
+        End Try
+    End Function
+
+End Module

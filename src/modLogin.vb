@@ -1,0 +1,95 @@
+' The signed-in copy's edition and licence type, the module-rights check and the code-table IDs
+' that the screens read (usrParent groups and SystemSettingsChild rows).
+
+Public Module modLogin
+
+    ''' <summary>Licensed edition: 1 Lite, 2 Basic, 3 Standard, 4 Professional, 5 Enterprise,
+    ''' 7 Premium. frmWelcome sets it.</summary>
+    Public lg_Edition As Long
+
+    ''' <summary>Licence type: 1 trial/free, 3 SQL Server database. This build runs on SQL Server
+    ''' only, so the copy starts as type 3; the licence checks that apply to it stay as written.</summary>
+    Public lg_LicenseType As Long = 3
+
+    ''' <summary>Maximum number of records a trial copy may save ("25 Trial Entries").</summary>
+    Public Const log_DataLock As Integer = 25
+
+    ''' <summary>usrParent.usrpID of each user-maintained code list.</summary>
+    Public Enum eUsrParent
+        CustomerType = 1
+        EnquirySource = 2
+        Source = 2
+        EnquiryPriority = 3
+        Priority = 3
+        FollowupType = 4
+        Region = 8
+        AttachmentType = 13
+        EnquiryType = 14
+        EnquiryStage = 16
+        LeadStage = 16
+        QuotationType = 17
+        ProductType = 18
+        TeamType = 19
+        Designation = 20
+    End Enum
+
+    ''' <summary>SystemSettingsChild.sscID of each settings row.</summary>
+    Public Enum eSystemSettingsChild
+        Show_Wizard = 1
+        Attachment = 2
+        AttachmentS = 3
+        Backup = 5
+        SMS_Customer = 6
+        SMS_Employee = 7
+        Email_Customer = 8
+        Email_Employee = 9
+        Financial_year = 10
+    End Enum
+
+    ''' <summary>Reads the ProfileRights row of the signed-in profile for one module. The system
+    ''' administrator (gl_ProfileID = -1) has every right. No row means no right.</summary>
+    Private Function wf_GetRightsRow(ByVal pl_ModID As Integer) As DataRow
+        Dim lo_Table As DataTable
+        Dim ls_SQL As String
+        ls_SQL = "SELECT prCanView, prCanAdd, prCanEdit, prCanDelete, prCanPrint, prCanCancel, prCanExport FROM ProfileRights WHERE modID = " & CInt(pl_ModID).ToString() & " AND profID = " & CLng(ObjectForm.gl_ProfileID).ToString()
+        lo_Table = clsDataStore.Access.FillStatement(ls_SQL)
+        If lo_Table Is Nothing OrElse lo_Table.Rows.Count = 0 Then Return Nothing
+        Return lo_Table.Rows(0)
+    End Function
+
+    Private Function wf_Right(ByVal po_Row As DataRow, ByVal ps_Column As String) As Boolean
+        If ObjectForm.gl_ProfileID = -1 Then Return True
+        If po_Row Is Nothing Then Return False
+        If IsDBNull(po_Row(ps_Column)) Then Return False
+        Return CBool(po_Row(ps_Column))
+    End Function
+
+    Private Function wf_Row(ByVal pl_ModID As Integer) As DataRow
+        If ObjectForm.gl_ProfileID = -1 Then Return Nothing
+        Return wf_GetRightsRow(pl_ModID)
+    End Function
+
+    ''' <summary>Fills the export right of a module (dashboards, reports).</summary>
+    Public Sub wf_CheckModuleRights(ByVal pl_ModID As Integer, ByRef pb_Export As Boolean)
+        Dim lo_Row As DataRow = wf_Row(pl_ModID)
+        pb_Export = wf_Right(lo_Row, "prCanExport")
+    End Sub
+
+    ''' <summary>Fills the add, modify and delete rights of a module.</summary>
+    Public Sub wf_CheckModuleRights(ByVal pl_ModID As Integer, ByRef pb_Add As Boolean, ByRef pb_Modify As Boolean, ByRef pb_Delete As Boolean)
+        Dim lo_Row As DataRow = wf_Row(pl_ModID)
+        pb_Add = wf_Right(lo_Row, "prCanAdd")
+        pb_Modify = wf_Right(lo_Row, "prCanEdit")
+        pb_Delete = wf_Right(lo_Row, "prCanDelete")
+    End Sub
+
+    ''' <summary>Fills the add, modify, print and delete rights of a module.</summary>
+    Public Sub wf_CheckModuleRights(ByVal pl_ModID As Integer, ByRef pb_Add As Boolean, ByRef pb_Modify As Boolean, ByRef pb_Print As Boolean, ByRef pb_Delete As Boolean)
+        Dim lo_Row As DataRow = wf_Row(pl_ModID)
+        pb_Add = wf_Right(lo_Row, "prCanAdd")
+        pb_Modify = wf_Right(lo_Row, "prCanEdit")
+        pb_Print = wf_Right(lo_Row, "prCanPrint")
+        pb_Delete = wf_Right(lo_Row, "prCanDelete")
+    End Sub
+
+End Module

@@ -238,6 +238,11 @@ Public Class SqlRewriter
                 Dim lo_Items = Items(t, 0, t.Count, lb_Ddl)
                 SelectInto(lo_Items)
                 lo_S.Text = Render(lo_Items)
+                ' After a UNION, ORDER BY names the result's columns: MariaDB refuses a table name there.
+                Dim ll_Order = lo_S.Text.LastIndexOf("ORDER BY", StringComparison.OrdinalIgnoreCase)
+                If ll_Order > 0 AndAlso Regex.IsMatch(lo_S.Text.Substring(0, ll_Order), "\bUNION\b", RegexOptions.IgnoreCase) AndAlso lo_S.Text.IndexOf(")", ll_Order) < 0 Then
+                    lo_S.Text = lo_S.Text.Substring(0, ll_Order) & Regex.Replace(lo_S.Text.Substring(ll_Order), "[\w\[\]`""]+\.([\w\[\]`""]+)", "$1")
+                End If
                 If lb_Ddl AndAlso lo_S.Text.IndexOf("PRIMARY KEY", StringComparison.OrdinalIgnoreCase) < 0 Then
                     lo_S.Text = lo_S.Text.Replace(" AUTO_INCREMENT", " AUTO_INCREMENT PRIMARY KEY")
                 End If

@@ -326,7 +326,7 @@ Public Class TdsSession
                 Using lo_Rdr = lo_Cmd.ExecuteReader()
                     Do
                         If lo_Rdr.FieldCount > 0 Then
-                            Dim ll_Rows = wf_WriteResult(lo_Rdr, lo_W)
+                            Dim ll_Rows = wf_WriteResult(lo_Rdr, lo_W, lo_S.Text)
                             lo_W.Done(&H10, &HC1, ll_Rows, ll_DoneToken)
                         End If
                     Loop While lo_Rdr.NextResult()
@@ -385,7 +385,7 @@ Public Class TdsSession
         BinMax
     End Enum
 
-    Private Function wf_WriteResult(lo_Rdr As MySqlDataReader, lo_W As TdsWriter) As Long
+    Private Function wf_WriteResult(lo_Rdr As MySqlDataReader, lo_W As TdsWriter, ls_Sql As String) As Long
         Dim lo_Schema = lo_Rdr.GetColumnSchema()
         Dim ll_N = lo_Schema.Count
         Dim lo_Kinds(ll_N - 1) As Col
@@ -427,7 +427,11 @@ Public Class TdsSession
                     End If
                     lo_W.Bytes(COLLATION)
             End Select
-            lo_W.BVarChar(Left(lo_C.ColumnName, 128))
+            ' An expression with no alias has no name in SQL Server (SqlClient calls it Column1...); MariaDB names it
+            ' by its text.
+            Dim ls_Name = lo_C.ColumnName
+            If ls_Name.Contains("(") AndAlso Not {"[", "'", """", "`"}.Any(Function(q) ls_Sql.Contains(q & ls_Name)) Then ls_Name = ""
+            lo_W.BVarChar(Left(ls_Name, 128))
         Next
         Dim ll_Rows As Long = 0
         While lo_Rdr.Read()

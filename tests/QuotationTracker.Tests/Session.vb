@@ -3,6 +3,7 @@ Public Module Session
 
     Public Sub Login()
         If BasCommon.ow_Main IsNot Nothing AndAlso Not BasCommon.ow_Main.IsDisposed Then Exit Sub
+        BasCommon.gf_SetLicenseObject() ' as the splash does before it opens the login
         Dim lo_Login As New frmLogin
         lo_Login.Show()
         DirectCast(Member(lo_Login, "txtLoginID"), TextBox).Text = "admin"

@@ -1,0 +1,2 @@
+Public Class PeopleTests
+End Class

@@ -53,10 +53,8 @@ Public Module BasCommon
             lo_Rights.canExportExcel = True
             Return lo_Rights
         End If
-        Dim ls_SQL As String = "SELECT prCanView, prCanAdd, prCanEdit, prCanDelete, prCanExport FROM ProfileRights WHERE modID = " & CInt(pe_Module).ToString() & " AND profID = " & CLng(ObjectForm.gl_ProfileID).ToString()
-        Dim lo_Table As DataTable = clsDataStore.Access.FillStatement(ls_SQL)
-        If lo_Table IsNot Nothing AndAlso lo_Table.Rows.Count > 0 Then
-            Dim lo_Row As DataRow = lo_Table.Rows(0)
+        Dim lo_Row As DataRow = modLogin.wf_GetRightsRow(CInt(pe_Module))
+        If lo_Row IsNot Nothing Then
             lo_Rights.CanView = wf_Flag(lo_Row("prCanView"))
             lo_Rights.CanAdd = wf_Flag(lo_Row("prCanAdd"))
             lo_Rights.CanEdit = wf_Flag(lo_Row("prCanEdit"))

@@ -149,7 +149,7 @@ Public Module Globals
     Public Sub wp_DeletesessionID()
         Try
             If ObjectForm.gl_EmpID = -1 Then Exit Sub
-            clsDataStore.Access.UpdateStatement("UPDATE Employee SET usrSessionID = '' WHERE empID = " & CLng(ObjectForm.gl_EmpID).ToString())
+            clsDataStore.Access.UpdateStatement("UPDATE Employee SET usrSessionID = '' WHERE empID = @EmpID", New SqlClient.SqlParameter() {New SqlClient.SqlParameter("@EmpID", ObjectForm.gl_EmpID)})
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try

@@ -48,11 +48,10 @@ Public Module modLogin
 
     ''' <summary>Reads the ProfileRights row of the signed-in profile for one module. The system
     ''' administrator (gl_ProfileID = -1) has every right. No row means no right.</summary>
-    Private Function wf_GetRightsRow(ByVal pl_ModID As Integer) As DataRow
+    Friend Function wf_GetRightsRow(ByVal pl_ModID As Integer) As DataRow
         Dim lo_Table As DataTable
-        Dim ls_SQL As String
-        ls_SQL = "SELECT prCanView, prCanAdd, prCanEdit, prCanDelete, prCanPrint, prCanCancel, prCanExport FROM ProfileRights WHERE modID = " & CInt(pl_ModID).ToString() & " AND profID = " & CLng(ObjectForm.gl_ProfileID).ToString()
-        lo_Table = clsDataStore.Access.FillStatement(ls_SQL)
+        lo_Table = clsDataStore.Access.FillStatement("SELECT prCanView, prCanAdd, prCanEdit, prCanDelete, prCanPrint, prCanCancel, prCanExport FROM ProfileRights WHERE modID = @ModID AND profID = @ProfID",
+                                                     New SqlClient.SqlParameter() {New SqlClient.SqlParameter("@ModID", pl_ModID), New SqlClient.SqlParameter("@ProfID", ObjectForm.gl_ProfileID)})
         If lo_Table Is Nothing OrElse lo_Table.Rows.Count = 0 Then Return Nothing
         Return lo_Table.Rows(0)
     End Function

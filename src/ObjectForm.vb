@@ -44,7 +44,7 @@ Public Module ObjectForm
     Public go_FrmQuotation_Coordinator As frmQuotation
     Public go_FrmQuotation_Team As frmQuotation
     Public ObjfrmOrg_Quotation As frmQuotation
-    Public ObjFrmReminder As Form
+    Public ObjFrmReminder As frmReminder
     Public ObjFrmCreateDatabase As frmCreateDatabase
     Public ObjFrmReports As frmReports
     Public ObjFrmReport_My As frmReports

@@ -217,9 +217,9 @@ Public Class clsControlPanel
       Dim ls_directory As String = ""
 
       Dim ls_List() As String
-      ' The file name is the text after the last backslash; "C:\a\b.pdf" gives "b.pdf". A name
-      ' with no backslash is used whole.
-      ls_List = Split(SourceFile_FullName, "\")
+      ' The file name is the text after the last backslash or slash; "C:\a\b.pdf" gives "b.pdf". A name
+      ' with neither is used whole.
+      ls_List = Split(SourceFile_FullName.Replace("/", "\"), "\")
       li_count = ls_List.GetUpperBound(0)
       ls_SourceFileName = ls_List(li_count)
 

@@ -4,11 +4,11 @@ Option Explicit On
 Imports System
 Imports System.Data.SqlClient
 
-Imports clsApp
-Imports clsApp.Utility
-Imports clsApp.DatePeriod
+Imports QuotationTracker.clsApp
+Imports QuotationTracker.clsApp.Utility
+Imports QuotationTracker.clsApp.DatePeriod
 
-Imports clsDataStore.Access
+Imports QuotationTracker.clsDataStore.Access
 
 Partial Public Class frmCpNew
     Inherits System.Windows.Forms.Form

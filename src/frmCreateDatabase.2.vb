@@ -26,7 +26,7 @@ Partial Public Class frmCreateDatabase
         Dim ls_Line As String
         Dim lo_Batch As New System.Text.StringBuilder
         ' No Catch here: an error reaches btnCreateDatabase_Click, which rolls back and shows the message.
-        ls_Path = System.IO.Path.Combine(Application.StartupPath, "Scripts", "QuotationTracker.sql")
+        ls_Path = System.IO.Path.Combine(sl_ApplicationPath, "Scripts", "QuotationTracker.sql")
         For Each ls_Line In System.IO.File.ReadAllLines(ls_Path)
             If ls_Line.Trim().ToUpper() = "GO" Then
                 wp_RunBatch(lo_Batch.ToString())

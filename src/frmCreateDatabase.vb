@@ -281,6 +281,10 @@ Partial Public Class frmCreateDatabase
     Private Sub frmCreateDatabase_closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         Try
             ' Closing this window ends the whole application, not just this form.
+            ' Application.Exit closes this form again; under Mono that re-enters here, so only the first pass exits.
+            Static lb_Exiting As Boolean
+            If lb_Exiting Then Exit Sub
+            lb_Exiting = True
             Application.Exit()
             ObjFrmCreateDatabase = Nothing
         Catch ex As Exception

@@ -115,13 +115,12 @@ Public Class frmCusContactPersonDetail
 
             ' Single quotes are stored doubled, so every reader of these columns gets the escaped
             ' text.
-            dr("CPCntName") = txtCPDName.Text.Replace("'", "''")
-            dr("CPCntAddress") = txtCPDAddress.Text.Replace("'", "''")
-            dr("CPCntTelephone") = txtCPDTelNo.Text.Replace("'", "''")
-            dr("CPCntMobileNo") = txtCPMobNo.Text.Replace("'", "''")
-            dr("CPCntEmail") = txtCPDEmail.Text.Replace("'", "''")
-            dr("CPCntPersonalEmail") = txtCPEmailAddress.Text.Replace("'", "''")
-            dr("CPCntDesignation_usrchID") = cboDesignation.SelectedValue
+            dr("cConName") = txtCPDName.Text.Replace("'", "''")
+            dr("cConAddress") = txtCPDAddress.Text.Replace("'", "''")
+            dr("cConTelephone") = txtCPDTelNo.Text.Replace("'", "''")
+            dr("cConMobile") = txtCPMobNo.Text.Replace("'", "''")
+            dr("cConEmailID") = txtCPDEmail.Text.Replace("'", "''")
+            dr("cConDesignation") = cboDesignation.Text
             odt_Customer.Rows.Add(dr)
 
             Me.Close()
@@ -146,13 +145,12 @@ Public Class frmCusContactPersonDetail
             dr = odt_Customer.Rows.Find(wl_CpidStaticID)
             ln_Index = odt_Customer.Rows.IndexOf(dr)
 
-            odt_Customer.Rows(ln_Index)("CPCntName") = txtCPDName.Text.Replace("'", "''")
-            odt_Customer.Rows(ln_Index)("CPCntAddress") = txtCPDAddress.Text.Replace("'", "''")
-            odt_Customer.Rows(ln_Index)("CPCntTelephone") = txtCPDTelNo.Text.Replace("'", "''")
-            odt_Customer.Rows(ln_Index)("CPCntMobileNo") = txtCPMobNo.Text.Replace("'", "''")
-            odt_Customer.Rows(ln_Index)("CPCntEmail") = txtCPDEmail.Text.Replace("'", "''")
-            odt_Customer.Rows(ln_Index)("CPCntPersonalEmail") = txtCPEmailAddress.Text.Replace("'", "''")
-            odt_Customer.Rows(ln_Index)("CPCntDesignation_usrchID") = cboDesignation.SelectedValue
+            odt_Customer.Rows(ln_Index)("cConName") = txtCPDName.Text.Replace("'", "''")
+            odt_Customer.Rows(ln_Index)("cConAddress") = txtCPDAddress.Text.Replace("'", "''")
+            odt_Customer.Rows(ln_Index)("cConTelephone") = txtCPDTelNo.Text.Replace("'", "''")
+            odt_Customer.Rows(ln_Index)("cConMobile") = txtCPMobNo.Text.Replace("'", "''")
+            odt_Customer.Rows(ln_Index)("cConEmailID") = txtCPDEmail.Text.Replace("'", "''")
+            odt_Customer.Rows(ln_Index)("cConDesignation") = cboDesignation.Text
 
 
             Me.Close()
@@ -190,13 +188,12 @@ Public Class frmCusContactPersonDetail
             dr = odt_Customer.Rows.Find(wl_CpidStaticID)
             ' A DBNull column makes its assignment throw, leaving later fields blank and showing
             ' the error.
-            txtCPDName.Text = dr("CPCntName")
-            txtCPDAddress.Text = dr("CPCntAddress")
-            txtCPDTelNo.Text = dr("CPCntTelephone")
-            txtCPMobNo.Text = dr("CPCntMobileNo")
-            txtCPDEmail.Text = dr("CPCntEmail")
-            txtCPEmailAddress.Text = dr("CPCntPersonalEmail")
-            cboDesignation.SelectedValue = dr("CPCntDesignation_usrchID")
+            txtCPDName.Text = dr("cConName")
+            txtCPDAddress.Text = dr("cConAddress")
+            txtCPDTelNo.Text = dr("cConTelephone")
+            txtCPMobNo.Text = dr("cConMobile")
+            txtCPDEmail.Text = dr("cConEmailID")
+            cboDesignation.Text = dr("cConDesignation")
             dr = Nothing
         Catch ex As System.Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "wp_Retrieve()")

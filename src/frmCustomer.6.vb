@@ -152,7 +152,7 @@ Partial Public Class frmCustomer
 
     Private Sub wp_EditContactDetails()
         Me.Cursor = Cursors.WaitCursor
-        go_frmCusContact = New frmCustomerContact
+        go_frmCusContact = New frmCusContactPersonDetail
         Dim lnew_Row As DataRow
         Try
             If grdCustomerContact.RowCount = 0 Then
@@ -163,9 +163,9 @@ Partial Public Class frmCustomer
             ' Column 0 is read here, while delete reads the named column CContactStaticID; both
             ' must hold the same contact ID.
             Dim llContactStaticID As Long = CType(grdCustomerContact.Item(0, grdCustomerContact.CurrentRow.Index).Value, Long)
-            go_frmCusContact = New frmCustomerContact
-            go_frmCusContact.CusContactstaticID = llContactStaticID
-            go_frmCusContact.CustomerContact = wodt_CustomerContact
+            go_frmCusContact = New frmCusContactPersonDetail
+            go_frmCusContact.StaticID = llContactStaticID
+            go_frmCusContact.odt_ContactPerson = wodt_CustomerContact
             go_frmCusContact.ShowDialog()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
@@ -178,13 +178,13 @@ Partial Public Class frmCustomer
 
     Private Sub wp_AddContactDetails()
         Me.Cursor = Cursors.WaitCursor
-        go_frmCusContact = New frmCustomerContact
+        go_frmCusContact = New frmCusContactPersonDetail
         Try
             ' 0 is passed for a new contact; edit passes the ID of the selected grid row.
-            go_frmCusContact.CusContactstaticID = 0
+            go_frmCusContact.StaticID = 0
             ' The add and edit dialogs are given the same contact table that the grid and delete
             ' work on.
-            go_frmCusContact.CustomerContact = wodt_CustomerContact
+            go_frmCusContact.odt_ContactPerson = wodt_CustomerContact
             go_frmCusContact.ShowDialog()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")

@@ -1,6 +1,6 @@
 Imports Microsoft.VisualBasic
 Imports System.Data.SqlClient
-Imports clsApp
+Imports QuotationTracker.clsApp
 
 ''' <summary>
 ''' Dialog that sends one email through the employee or customer mail service. The caller sets the

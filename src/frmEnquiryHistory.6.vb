@@ -1,11 +1,6 @@
 Partial Public Class frmEnquiryHistory
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Chooses the icon and title in wp_SetIcon. Only "My", "Team", "Adhoc" and "Organization" are
-    ''' recognised, and only when lg_Edition is 5.
-    ''' </summary>
-    Public Property CallingFrm As String
 
     ''' <summary>
     ''' Styles grdProductDetails by column position. It expects the seven columns in the order of

@@ -439,7 +439,7 @@ Public Class frmFollowupAttacment
         Dim ws_FileName As String
         ' The last element of arrPath is the bare file name. For example, "C:\Docs\Quote.pdf"
         ' splits into three parts and arrPath(2) is "Quote.pdf".
-        Dim arrPath As String() = Split(txtFileName.Text, "\")
+        Dim arrPath As String() = Split(txtFileName.Text.Replace("/", "\"), "\")
         intContent = arrPath.GetUpperBound(0)
         Dim ob_Transaction As New clsDataStore.Access.Transaction
         Me.Cursor = Cursors.WaitCursor

@@ -14,11 +14,6 @@ Partial Public Class frmLeadDetails
     Dim wodt_Quotation As New DataTable
     Dim wodt_ContactDetail As New DataTable
 
-    Private Property pRtName As String
-    Public Property pCallingFrm As String
-    Private Property pRtAddress As String
-    Private Property pRtContact As String
-    Private Property pRtTaxNo As String
 
 #Region "frmLead followup"
     Private Sub wp_DeleteFollowupDetail()

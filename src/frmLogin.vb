@@ -48,6 +48,9 @@ Public Class frmLogin
 
             ow_Main = frmMain
             frmMain.Show()
+            ' The first-run wizard opens until its Finish turns the setting off.
+            If CBool(clsDataStore.Access.GetSingleValue("SELECT sscYesNo1 FROM SystemSettingsChild WHERE sscID = @ID",
+                                                        New SqlParameter() {New SqlParameter("@ID", CInt(eSystemSettingsChild.Show_Wizard))})) Then frmWizard.Show()
             frmWelcome.Hide()
             Me.Close()
         Catch ex As Exception

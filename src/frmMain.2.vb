@@ -175,6 +175,8 @@ Partial Public Class frmMain
 
 #Region "QT CLOSED"
 
+	Private wb_Exited As Boolean
+
 	''' <summary>
 	''' Order matters here. Disk usage and the temp preview folder are handled first, then the
 	''' logout timer is stopped and the session is removed, and only then are web pages opened and
@@ -188,6 +190,10 @@ Partial Public Class frmMain
 		Dim lo_As As clsControlPanel.Attachment
 		Dim lo_AttachmentS As clsControlPanel.AttachmentS
 
+
+		' Exit runs once: Application.Exit below closes this form, whose FormClosed calls it again.
+		If wb_Exited Then Exit Sub
+		wb_Exited = True
 
 		Try
 			Me.Cursor = Cursors.WaitCursor

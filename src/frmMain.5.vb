@@ -55,15 +55,16 @@ Partial Public Class frmMain
       '***************************************************************************************
       'This function/Event is used for  selecting the Enquiry
       '***************************************************************************************
-      If IsNothing(ObjectForm.ObjFrmNewEnquiry_My) Then
-        ObjectForm.ObjFrmNewEnquiry_My = New frmNewEnquiry
+      If IsNothing(ObjectForm.ObjFrmNewEnquiry_Org) Then
+        ObjectForm.ObjFrmNewEnquiry_Org = New frmNewEnquiry
+        ObjectForm.ObjFrmNewEnquiry_Org.CallingFrm = "Organization"
         ' MdiParent has to be set before Show so the window opens inside the main window rather
         ' than as a separate top-level form.
-        ObjectForm.ObjFrmNewEnquiry_My.MdiParent = Me
-        ObjectForm.ObjFrmNewEnquiry_My.Show()
+        ObjectForm.ObjFrmNewEnquiry_Org.MdiParent = Me
+        ObjectForm.ObjFrmNewEnquiry_Org.Show()
       Else
-        ObjectForm.ObjFrmNewEnquiry_My.WindowState = FormWindowState.Maximized
-        ObjectForm.ObjFrmNewEnquiry_My.Focus()
+        ObjectForm.ObjFrmNewEnquiry_Org.WindowState = FormWindowState.Maximized
+        ObjectForm.ObjFrmNewEnquiry_Org.Focus()
       End If
     Catch ex As Exception
       MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
@@ -71,6 +72,11 @@ Partial Public Class frmMain
   End Sub
 
   Private Sub tsmOrg_Followup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Try
+      wp_ShowChild(ObjectForm.ObjFrmFollowUp_Org, Sub(f) f.CallingFrm = "Organization")
+    Catch ex As Exception
+      MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+    End Try
   End Sub
 
   Private Sub tsmOrg_Parameter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -317,16 +323,8 @@ Partial Public Class frmMain
       '***************************************************************************************
       'This function/Event is used for selecting the Uploading Products
       '***************************************************************************************
-      If IsNothing(ObjectForm.ObjFrmUploadProduct) Then
-        ' The upload-products slot is filled with an instance of lblWarining. The same
-        ' one-instance rule applies as for the other screens.
-        ObjectForm.ObjFrmUploadProduct = New lblWarining
-        ObjectForm.ObjFrmUploadProduct.MdiParent = Me
-        ObjectForm.ObjFrmUploadProduct.Show()
-      Else
-        ObjectForm.ObjFrmUploadProduct.Focus()
-        ObjectForm.ObjFrmUploadProduct.WindowState = FormWindowState.Maximized
-      End If
+      ' No form of the program uploads products (the slot named lblWarining).
+      MsgBox(gs_PendingMSG, MsgBoxStyle.Information, "QuotationTracker")
     Catch ex As Exception
       MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
     End Try
@@ -357,6 +355,7 @@ Partial Public Class frmMain
       '**********************************************************************************
       If IsNothing(ObjectForm.ObjFrmUploadEnquiry) Then
         ObjectForm.ObjFrmUploadEnquiry = New frmUploadEnquiry
+        ObjectForm.ObjFrmUploadEnquiry.CallingFrm = "Organization"
         ObjectForm.ObjFrmUploadEnquiry.MdiParent = Me
         ObjectForm.ObjFrmUploadEnquiry.Show()
       Else
@@ -422,8 +421,18 @@ Partial Public Class frmMain
 
 #Region " My My specific Menu "
   Private Sub tsmMy_Followup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Try
+      wp_ShowChild(ObjectForm.ObjFrmFollowUp_My, Sub(f) f.CallingFrm = "My")
+    Catch ex As Exception
+      MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+    End Try
   End Sub
   Private Sub tsmMy_MIS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Try
+      wp_ShowChild(ObjectForm.objfrmMyMIS_My, Sub(f) f.CallingFrm = "My")
+    Catch ex As Exception
+      MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+    End Try
   End Sub
 
   Private Sub tsmMy_Dashboard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -431,14 +440,7 @@ Partial Public Class frmMain
       '********************************************************************************************
       'This function/Event is used for selecting the My Dashboard
       '********************************************************************************************
-      If IsNothing(ObjectForm.ObjFrmMyDashboard) Then
-        ObjectForm.ObjFrmMyDashboard = New frmMy_Dashboard
-        ObjectForm.ObjFrmMyDashboard.MdiParent = Me
-        ObjectForm.ObjFrmMyDashboard.Show()
-      Else
-        ObjectForm.ObjFrmMyDashboard.Focus()
-        ObjectForm.ObjFrmMyDashboard.WindowState = FormWindowState.Maximized
-      End If
+      wp_ShowDashboard("My")
     Catch ex As Exception
       MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
     End Try
@@ -464,18 +466,18 @@ Partial Public Class frmMain
 
   Private Sub tsmMy_UtilitySMS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
     Try
-      If IsNothing(ObjectForm.ObjFrmSendSms) Then
-        ObjectForm.ObjFrmSendSms = New frmSendSMS()
-        ObjectForm.ObjFrmSendSms.MdiParent = Me
-        ' LoadSMS is assigned before Show so the value is already in place when the form's Load
-        ' event runs on the first Show.
-        ObjectForm.ObjFrmSendSms.LoadSMS = 43
-        ObjectForm.ObjFrmSendSms.Show()
+      If IsNothing(ObjectForm.objfrmSMS) Then
+        ObjectForm.objfrmSMS = New frmSMS()
+        ObjectForm.objfrmSMS.MdiParent = Me
+        ' p_CallingFrm is assigned before Show so the value is already in place when the form's
+        ' Load event runs on the first Show. My SMS goes to the user's customers.
+        ObjectForm.objfrmSMS.p_CallingFrm = "Customer"
+        ObjectForm.objfrmSMS.Show()
       Else
-        ObjectForm.ObjFrmSendSms.Focus()
-        ' A window that is already open keeps the LoadSMS value it was given when created, and is
+        ObjectForm.objfrmSMS.Focus()
+        ' A window that is already open keeps the p_CallingFrm value it was given when created, and is
         ' restored to Normal size, not maximized.
-        ObjectForm.ObjFrmSendSms.WindowState = FormWindowState.Normal
+        ObjectForm.objfrmSMS.WindowState = FormWindowState.Normal
       End If
     Catch ex As Exception
       MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
@@ -484,16 +486,16 @@ Partial Public Class frmMain
 
   Private Sub tsmMy_UtilityEmail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
     Try
-      If IsNothing(ObjectForm.ObjFrmSendMail) Then
-        ObjectForm.ObjFrmSendMail = New frmSendMail()
-        ObjectForm.ObjFrmSendMail.MdiParent = Me
-        ' As with the SMS screen, LoadMail is set before Show so the form's Load event sees it.
-        ObjectForm.ObjFrmSendMail.LoadMail = 44
-        ObjectForm.ObjFrmSendMail.Show()
+      If IsNothing(ObjectForm.objfrmEmail) Then
+        ObjectForm.objfrmEmail = New frmEmail()
+        ObjectForm.objfrmEmail.MdiParent = Me
+        ' As with the SMS screen, p_CallingFrm is set before Show so the form's Load event sees it.
+        ObjectForm.objfrmEmail.p_CallingFrm = "Customer"
+        ObjectForm.objfrmEmail.Show()
       Else
-        ObjectForm.ObjFrmSendMail.Focus()
-        ' An open mail window is restored to Normal size and keeps its earlier LoadMail value.
-        ObjectForm.ObjFrmSendMail.WindowState = FormWindowState.Normal
+        ObjectForm.objfrmEmail.Focus()
+        ' An open mail window is restored to Normal size and keeps its earlier p_CallingFrm value.
+        ObjectForm.objfrmEmail.WindowState = FormWindowState.Normal
       End If
     Catch ex As Exception
       MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
@@ -505,14 +507,8 @@ Partial Public Class frmMain
       '********************************************************************************************
       'This function/Event is used for selecting the My Profile
       '********************************************************************************************
-      If IsNothing(ObjectForm.ObjFrmMyProfile) Then
-        ObjectForm.ObjFrmMyProfile = New frmMy_Profile
-        ObjectForm.ObjFrmMyProfile.MdiParent = Me
-        ObjectForm.ObjFrmMyProfile.Show()
-      Else
-        ObjectForm.ObjFrmMyProfile.Focus()
-        ObjectForm.ObjFrmMyProfile.WindowState = FormWindowState.Maximized
-      End If
+      ' No form of the program is the My Profile screen (frmMy_Profile).
+      MsgBox(gs_PendingMSG, MsgBoxStyle.Information, "QuotationTracker")
     Catch ex As Exception
       MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
     End Try
@@ -521,6 +517,11 @@ Partial Public Class frmMain
 
 #Region " Team My specific Menu "
   Private Sub tsmTM_TeamMIS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Try
+      wp_ShowChild(ObjectForm.objfrmMyMIS_Team, Sub(f) f.CallingFrm = "Team")
+    Catch ex As Exception
+      MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+    End Try
   End Sub
 #End Region
 
@@ -547,6 +548,7 @@ Partial Public Class frmMain
       '********************************************************************************************
       If IsNothing(ObjectForm.ObjFrmReports) Then
         ObjectForm.ObjFrmReports = New frmReports
+        ObjectForm.ObjFrmReports.CallingFrm = "Organization"
         ObjectForm.ObjFrmReports.MdiParent = Me
         ObjectForm.ObjFrmReports.Show()
       Else
@@ -559,6 +561,11 @@ Partial Public Class frmMain
   End Sub
 
   Private Sub tsmOrg_MIS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Try
+      wp_ShowChild(ObjectForm.objfrmMyMIS_Org, Sub(f) f.CallingFrm = "Organization")
+    Catch ex As Exception
+      MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+    End Try
   End Sub
 #End Region
 
@@ -580,7 +587,7 @@ Partial Public Class frmMain
       ' The highest davID in DataVersion is taken as the current data version, so the table must
       ' hold a row for each applied version. Any failure here, including a value CInt cannot
       ' convert, is shown by the Catch below and nothing is migrated.
-      MaxVer = CInt(Access.GetSingleValue(SQLstr))
+      MaxVer = CInt(clsDataStore.Access.GetSingleValue(SQLstr))
       '**********************************************************************************************
       'Below three conditional block is used to check current version is between 1,2,3 then it through
       'A warning of request  to  upgrade  latest version.

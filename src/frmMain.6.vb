@@ -19,20 +19,20 @@ Partial Public Class frmMain
         Try
             ' A new window is built only when no instance is held; otherwise the held one is
             ' brought forward.
-            If IsNothing(ObjectForm.ObjFrmSendSms) Then
-                ObjectForm.ObjFrmSendSms = New frmSendSMS
-                ObjectForm.ObjFrmSendSms.MdiParent = Me
+            If IsNothing(ObjectForm.objfrmSMS) Then
+                ObjectForm.objfrmSMS = New frmSMS
+                ObjectForm.objfrmSMS.MdiParent = Me
 
                 ' Set before Show, so the value is already in place when the form's Load event
-                ' runs on first show.
-                ObjectForm.ObjFrmSendSms.LoadSMS = 35
-                ObjectForm.ObjFrmSendSms.Show()
+                ' runs on first show. The organisation's SMS goes to its employees.
+                ObjectForm.objfrmSMS.p_CallingFrm = "Employee"
+                ObjectForm.objfrmSMS.Show()
             Else
 
-                ObjectForm.ObjFrmSendSms.Focus()
+                ObjectForm.objfrmSMS.Focus()
                 ' An existing window is restored to Normal size, so a minimized one becomes
                 ' visible again.
-                ObjectForm.ObjFrmSendSms.WindowState = FormWindowState.Normal
+                ObjectForm.objfrmSMS.WindowState = FormWindowState.Normal
 
             End If
         Catch ex As Exception
@@ -46,15 +46,15 @@ Partial Public Class frmMain
     Private Sub tsmOrg_Email_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         Try
-            If IsNothing(ObjectForm.ObjFrmSendMail) Then
-                ObjectForm.ObjFrmSendMail = New frmSendMail
-                ObjectForm.ObjFrmSendMail.MdiParent = Me
+            If IsNothing(ObjectForm.objfrmEmail) Then
+                ObjectForm.objfrmEmail = New frmEmail
+                ObjectForm.objfrmEmail.MdiParent = Me
 
-                ObjectForm.ObjFrmSendMail.LoadMail = 36
-                ObjectForm.ObjFrmSendMail.Show()
+                ObjectForm.objfrmEmail.p_CallingFrm = "Employee"
+                ObjectForm.objfrmEmail.Show()
             Else
-                ObjectForm.ObjFrmSendMail.Focus()
-                ObjectForm.ObjFrmSendMail.WindowState = FormWindowState.Normal
+                ObjectForm.objfrmEmail.Focus()
+                ObjectForm.objfrmEmail.WindowState = FormWindowState.Normal
 
             End If
         Catch ex As Exception
@@ -63,16 +63,32 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub tsmiMyMonthlyReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            wp_ShowChild(objfrmMonthlyReport_My, Sub(f) f.CallingFrm = "My")
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "QuotationTracker")
+        End Try
     End Sub
 
     Private Sub tsmiTeamMonthlyReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            wp_ShowChild(objfrmMonthlyReport_Team, Sub(f) f.CallingFrm = "Team")
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "QuotationTracker")
+        End Try
     End Sub
 
     Private Sub tsmiOrgMonthlyReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            wp_ShowChild(objfrmMonthlyReport_Org, Sub(f) f.CallingFrm = "Organization")
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "QuotationTracker")
+        End Try
     End Sub
 
     Private Sub tsmOrg_ControlPanel_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
+            wp_ShowChild(ObjFrmCpNew)
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "QuotationTracker")
@@ -198,6 +214,7 @@ Partial Public Class frmMain
 
     Private Sub tsmMyReports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
+            wp_ShowChild(ObjectForm.ObjFrmReport_My, Sub(f) f.CallingFrm = "My")
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "QuotationTracker")
@@ -206,7 +223,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub tsmiQuotation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+        Try
+            wp_ShowChild(ObjectForm.ObjfrmMy_Quotation, Sub(f) f.CallingMenu = frmQuotation.CallingMenuList.My)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "QuotationTracker")
+        End Try
     End Sub
 
     Private Sub tsmiCreateDatabase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -175,13 +175,13 @@ Partial Public Class frmMain
     ''' matching case opens nothing: the organisation branch covers 1, 2, 3, 4, 5 and 7, and the
     ''' personal branch covers only 4, 5 and 7.
     ''' </summary>
-    Private Sub wp_ShowDashboard()
+    Private Sub wp_ShowDashboard(Optional ByVal ps_Scope As String = "")
         Me.Cursor = Cursors.WaitCursor
         Try
             ' A non-Nothing global reference is treated as an already open form, so it is focused
             ' and maximized instead of being created again. For a form to open again after it
             ' closes, its reference must be reset to Nothing.
-            If utmMenu.Tools("mnuOrgReportDashboard").SharedProps.Enabled Then
+            If ps_Scope <> "My" AndAlso utmMenu.Tools("mnuOrgReportDashboard").SharedProps.Enabled Then
                 Select Case lg_Edition
                     Case 5
                         If IsNothing(objfrmDash_Org) = True Then
@@ -266,13 +266,14 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub tsmSelfEnquiry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            If IsNothing(ObjFrmSelfEnquiry) = True Then
-                ObjFrmSelfEnquiry = New frmSelfEnquiry
-                ObjFrmSelfEnquiry.MdiParent = Me
-                ObjFrmSelfEnquiry.Show()
+            If IsNothing(ObjFrmNewEnquiry_My) = True Then
+                ObjFrmNewEnquiry_My = New frmNewEnquiry
+                ObjFrmNewEnquiry_My.CallingFrm = "My"
+                ObjFrmNewEnquiry_My.MdiParent = Me
+                ObjFrmNewEnquiry_My.Show()
             Else
-                ObjFrmSelfEnquiry.Focus()
-                ObjFrmSelfEnquiry.WindowState = FormWindowState.Maximized
+                ObjFrmNewEnquiry_My.Focus()
+                ObjFrmNewEnquiry_My.WindowState = FormWindowState.Maximized
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
@@ -282,6 +283,7 @@ Partial Public Class frmMain
         Try
             If IsNothing(ObjFrmReAssignEnquiry) = True Then
                 ObjFrmReAssignEnquiry = New frmReAssignEnquiry
+                ObjFrmReAssignEnquiry.CallingFrm = "Organization"
                 ObjFrmReAssignEnquiry.MdiParent = Me
                 ObjFrmReAssignEnquiry.Show()
             Else
@@ -294,14 +296,8 @@ Partial Public Class frmMain
     End Sub
     Private Sub tsmPromotionCampaign_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            If IsNothing(ObjFrmPromotion) = True Then
-                ObjFrmPromotion = New frmPromotion
-                ObjFrmPromotion.MdiParent = Me
-                ObjFrmPromotion.Show()
-            Else
-                ObjFrmPromotion.Focus()
-                ObjFrmPromotion.WindowState = FormWindowState.Maximized
-            End If
+            ' No form of the program is the promotion screen (frmPromotion).
+            MsgBox(gs_PendingMSG, MsgBoxStyle.Information, "QuotationTracker")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
@@ -323,14 +319,8 @@ Partial Public Class frmMain
     End Sub
     Private Sub tsmColdCall_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            If IsNothing(ObjFrmColdCallFollowUp) = True Then
-                ObjFrmColdCallFollowUp = New frmColdCallFollowUp
-                ObjFrmColdCallFollowUp.MdiParent = Me
-                ObjFrmColdCallFollowUp.Show()
-            Else
-                ObjFrmColdCallFollowUp.Focus()
-                ObjFrmColdCallFollowUp.WindowState = FormWindowState.Maximized
-            End If
+            ' No form of the program is the cold-call screen (frmColdCallFollowUp).
+            MsgBox(gs_PendingMSG, MsgBoxStyle.Information, "QuotationTracker")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
@@ -371,14 +361,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub tsmDashBoard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            If IsNothing(ObjFrmDashBoard) = True Then
-                ObjFrmDashBoard = New frmDashBoard
-                ObjFrmDashBoard.MdiParent = Me
-                ObjFrmDashBoard.Show()
-            Else
-                ObjFrmDashBoard.Focus()
-                ObjFrmDashBoard.WindowState = FormWindowState.Maximized
-            End If
+            wp_ShowDashboard()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
@@ -389,13 +372,13 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub tsmSMS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            If IsNothing(ObjFrmSendSms) = True Then
-                ObjFrmSendSms = New frmSendSMS
-                ObjFrmSendSms.MdiParent = Me
-                ObjFrmSendSms.Show()
+            If IsNothing(objfrmSMS) = True Then
+                objfrmSMS = New frmSMS
+                objfrmSMS.MdiParent = Me
+                objfrmSMS.Show()
             Else
-                ObjFrmSendSms.Focus()
-                ObjFrmSendSms.WindowState = FormWindowState.Normal
+                objfrmSMS.Focus()
+                objfrmSMS.WindowState = FormWindowState.Normal
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
@@ -403,13 +386,13 @@ Partial Public Class frmMain
     End Sub
     Private Sub tsmMail_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            If IsNothing(ObjFrmSendMail) = True Then
-                ObjFrmSendMail = New frmSendMail
-                ObjFrmSendMail.MdiParent = Me
-                ObjFrmSendMail.Show()
+            If IsNothing(objfrmEmail) = True Then
+                objfrmEmail = New frmEmail
+                objfrmEmail.MdiParent = Me
+                objfrmEmail.Show()
             Else
-                ObjFrmSendMail.Focus()
-                ObjFrmSendMail.WindowState = FormWindowState.Normal
+                objfrmEmail.Focus()
+                objfrmEmail.WindowState = FormWindowState.Normal
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")

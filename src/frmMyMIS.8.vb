@@ -28,11 +28,10 @@ Partial Public Class frmMyMIS
                 GoTo lblExit
             End If
 
-            ' Only nodes with one of these Names run a report. Any other node leaves the grid and
-            ' titles as they were.
+            ' The heading nodes (these Names) run no report and leave the grid and titles as they
+            ' were; every other node runs its report.
             Select Case tvMIS.SelectedNode.Name
                 Case "0", "10", "11", "12", "13", "14", "15"
-                Case Else
                     GoTo lblExit
             End Select
 
@@ -58,7 +57,6 @@ Partial Public Class frmMyMIS
         Try
             Select Case tvMIS.SelectedNode.Name
                 Case "0", "10", "11", "12", "13", "14", "15"
-                Case Else
                     GoTo lblExit
             End Select
             wp_SetCustomTitle()
@@ -88,14 +86,12 @@ Partial Public Class frmMyMIS
                 ls_Tag = tvMIS.SelectedNode.Name
                 Select Case ls_Tag
                     Case "0", "10", "11", "12", "13", "14", "15", "1004", "1006"
-                    Case Else
                         GoTo lblExit
                 End Select
             Else
                 ls_Tag = tvMIS.SelectedNode.Name
                 Select Case ls_Tag
                     Case "0", "10", "11", "12", "13", "14", "15"
-                    Case Else
                         GoTo lblExit
                 End Select
             End If

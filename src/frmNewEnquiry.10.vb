@@ -1,4 +1,4 @@
-Imports clsDataStore.Access
+Imports QuotationTracker.clsDataStore.Access
 Imports clsApp.Utility.SMS
 Partial Public Class frmNewEnquiry
     Inherits System.Windows.Forms.Form

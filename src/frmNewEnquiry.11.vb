@@ -1,6 +1,6 @@
 Imports clsDataStore.Utility
 Imports clsDataStore.UserInterface
-Imports clsDataStore.Access
+Imports QuotationTracker.clsDataStore.Access
 Imports excel = Microsoft.Office.Interop.Excel
 Imports QuotationTracker.clsControlPanel
 

@@ -24,7 +24,7 @@ Partial Public Class frmNewEnquiry
 #Region " ITransaction "
 
     'Description: The purpose of this function is to initialize form controls with appropriate data.
-    Private Sub wp_Fill() Implements ITransaction.wp_Fill
+    Private Sub wp_Fill_Load() Implements ITransaction.wp_Fill
 
         Try
             'Call local Combo values only with Respect to Module.

@@ -18,12 +18,6 @@ Partial Public Class frmNewEnquiry
     Private wb_Reload_EnquiryType As Boolean = False
     Private ll_RemindEnqID As Long = 0
 
-    ''' <summary>
-    ''' Picks the scope of the enquiry list: "My", "Coordinator", "Team" or "Organization". Any
-    ''' other value leaves the statement as only "SELECT Top 100", so the fill raises and the error
-    ''' is shown.
-    ''' </summary>
-    Public Property CallingFrm() As String
 
     Public Sub New()
         InitializeComponent()

@@ -587,10 +587,5 @@ Partial Public Class frmNewEnquiry
 
     End Sub
 
-    ''' <summary>
-    ''' Read when refreshing employees: "Team" or "Organization" decides how the list is filtered by
-    ''' team.
-    ''' </summary>
-    Public Property CallingFrm As String
 
 End Class

@@ -28,7 +28,7 @@ Partial Public Class frmProduct
                 ' validation fails whatever record is on screen. For example, with log_DataLock at
                 ' 50 and 50 rows stored, the form reports the limit.
                 If ll_Count >= log_DataLock Then
-                    li_MsgBox_Ans = CLng(MsgBox("You have reached the maximum limit of " & log_DataLock & " trial entries." & vbCrLf & "If you wish to purchase the product, kindly mail us at sales@quotes.example" & vbCrLf & vbCrLf & "Do you wish to mail us now ?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "QuotationTracker"))
+                    li_MsgBox_Ans = CLng(MsgBox("You have reached the maximum limit of " & log_DataLock & " trial entries." & vbCrLf & "If you wish to purchase the product, kindly mail us at sales@quotes.example" & vbCrLf & vbCrLf & "Do you wish to mail us now ?", MsgBoxStyle.Critical Or MsgBoxStyle.YesNo, "QuotationTracker"))
                     If li_MsgBox_Ans = vbYes Then
                         mail_String = "mailto:sales@quotes.example?subject=Interested to buy SalesTracker " & Product_Edition & " Edition"
                         Me.Cursor = Cursors.WaitCursor
@@ -542,7 +542,7 @@ Partial Public Class frmProduct
         Try
             ' Escape closes the form only after a Yes answer.
             If e.KeyValue = Keys.Escape Then
-                ll_Ans = CLng(MsgBox("Do you wish to close the window ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "QuotationTracker"))
+                ll_Ans = CLng(MsgBox("Do you wish to close the window ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "QuotationTracker"))
                 If ll_Ans = vbYes Then
                     wp_Close()
                 End If

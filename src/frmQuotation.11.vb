@@ -176,7 +176,7 @@ Partial Public Class frmQuotation
                     btnPrint.Visible = False
                     ' FinancialYear is created here only to read IsEnable, which decides whether
                     ' the financial-year menu items can be used.
-                    Dim objFin As FinancialYear = New FinancialYear()
+                    Dim objFin As clsApp.DatePeriod.FinancialYear = New clsApp.DatePeriod.FinancialYear()
                     Dim IsEnable As Boolean = objFin.IsEnable
                     objFin = Nothing
 

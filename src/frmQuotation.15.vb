@@ -20,6 +20,22 @@ Partial Public Class frmQuotation
         Organization
         Coordinator
         Team
+        ' Other names the pieces use for the same four scopes (rights modules 15/78/79/64 are My/Coordinator/Team/Org).
+        MySelf = My
+        MyQuotation = My
+        SelfFollowUp = My
+        Quotations = My
+        Org = Organization
+        QuotationTracker = Organization
+        CreatedByMe = Organization
+        SaleOrderGenerate = Organization
+        AllQuotation = Coordinator
+        History = Coordinator
+        QuotationsGenerate = Coordinator
+        TeamQuotation = Team
+        TeamMemberQuotation = Team
+        BOSS = Team
+        SaleOrder = Team
     End Enum
 #End Region
 

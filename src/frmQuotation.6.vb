@@ -51,7 +51,7 @@ Partial Public Class frmQuotation
                     txtTaxNumber.Text = wodt_Quotation.Rows(0)("qhTaxNo")
                 End If
 
-                dtpQuotDate.Text = wodt_Quotation.Rows(0)("qhDate")
+                dtpQuotDate.Value = wodt_Quotation.Rows(0)("qhDate") ' Value, not Text: Mono parses Text by the (empty) custom format
 
                 If wodt_Quotation.Rows(0).IsNull("qhContactPerson") Then
                     txtContactPerson.Text = ""

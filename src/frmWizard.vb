@@ -46,7 +46,7 @@ Partial Public Class frmWizard
     ''' class can reach. It stays Nothing until something assigns it, and any member call on it
     ''' before then throws a NullReferenceException.
     ''' </summary>
-    Dim OTrans As clsDataStore.Access.Transaction
+    Dim OTrans As New clsDataStore.Access.Transaction
 
     ''' <summary>
     ''' Stays Nothing until assigned, so code that reads its Rows or Columns before then throws a

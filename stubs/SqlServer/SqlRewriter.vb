@@ -117,6 +117,11 @@ Public Class SqlRewriter
                     j += 2
                     While j < s.Length AndAlso Char.IsDigit(s(j)) : j += 1 : End While
                 End If
+                ' T-SQL ends a number at a letter (17AND); MariaDB would read one name.
+                If j < s.Length AndAlso Char.IsLetter(s(j)) Then
+                    lo_T.Add(New Tok With {.K = TK.Num, .S = s.Substring(i, j - i)})
+                    lo_T.Add(New Tok With {.K = TK.Ws, .S = " "}) : i = j : Continue While
+                End If
                 k = TK.Num
             ElseIf c = "("c Then : k = TK.LP
             ElseIf c = ")"c Then : k = TK.RP
@@ -286,7 +291,8 @@ Public Class SqlRewriter
             If (lo_T.K = TK.Word OrElse lo_T.K = TK.Ident) AndAlso ls_Up = "DBO" AndAlso ll_Next < b AndAlso t(ll_Next).K = TK.Dot Then
                 i = ll_Next + 1 : Continue While
             End If
-            If (lo_T.K = TK.Word OrElse lo_T.K = TK.Ident) AndAlso ll_Next < b AndAlso t(ll_Next).K = TK.LP AndAlso Not KEYWORDS.Contains(ls_Up) Then
+            ' LEFT/RIGHT before '(' are the text functions, never a join.
+            If (lo_T.K = TK.Word OrElse lo_T.K = TK.Ident) AndAlso ll_Next < b AndAlso t(ll_Next).K = TK.LP AndAlso (Not KEYWORDS.Contains(ls_Up) OrElse ls_Up = "LEFT" OrElse ls_Up = "RIGHT") Then
                 Dim ll_Close = Match(t, ll_Next, b)
                 Dim lo_Args As New List(Of (Integer, Integer))
                 Dim ll_From = ll_Next + 1, d = 0
@@ -358,10 +364,11 @@ Public Class SqlRewriter
             Dim ll_First = p, lb_Text = False, lo_Plus As New List(Of Item), lo_Terms As New List(Of Integer) From {p}
             Dim q = p
             Do
-                While q < lo_Sig.Count AndAlso IsOperand(lo_Sig(q))
+                ' One term: an operand or a dotted name (t.col); a name after it is an alias.
+                Do
                     If lo_Sig(q).K = TK.Str OrElse lo_Sig(q).IsText Then lb_Text = True
                     q += 1
-                End While
+                Loop While q < lo_Sig.Count AndAlso IsOperand(lo_Sig(q)) AndAlso (lo_Sig(q).K = TK.Dot OrElse lo_Sig(q - 1).K = TK.Dot)
                 If q + 1 < lo_Sig.Count AndAlso lo_Sig(q).Text = "+" AndAlso IsOperand(lo_Sig(q + 1)) Then
                     lo_Plus.Add(lo_Sig(q)) : q += 1 : lo_Terms.Add(q)
                 Else

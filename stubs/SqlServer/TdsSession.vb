@@ -342,11 +342,14 @@ Public Class TdsSession
             lo_W.ErrorToken(50000 + ex.Number, ex.Message)
             lo_W.Done(2, 0, 0, ll_DoneToken)
             Console.Error.WriteLine("FAILED: " & ls_Stmt & " -- " & ex.Message)
+            If mo_Conn.State <> ConnectionState.Open Then Throw New IOException("MariaDB connection lost.", ex)
             Return False
         Catch ex As Exception
             lo_W.ErrorToken(50000, ex.Message)
             lo_W.Done(2, 0, 0, ll_DoneToken)
             Console.Error.WriteLine("FAILED: " & ls_Stmt & " -- " & ex.ToString())
+            ' MariaDB went away: drop the client too, as a restarted server would, so its pool reconnects.
+            If mo_Conn.State <> ConnectionState.Open Then Throw New IOException("MariaDB connection lost.", ex)
             Return False
         End Try
     End Function

@@ -26,7 +26,7 @@ if [ ! -d "$BASE/data/mysql" ]; then
 fi
 
 if ! mariadb-admin --socket="$SOCK" -uroot ping >/dev/null 2>&1; then
-  (mariadbd --defaults-file="$BASE/my.cnf" >"$BASE/mariadb.log" 2>&1 &)
+  (setsid mariadbd --defaults-file="$BASE/my.cnf" >>"$BASE/mariadb.log" 2>&1 &)
   for i in $(seq 1 60); do
     mariadb-admin --socket="$SOCK" -uroot ping >/dev/null 2>&1 && break
     sleep 0.5
@@ -48,7 +48,7 @@ if [ ! -f "$OUT/SqlServer.dll" ] || [ -n "$(find "$HERE" -name '*.vb' -newer "$O
 fi
 
 if ! (exec 3<>/dev/tcp/127.0.0.1/1433) 2>/dev/null; then
-  (QT_MARIADB_SOCKET="$SOCK" nohup dotnet "$OUT/SqlServer.dll" >"$BASE/standin.log" 2>&1 & echo $! >"$BASE/standin.pid")
+  (QT_MARIADB_SOCKET="$SOCK" setsid nohup dotnet "$OUT/SqlServer.dll" >>"$BASE/standin.log" 2>&1 & echo $! >"$BASE/standin.pid")
   for i in $(seq 1 60); do
     (exec 3<>/dev/tcp/127.0.0.1/1433) 2>/dev/null && break
     sleep 0.5

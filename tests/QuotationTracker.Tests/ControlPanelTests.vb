@@ -89,7 +89,7 @@ Public Class ControlPanelTests
         Using lo_Smtp As New SmtpSink
             Ctl(Of CheckBox)(lo_Cp, "chkEmpMail").Checked = True
             Ctl(Of TextBox)(lo_Cp, "txtEmpName").Text = "Office"
-            Ctl(Of TextBox)(lo_Cp, "txtEmpEmail").Text = "office@localhost"
+            Ctl(Of TextBox)(lo_Cp, "txtEmpEmail").Text = "office@qt.localhost"
             Ctl(Of TextBox)(lo_Cp, "txtEmpHostName").Text = "localhost"
             Ctl(Of TextBox)(lo_Cp, "txtEmpSMTP").Text = lo_Smtp.Port.ToString()
             Ctl(Of TextBox)(lo_Cp, "txtEmpPasswd").Text = "secret"

@@ -80,14 +80,14 @@ Public Class MasterTests
     <Fact>
     Public Sub Parameter_AddThenADuplicateIsRefused()
         Dim lo_Form = OpenChild(New frmParameter)
-        Dim ls_Name = NewName("Region")
+        Dim ls_Name = NewName("Source")
         Try
-            DirectCast(Member(lo_Form, "cboParaType"), ComboBox).SelectedValue = 8
+            DirectCast(Member(lo_Form, "cboParaType"), ComboBox).SelectedValue = 2
             SetText(lo_Form, "TxtParameterName", ls_Name)
             Assert.Contains("QuotationTracker|Parameter Saved.", Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK))
-            Assert.Equal(8, CInt(DbValue("SELECT usrpID FROM usrChild WHERE usrcName = @p0", ls_Name)))
+            Assert.Equal(2, CInt(DbValue("SELECT usrpID FROM usrChild WHERE usrcName = @p0", ls_Name)))
             Ui.Run(Sub() Click(lo_Form, "btnNew"), DialogResult.OK)
-            DirectCast(Member(lo_Form, "cboParaType"), ComboBox).SelectedValue = 8
+            DirectCast(Member(lo_Form, "cboParaType"), ComboBox).SelectedValue = 2
             SetText(lo_Form, "TxtParameterName", ls_Name)
             Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK)
             Assert.StartsWith("Duplicate Name found", ErrorOn(lo_Form, "errProvider", "TxtParameterName"))
@@ -97,10 +97,10 @@ Public Class MasterTests
     End Sub
 
     <Fact>
-    Public Sub Parameter_UsedByACustomer_IsNotDeleted()
+    Public Sub Parameter_UsedByALead_IsNotDeleted()
         Dim lo_Form = OpenChild(New frmParameter)
-        Dim ll_ID = DbInsert("INSERT INTO usrChild (usrpID, usrcName, usrcIsActive) VALUES (8, @p0, 1)", NewName("Region"))
-        DbInsert("INSERT INTO Customer (cusName, cusRegion_usrcID) VALUES (@p0, @p1)", NewName("Customer"), ll_ID)
+        Dim ll_ID = DbInsert("INSERT INTO usrChild (usrpID, usrcName, usrcIsActive) VALUES (2, @p0, 1)", NewName("Source"))
+        DbInsert("INSERT INTO Enquiry (enqName, empID, enqDate, enqSource_usrcID) VALUES (@p0, 1, GETDATE(), @p1)", NewName("Lead"), ll_ID)
         Try
             Ui.Run(Sub() Click(lo_Form, "btnShowSearch"), DialogResult.OK)
             Ui.Run(Sub() Click(lo_Form, "btnShowAll"), DialogResult.OK)
@@ -145,7 +145,7 @@ Public Class MasterTests
             Dim lo_Msgs = Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK)
             Assert.Contains(lo_Msgs, Function(m) m.StartsWith("QuotationTracker|Term"))
             Dim ll_ID = CLng(DbValue("SELECT tcID FROM Terms WHERE tcName = @p0", ls_Name))
-            Assert.Equal("Payment within 30 days", CStr(DbValue("SELECT tdTerms FROM TermsDetails WHERE tcID = @p0", ll_ID)))
+            Assert.Equal("Payment within 30 days", CStr(DbValue("SELECT tdTerm FROM TermsDetails WHERE tcID = @p0", ll_ID)))
             Ui.Run(Sub() Click(lo_Form, "btnShowSearch"), DialogResult.OK)
             Ui.Run(Sub() Click(lo_Form, "btnShowAll"), DialogResult.OK)
             Assert.True(ClickRow(lo_Form, "grdTerms", "tcID", ll_ID))
@@ -165,13 +165,13 @@ Public Class MasterTests
         Dim lo_Pri As New frmPriority With {.EnquiryID = ll_Enq}
         Ui.Run(Sub() lo_Pri.ShowDialog(), DialogResult.OK,
                Sub(dlg)
-                   DirectCast(Member(dlg, "cboPriority"), ComboBox).SelectedValue = ll_Pri
+                   DirectCast(Member(dlg, "cboPriority"), ComboBox).SelectedValue = CInt(ll_Pri)
                    Click(dlg, "btnSave")
                End Sub)
         Dim lo_Stage As New frmLeadStage With {.EnquiryID = ll_Enq}
         Ui.Run(Sub() lo_Stage.ShowDialog(), DialogResult.OK,
                Sub(dlg)
-                   DirectCast(Member(dlg, "cboStage"), ComboBox).SelectedValue = ll_Stage
+                   DirectCast(Member(dlg, "cboStage"), ComboBox).SelectedValue = CInt(ll_Stage)
                    Click(dlg, "btnSave")
                End Sub)
         Assert.Equal(ll_Pri, CLng(DbValue("SELECT enqPriority_usrcID FROM Enquiry WHERE enqID = @p0", ll_Enq)))

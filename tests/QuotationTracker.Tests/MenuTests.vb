@@ -75,7 +75,14 @@ Public Class MenuTests
             End If
             If lo_Form.MdiParent IsNot BasCommon.ow_Main Then lo_Failures.Add(ls_Key & ": not a child of the main window")
             If ls_Scope <> "" Then
-                Dim ls_Got = If(TypeOf lo_Form Is frmQuotation, DirectCast(lo_Form, frmQuotation).CallingMenu.ToString(), CStr(Member(lo_Form, "CallingFrm")))
+                Dim ls_Got As String
+                If TypeOf lo_Form Is frmQuotation Then
+                    ' The scope enum has other names for the same four values: compare values.
+                    Dim ll_Menu As Integer = DirectCast(lo_Form, frmQuotation).CallingMenu
+                    ls_Got = If(ll_Menu = CInt([Enum].Parse(GetType(frmQuotation.CallingMenuList), ls_Scope)), ls_Scope, ll_Menu.ToString())
+                Else
+                    ls_Got = CStr(Member(lo_Form, "CallingFrm"))
+                End If
                 If ls_Got <> ls_Scope Then lo_Failures.Add(ls_Key & ": scope " & ls_Got & " instead of " & ls_Scope)
             End If
             Ui.Run(Sub() lo_Form.Close(), DialogResult.Yes)

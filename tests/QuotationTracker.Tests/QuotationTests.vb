@@ -5,9 +5,14 @@ Imports Infragistics.Win.UltraWinToolbars
 Public Class QuotationTests
 
     ''' <summary>Opens the quotation screen through frmMain's menu key (My / Org ...), as a user does.</summary>
-    Friend Shared Function OpenQuotation(ByVal ps_Key As String) As frmQuotation
+    ''' Edition 3 is what the splash sets; it hides the customer link, rounding and copy (wp_SetEdition), which edition 4 shows.
+    Friend Shared Function OpenQuotation(ByVal ps_Key As String, Optional ByVal pl_Edition As Long = 3) As frmQuotation
         Session.Login()
+        ' The splash (frmWelcome) sets the edition and the licence object at start; the login helper skips the splash.
+        lg_Edition = pl_Edition
+        If og_License Is Nothing Then gf_SetLicenseObject()
         Dim lo_Menu = DirectCast(Member(BasCommon.ow_Main, "utmMenu"), UltraToolbarsManager)
+        ' The licence stand-in's expiry (yesterday) caps the date picker while Load clears it to today: one message.
         Ui.Run(Sub() Invoke(BasCommon.ow_Main, "utmMenu_ToolClick", lo_Menu, New ToolClickEventArgs(lo_Menu.Tools(ps_Key))), DialogResult.OK)
         Return If(ps_Key = "mnuMyQuotation", ObjectForm.ObjfrmMy_Quotation, ObjectForm.ObjfrmOrg_Quotation)
     End Function
@@ -15,6 +20,11 @@ Public Class QuotationTests
     Private Shared Function Ctl(Of T)(po_Form As Object, ps_Name As String) As T
         Return DirectCast(Member(po_Form, ps_Name), T)
     End Function
+
+    ''' <summary>Presses a button that sits on a tab or panel not shown at the moment (its Click handler).</summary>
+    Private Shared Sub Press(po_Form As Object, ps_Button As String)
+        Invoke(po_Form, ps_Button & "_Click", Member(po_Form, ps_Button), EventArgs.Empty)
+    End Sub
 
     Private Shared Function Unique(ps_Prefix As String) As String
         Return ps_Prefix & " " & Guid.NewGuid().ToString("N").Substring(0, 8)
@@ -29,6 +39,8 @@ Public Class QuotationTests
     ''' <summary>Fills a new quotation: customer name, one product (2 x 100.25) through frmQuotProducts, the tax through frmQuotTax, rounding.</summary>
     Private Shared Sub FillQuotation(lo_Form As frmQuotation, ps_Customer As String, ps_Product As String, ps_Tax As String)
         Ctl(Of TextBox)(lo_Form, "txtCusName").Text = ps_Customer
+        ' Mono's ComboBox matches SelectedValue by Equals, so the code's Long employee id finds no Int32 row: picked by hand.
+        Ctl(Of ComboBox)(lo_Form, "cboCreatedBy").SelectedValue = 1
         Ui.Run(Sub() Invoke(lo_Form, "wp_Add_QuotProduct"), DialogResult.OK,
                Sub(dlg)
                    Dim lo_Combo = Ctl(Of ComboBox)(dlg, "cboProduct")
@@ -44,7 +56,6 @@ Public Class QuotationTests
                    Invoke(dlg, "cboTax_SelectionChangeCommitted", lo_Combo, EventArgs.Empty)
                    Click(dlg, "btnOk")
                End Sub)
-        Click(lo_Form, "btnRound")
     End Sub
 
     Private Shared Function HeaderID(ps_Customer As String) As Long
@@ -60,13 +71,15 @@ Public Class QuotationTests
 
     <Fact>
     Public Sub NewQuotation_WithProductTaxAndRounding_IsSavedUnderTheNextNumber()
-        Dim lo_Form = OpenQuotation("mnuMyQuotation")
+        Dim lo_Form = OpenQuotation("mnuMyQuotation", 4)
         Dim ls_Cus = Unique("QCus"), ls_Prod = Unique("QProd"), ls_Tax = Unique("QTax")
         SeedMasters(ls_Prod, ls_Tax)
         Try
             FillQuotation(lo_Form, ls_Cus, ls_Prod, ls_Tax)
             Assert.Equal("200.5", Ctl(Of TextBox)(lo_Form, "txtGrossTotal").Text)
             Assert.Equal("36.09", Ctl(Of TextBox)(lo_Form, "txtTaxAmount").Text)
+            DirectCast(Member(lo_Form, "utcQuotation"), Infragistics.Win.UltraWinTabControl.UltraTabControl).Tabs("Tax").Selected = True
+            Click(lo_Form, "btnRound")
             Assert.Equal("-0.59", Ctl(Of TextBox)(lo_Form, "txtRounding").Text)
             Dim ll_Next As Long = CLng(clsDataStore.Access.GetSingleValue("SELECT lnoLastNumber FROM LastNo WHERE lnoType_lstID = 1")) + 1
             Assert.Contains("QuotationTracker|New Quotation no. " & ll_Next & " is generated", Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK))
@@ -83,7 +96,7 @@ Public Class QuotationTests
 
     <Fact>
     Public Sub SavedQuotation_IsEditedCopiedAndDeleted()
-        Dim lo_Form = OpenQuotation("mnuMyQuotation")
+        Dim lo_Form = OpenQuotation("mnuMyQuotation", 4)
         Dim ls_Cus = Unique("QCus"), ls_Prod = Unique("QProd"), ls_Tax = Unique("QTax")
         SeedMasters(ls_Prod, ls_Tax)
         Try
@@ -93,11 +106,13 @@ Public Class QuotationTests
             ' Edit: open it by number, change the contact, save.
             OpenByNumber(lo_Form, ll_qhID)
             Ctl(Of TextBox)(lo_Form, "txtContactPerson").Text = "Edited"
+            Ctl(Of ComboBox)(lo_Form, "cboCreatedBy").SelectedValue = 1
             Assert.Contains("QuotationTracker|Quotation Saved.", Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK))
             Assert.Equal("Edited", CStr(clsDataStore.Access.GetSingleValue("SELECT qhContactPerson FROM QuotationHeader WHERE qhID = @id", {New SqlParameter("@id", ll_qhID)})))
-            ' Copy: open it again, More > Create copy, save the copy as a new number.
+            ' Copy: open it again, More > Create copy (hidden in editions 3, 4 and 7: its handler), save the copy as a new number.
             OpenByNumber(lo_Form, ll_qhID)
-            Ui.Run(Sub() Ctl(Of ToolStripMenuItem)(lo_Form, "tsmiCreateCopy").PerformClick(), DialogResult.OK)
+            Ctl(Of ComboBox)(lo_Form, "cboCreatedBy").SelectedValue = 1
+            Assert.Empty(Ui.Run(Sub() Press(lo_Form, "tsmiCreateCopy"), DialogResult.OK))
             Assert.Contains(Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK), Function(m) m.StartsWith("QuotationTracker|New Quotation no. "))
             Assert.Equal(2L, CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(*) FROM QuotationHeader WHERE qhName = @n", {New SqlParameter("@n", ls_Cus)})))
             ' Delete: pick the first row of the list (the newest, the copy) and confirm.
@@ -119,6 +134,7 @@ Public Class QuotationTests
             Dim lo_Err = Ctl(Of ErrorProvider)(lo_Form, "errProvider")
             Assert.Equal("Please enter an Customer", lo_Err.GetError(Ctl(Of Control)(lo_Form, "txtCusName")))
             Ctl(Of TextBox)(lo_Form, "txtCusName").Text = Unique("QCus")
+            Ctl(Of ComboBox)(lo_Form, "cboCreatedBy").SelectedValue = 1
             Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK)
             Assert.Equal("Please add the products", lo_Err.GetError(Ctl(Of Control)(lo_Form, "grdProducts")))
             Assert.Contains("QuotationTracker|No Products found to calculate tax", Ui.Run(Sub() Invoke(lo_Form, "wp_AddTax"), DialogResult.OK))
@@ -131,7 +147,7 @@ Public Class QuotationTests
 
     <Fact>
     Public Sub Customer_IsLinkedThroughTheCustomerDialog()
-        Dim lo_Form = OpenQuotation("mnuOrgQuotation")
+        Dim lo_Form = OpenQuotation("mnuOrgQuotation", 4)
         Dim ls_Cus = Unique("QLink")
         clsDataStore.Access.InsertStatement("INSERT INTO Customer (cusName, cusAddress, cusContactPerson, cusIsActive) VALUES (@n, 'Street 1', 'Ann', 1)", {New SqlParameter("@n", ls_Cus)})
         Try
@@ -156,10 +172,9 @@ Public Class QuotationTests
         SeedMasters(ls_Prod, ls_Tax)
         Try
             FillQuotation(lo_Form, ls_Cus, ls_Prod, ls_Tax)
-            Ctl(Of ComboBox)(lo_Form, "cboCreatedBy").SelectedValue = 1L
             Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK)
             Ctl(Of TextBox)(lo_Form, "txtSCustomerName").Text = ls_Cus
-            Ui.Run(Sub() Click(lo_Form, "btnSerach"), DialogResult.OK)
+            Ui.Run(Sub() Press(lo_Form, "btnSerach"), DialogResult.OK)
             Dim lo_Grid = Ctl(Of DataGridView)(lo_Form, "grdQuotation")
             Assert.Equal(1, lo_Grid.Rows.Count)
             ' Period: last year holds none of today's quotations; the current month holds this one.

@@ -9,6 +9,25 @@ Public Module Ui
     ''' <summary>Text of every message box shown during the last Run, "caption|text".</summary>
     Public ReadOnly Messages As New List(Of String)
 
+    ' A modal window left open by a test (one not answered through Run) is closed after 30 s so that no test hangs
+    ' the run; the window's title is written to the output.
+    Private ReadOnly mo_OpenSince As New Dictionary(Of Form, Date)
+    Private ReadOnly mo_Watchdog As New Threading.Timer(AddressOf wp_Watch, Nothing, 5000, 5000)
+
+    Private Sub wp_Watch(ByVal state As Object)
+        Try
+            For Each lo_Form As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                If Not lo_Form.Modal Then Continue For
+                If Not mo_OpenSince.ContainsKey(lo_Form) Then mo_OpenSince(lo_Form) = Now
+                If Now.Subtract(mo_OpenSince(lo_Form)).TotalSeconds > 30 Then
+                    Console.WriteLine("Watchdog closed a modal window left open: " & lo_Form.Text)
+                    lo_Form.BeginInvoke(Sub() lo_Form.DialogResult = DialogResult.Cancel)
+                End If
+            Next
+        Catch ex As Exception
+        End Try
+    End Sub
+
     ''' <summary>Runs an action; each message box it shows is recorded and answered with answer; any other modal
     ''' dialog is handed to onDialog (which fills it and closes it), else closed with Cancel.</summary>
     Public Function Run(action As Action, Optional answer As DialogResult = DialogResult.Yes,

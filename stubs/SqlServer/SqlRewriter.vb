@@ -248,6 +248,11 @@ Public Class SqlRewriter
                 If ll_Order > 0 AndAlso Regex.IsMatch(lo_S.Text.Substring(0, ll_Order), "\bUNION\b", RegexOptions.IgnoreCase) AndAlso lo_S.Text.IndexOf(")", ll_Order) < 0 Then
                     lo_S.Text = lo_S.Text.Substring(0, ll_Order) & Regex.Replace(lo_S.Text.Substring(ll_Order), "[\w\[\]`""]+\.([\w\[\]`""]+)", "$1")
                 End If
+                ' SQL Server gives a UNION column the type of higher precedence, so '0' beside an int ID is the number 0;
+                ' MariaDB would make the whole column text.
+                If Regex.IsMatch(lo_S.Text, "\bUNION\b", RegexOptions.IgnoreCase) Then
+                    lo_S.Text = Regex.Replace(lo_S.Text, "(\bSELECT\s+)'(-?\d+)'", "$1$2", RegexOptions.IgnoreCase)
+                End If
                 If lb_Ddl AndAlso lo_S.Text.IndexOf("PRIMARY KEY", StringComparison.OrdinalIgnoreCase) < 0 Then
                     lo_S.Text = lo_S.Text.Replace(" AUTO_INCREMENT", " AUTO_INCREMENT PRIMARY KEY")
                 End If

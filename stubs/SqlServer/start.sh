@@ -54,10 +54,13 @@ if ! (exec 3<>/dev/tcp/127.0.0.1/1433) 2>/dev/null; then
     sleep 0.5
   done
 fi
-# The program's database, made from its shipped script when it is missing.
-if [ -z "$(mariadb --socket="$SOCK" -uroot -N -e "SELECT 1 FROM information_schema.tables WHERE table_schema='quotationtracker' LIMIT 1")" ]; then
-  mariadb --socket="$SOCK" -uroot -e "CREATE DATABASE IF NOT EXISTS quotationtracker"
-  QT_MARIADB_SOCKET="$SOCK" dotnet "$OUT/SqlServer.dll" --script "$HERE/../../src/Scripts/QuotationTracker.sql" quotationtracker
+# The program's database (QT_DATABASE, default the settings file's), made from its shipped script when it is
+# missing; QT_FRESH=1 makes it anew (the tests do).
+DB="${QT_DATABASE:-quotationtracker}"
+[ "${QT_FRESH:-0}" = 1 ] && mariadb --socket="$SOCK" -uroot -e "DROP DATABASE IF EXISTS $DB"
+if [ -z "$(mariadb --socket="$SOCK" -uroot -N -e "SELECT 1 FROM information_schema.tables WHERE table_schema='$DB' LIMIT 1")" ]; then
+  mariadb --socket="$SOCK" -uroot -e "CREATE DATABASE IF NOT EXISTS $DB"
+  QT_MARIADB_SOCKET="$SOCK" dotnet "$OUT/SqlServer.dll" --script "$HERE/../../src/Scripts/QuotationTracker.sql" "$DB"
 fi
 (exec 3<>/dev/tcp/127.0.0.1/1433) 2>/dev/null || { echo "SQL Server stand-in did not start; see $BASE/standin.log"; exit 1; }
 echo "SQL Server stand-in on localhost:1433 (MariaDB socket $SOCK, logs in $BASE)."

@@ -53,7 +53,7 @@ Public Class FollowUpTests
     ''' <summary>Answers frmAssignDetails: picks the employee, types the reason, saves.</summary>
     Private Shared Function Assignee(ByVal pl_EmpID As Long, Optional ByVal ps_Reason As String = "") As Action(Of Form)
         Return Sub(dlg)
-                   DirectCast(Member(dlg, "cboEmployee"), ComboBox).SelectedValue = CInt(pl_EmpID)
+                   DirectCast(Member(dlg, "cboEmployee"), ComboBox).SelectedValue = CLng(pl_EmpID)
                    DirectCast(Member(dlg, "txtReason"), TextBox).Text = ps_Reason
                    Later(dlg, "btnSave")
                End Sub

@@ -165,13 +165,13 @@ Public Class MasterTests
         Dim lo_Pri As New frmPriority With {.EnquiryID = ll_Enq}
         Ui.Run(Sub() lo_Pri.ShowDialog(), DialogResult.OK,
                Sub(dlg)
-                   DirectCast(Member(dlg, "cboPriority"), ComboBox).SelectedValue = CInt(ll_Pri)
+                   DirectCast(Member(dlg, "cboPriority"), ComboBox).SelectedValue = CLng(ll_Pri)
                    Click(dlg, "btnSave")
                End Sub)
         Dim lo_Stage As New frmLeadStage With {.EnquiryID = ll_Enq}
         Ui.Run(Sub() lo_Stage.ShowDialog(), DialogResult.OK,
                Sub(dlg)
-                   DirectCast(Member(dlg, "cboStage"), ComboBox).SelectedValue = CInt(ll_Stage)
+                   DirectCast(Member(dlg, "cboStage"), ComboBox).SelectedValue = CLng(ll_Stage)
                    Click(dlg, "btnSave")
                End Sub)
         Assert.Equal(ll_Pri, CLng(DbValue("SELECT enqPriority_usrcID FROM Enquiry WHERE enqID = @p0", ll_Enq)))

@@ -113,17 +113,17 @@ Public Class PeopleTests
             DirectCast(Member(lo_Form, "cboOwner"), ComboBox).SelectedValue = 1
             Ui.Run(Sub() Invoke(lo_Form, "tsmAdd_Click", Nothing, EventArgs.Empty), DialogResult.OK,
                    Sub(dlg)
-                       DirectCast(Member(dlg, "cboTeamMember"), ComboBox).SelectedValue = CInt(ll_Member)
+                       DirectCast(Member(dlg, "cboTeamMember"), ComboBox).SelectedValue = CLng(ll_Member)
                        Click(dlg, "btnOk")
                    End Sub)
             Ui.Run(Sub() Invoke(lo_Form, "tsmiTeamBrandAdd_Click", Nothing, EventArgs.Empty), DialogResult.OK,
                    Sub(dlg)
-                       DirectCast(Member(dlg, "cboBrands"), ComboBox).SelectedValue = CInt(ll_Brand)
+                       DirectCast(Member(dlg, "cboBrands"), ComboBox).SelectedValue = CLng(ll_Brand)
                        Click(dlg, "btnOk")
                    End Sub)
             Ui.Run(Sub() Invoke(lo_Form, "tsmiTeamProductAdd_Click", Nothing, EventArgs.Empty), DialogResult.OK,
                    Sub(dlg)
-                       DirectCast(Member(dlg, "cboProducts"), ComboBox).SelectedValue = CInt(ll_Prod)
+                       DirectCast(Member(dlg, "cboProducts"), ComboBox).SelectedValue = CLng(ll_Prod)
                        Click(dlg, "btnOk")
                    End Sub)
             Assert.Contains("QuotationTracker|Team Saved.", Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK))

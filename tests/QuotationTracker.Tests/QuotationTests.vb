@@ -39,8 +39,6 @@ Public Class QuotationTests
     ''' <summary>Fills a new quotation: customer name, one product (2 x 100.25) through frmQuotProducts, the tax through frmQuotTax, rounding.</summary>
     Private Shared Sub FillQuotation(lo_Form As frmQuotation, ps_Customer As String, ps_Product As String, ps_Tax As String)
         Ctl(Of TextBox)(lo_Form, "txtCusName").Text = ps_Customer
-        ' Mono's ComboBox matches SelectedValue by Equals, so the code's Long employee id finds no Int32 row: picked by hand.
-        Ctl(Of ComboBox)(lo_Form, "cboCreatedBy").SelectedValue = 1
         Ui.Run(Sub() Invoke(lo_Form, "wp_Add_QuotProduct"), DialogResult.OK,
                Sub(dlg)
                    Dim lo_Combo = Ctl(Of ComboBox)(dlg, "cboProduct")
@@ -106,12 +104,10 @@ Public Class QuotationTests
             ' Edit: open it by number, change the contact, save.
             OpenByNumber(lo_Form, ll_qhID)
             Ctl(Of TextBox)(lo_Form, "txtContactPerson").Text = "Edited"
-            Ctl(Of ComboBox)(lo_Form, "cboCreatedBy").SelectedValue = 1
             Assert.Contains("QuotationTracker|Quotation Saved.", Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK))
             Assert.Equal("Edited", CStr(clsDataStore.Access.GetSingleValue("SELECT qhContactPerson FROM QuotationHeader WHERE qhID = @id", {New SqlParameter("@id", ll_qhID)})))
             ' Copy: open it again, More > Create copy (hidden in editions 3, 4 and 7: its handler), save the copy as a new number.
             OpenByNumber(lo_Form, ll_qhID)
-            Ctl(Of ComboBox)(lo_Form, "cboCreatedBy").SelectedValue = 1
             Assert.Empty(Ui.Run(Sub() Press(lo_Form, "tsmiCreateCopy"), DialogResult.OK))
             Assert.Contains(Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK), Function(m) m.StartsWith("QuotationTracker|New Quotation no. "))
             Assert.Equal(2L, CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(*) FROM QuotationHeader WHERE qhName = @n", {New SqlParameter("@n", ls_Cus)})))
@@ -134,7 +130,6 @@ Public Class QuotationTests
             Dim lo_Err = Ctl(Of ErrorProvider)(lo_Form, "errProvider")
             Assert.Equal("Please enter an Customer", lo_Err.GetError(Ctl(Of Control)(lo_Form, "txtCusName")))
             Ctl(Of TextBox)(lo_Form, "txtCusName").Text = Unique("QCus")
-            Ctl(Of ComboBox)(lo_Form, "cboCreatedBy").SelectedValue = 1
             Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK)
             Assert.Equal("Please add the products", lo_Err.GetError(Ctl(Of Control)(lo_Form, "grdProducts")))
             Assert.Contains("QuotationTracker|No Products found to calculate tax", Ui.Run(Sub() Invoke(lo_Form, "wp_AddTax"), DialogResult.OK))

@@ -28,20 +28,25 @@ Public Class frmContact
                 MsgBox("Please enter the contact name", MsgBoxStyle.Exclamation, "QuotationTracker")
                 Exit Sub
             End If
-            Dim ldr_Row As DataRow = If(staticID = 0, Contact.NewRow(), Contact.Rows.Find(staticID))
+            Dim ldr_Row As DataRow = wf_StoreRow()
             ldr_Row("lConName") = Trim(txtName.Text)
             ldr_Row("lConDesignation") = Trim(txtDesignation.Text)
             ldr_Row("lConMobile") = Trim(txtMobile.Text)
             ldr_Row("lConTelephone") = Trim(txtTelephone.Text)
             ldr_Row("lConEmailID") = Trim(txtEmailID.Text)
             ldr_Row("lConAddress") = Trim(txtAddress.Text)
-            If staticID = 0 Then Contact.Rows.Add(ldr_Row)
+            If ldr_Row.RowState = DataRowState.Detached Then Contact.Rows.Add(ldr_Row)
             Me.DialogResult = DialogResult.OK
             Me.Close()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
     End Sub
+
+    ''' <summary>The row of Contact the entry goes to: a new one, or the one being edited.</summary>
+    Protected Overridable Function wf_StoreRow() As DataRow
+        Return If(staticID = 0, Contact.NewRow(), Contact.Rows.Find(staticID))
+    End Function
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.Close()

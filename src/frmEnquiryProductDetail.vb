@@ -34,18 +34,9 @@ Public Class frmEnquiryProductDetail
         txtAmount.Text = CStr(Val(txtQty.Text) * Val(txtRate.Text))
     End Sub
 
-    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+    Protected Overridable Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Try
-            If cboProduct.SelectedIndex = -1 Then
-                errDialog.SetError(cboProduct, "Please select a product")
-                MsgBox("Please select a product", MsgBoxStyle.Exclamation, "QuotationTracker")
-                Exit Sub
-            End If
-            If Not IsNumeric(txtQty.Text) OrElse (Trim(txtRate.Text) <> "" AndAlso Not IsNumeric(txtRate.Text)) Then
-                errDialog.SetError(txtQty, "Please enter a numeric quantity and rate")
-                MsgBox("Please enter a numeric quantity and rate", MsgBoxStyle.Exclamation, "QuotationTracker")
-                Exit Sub
-            End If
+            If Not wf_IsValid() Then Exit Sub
             Dim ldr_Row As DataRow = If(StaticID = 0, EnquiryProdDetail.NewRow(), EnquiryProdDetail.Rows.Find(StaticID))
             ldr_Row("ProdID") = cboProduct.SelectedValue
             ldr_Row("ProdName") = cboProduct.Text
@@ -63,6 +54,21 @@ Public Class frmEnquiryProductDetail
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
     End Sub
+
+    ''' <summary>A product is chosen and the quantity and rate are numbers; else says which is not.</summary>
+    Protected Function wf_IsValid() As Boolean
+        If cboProduct.SelectedIndex = -1 Then
+            errDialog.SetError(cboProduct, "Please select a product")
+            MsgBox("Please select a product", MsgBoxStyle.Exclamation, "QuotationTracker")
+            Return False
+        End If
+        If Not IsNumeric(txtQty.Text) OrElse (Trim(txtRate.Text) <> "" AndAlso Not IsNumeric(txtRate.Text)) Then
+            errDialog.SetError(txtQty, "Please enter a numeric quantity and rate")
+            MsgBox("Please enter a numeric quantity and rate", MsgBoxStyle.Exclamation, "QuotationTracker")
+            Return False
+        End If
+        Return True
+    End Function
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.Close()

@@ -1,9 +1,11 @@
-' A product line of a saved lead (frmLeadDetails' product tab), written from its callers: it stores the line in
+' A product line of a saved lead (frmLeadDetails' product tab), written from its callers: the product dialog of a
+' lead (frmEnquiryProductDetail, whose Load fills the lists), which stores the line in
 ' EnquiryProduct at once (new or, with SetEditMode, the row SetEpID) and keeps pEnquiryProdDetail (keyed on epID)
 ' in step; on an edit the lead's enqAmount becomes pTotalAmount - pCurrentAmount + the new amount.
 Imports System.Data.SqlClient
 
 Public Class frmFollowUpProductDetail
+    Inherits frmEnquiryProductDetail
 
     Public Property pEnquiryProdDetail As DataTable
     Public Property pEnquiryID As Long
@@ -14,14 +16,6 @@ Public Class frmFollowUpProductDetail
 
     Private Sub frmFollowUpProductDetail_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            cboProduct.DataSource = clsDataStore.Access.FillStatement("SELECT ProdID, ProdName FROM Product WHERE ProdIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY ProdName")
-            cboProduct.DisplayMember = "ProdName"
-            cboProduct.ValueMember = "ProdID"
-            cboBrand.DataSource = clsDataStore.Access.FillStatement("SELECT bndID, bndName FROM Brand WHERE bndIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY bndName")
-            cboBrand.DisplayMember = "bndName"
-            cboBrand.ValueMember = "bndID"
-            cboProduct.SelectedIndex = -1
-            cboBrand.SelectedIndex = -1
             If SetEditMode Then
                 Dim ldr_Row As DataRow = pEnquiryProdDetail.Rows.Find(SetEpID)
                 cboProduct.SelectedValue = ldr_Row("ProdID")
@@ -36,22 +30,9 @@ Public Class frmFollowUpProductDetail
         End Try
     End Sub
 
-    Private Sub txtQtyRate_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtQty.TextChanged, txtRate.TextChanged
-        txtAmount.Text = CStr(Val(txtQty.Text) * Val(txtRate.Text))
-    End Sub
-
-    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+    Protected Overrides Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            If cboProduct.SelectedIndex = -1 Then
-                errDialog.SetError(cboProduct, "Please select a product")
-                MsgBox("Please select a product", MsgBoxStyle.Exclamation, "QuotationTracker")
-                Exit Sub
-            End If
-            If Not IsNumeric(txtQty.Text) OrElse (Trim(txtRate.Text) <> "" AndAlso Not IsNumeric(txtRate.Text)) Then
-                errDialog.SetError(txtQty, "Please enter a numeric quantity and rate")
-                MsgBox("Please enter a numeric quantity and rate", MsgBoxStyle.Exclamation, "QuotationTracker")
-                Exit Sub
-            End If
+            If Not wf_IsValid() Then Exit Sub
             Dim ld_Amount As Double = Val(txtQty.Text) * Val(txtRate.Text)
             Dim ll_bndID As Long = If(cboBrand.SelectedIndex = -1, 0, CLng(cboBrand.SelectedValue))
             Dim lo_Params As SqlParameter() = {New SqlParameter("@enqID", pEnquiryID), New SqlParameter("@prodID", CLng(cboProduct.SelectedValue)),
@@ -88,10 +69,6 @@ Public Class frmFollowUpProductDetail
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
-    End Sub
-
-    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        Me.Close()
     End Sub
 
 End Class

@@ -4,6 +4,7 @@ Public Class LeadsTests
     ''' <summary>Opens the lead screen in a scope the way the main menu does (slot + CallingFrm, MDI child).</summary>
     Private Shared Function OpenLeads(ByVal scope As String) As frmNewEnquiry
         Session.Login()
+        modLogin.lg_Edition = 3 ' the edition frmWelcome sets; other tests change it
         Dim lo_Form As New frmNewEnquiry With {.CallingFrm = scope}
         ObjectForm.ObjFrmNewEnquiry_Org = lo_Form
         lo_Form.MdiParent = BasCommon.ow_Main
@@ -58,6 +59,29 @@ Public Class LeadsTests
                        Click(dlg, "btnOK")
                    End Sub)
             Assert.Equal(ls_Name, CStr(clsDataStore.Access.GetSingleValue("SELECT lConName FROM LeadContact WHERE enqID = @id", {New SqlClient.SqlParameter("@id", ll_enqID)})))
+        Finally
+            lo_Form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LeadDetails_AddsAProductToASavedLead()
+        Session.Login()
+        Dim ls_Name As String = "Pump " & Guid.NewGuid().ToString("N").Substring(0, 8)
+        clsDataStore.Access.InsertStatement("INSERT INTO Product (prodName, prodPrice, ProdIsActive) VALUES (@name, 10, 1)", {New SqlClient.SqlParameter("@name", ls_Name)})
+        Dim ll_enqID As Long = clsDataStore.Access.InsertStatement("INSERT INTO Enquiry (enqName, empID, enqDate, enqAmount) VALUES (@name, 1, GETDATE(), 0)", {New SqlClient.SqlParameter("@name", ls_Name)})
+        Dim lo_Form As New frmLeadDetails With {.pEnquiyID = ll_enqID, .pCallingFrm = "Organization"}
+        Try
+            Ui.Run(Sub() lo_Form.Show(), DialogResult.OK)
+            Ui.Run(Sub() Invoke(lo_Form, "wp_AddProductDetail"), DialogResult.OK,
+                   Sub(dlg)
+                       Dim lo_Combo = DirectCast(Member(dlg, "cboProduct"), ComboBox)
+                       lo_Combo.SelectedIndex = lo_Combo.FindStringExact(ls_Name)
+                       DirectCast(Member(dlg, "txtQty"), TextBox).Text = "3"
+                       DirectCast(Member(dlg, "txtRate"), TextBox).Text = "10"
+                       Click(dlg, "btnOK")
+                   End Sub)
+            Assert.Equal(30D, CDec(clsDataStore.Access.GetSingleValue("SELECT epAmount FROM EnquiryProduct WHERE enqID = @id", {New SqlClient.SqlParameter("@id", ll_enqID)})))
         Finally
             lo_Form.Close()
         End Try

@@ -82,12 +82,12 @@ Public Class MasterTests
         Dim lo_Form = OpenChild(New frmParameter)
         Dim ls_Name = NewName("Source")
         Try
-            DirectCast(Member(lo_Form, "cboParaType"), ComboBox).SelectedValue = 2
+            DirectCast(Member(lo_Form, "cboParaType"), ComboBox).SelectedValue = 2L
             SetText(lo_Form, "TxtParameterName", ls_Name)
             Assert.Contains("QuotationTracker|Parameter Saved.", Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK))
             Assert.Equal(2, CInt(DbValue("SELECT usrpID FROM usrChild WHERE usrcName = @p0", ls_Name)))
             Ui.Run(Sub() Click(lo_Form, "btnNew"), DialogResult.OK)
-            DirectCast(Member(lo_Form, "cboParaType"), ComboBox).SelectedValue = 2
+            DirectCast(Member(lo_Form, "cboParaType"), ComboBox).SelectedValue = 2L
             SetText(lo_Form, "TxtParameterName", ls_Name)
             Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK)
             Assert.StartsWith("Duplicate Name found", ErrorOn(lo_Form, "errProvider", "TxtParameterName"))

@@ -110,7 +110,7 @@ Public Class PeopleTests
         Try
             Ui.Run(Sub() Invoke(lo_Form, "btnEmployeeRefresh_Click", Nothing, EventArgs.Empty), DialogResult.OK)
             SetText(lo_Form, "txtTeamName", ls_Name)
-            DirectCast(Member(lo_Form, "cboOwner"), ComboBox).SelectedValue = 1
+            DirectCast(Member(lo_Form, "cboOwner"), ComboBox).SelectedValue = 1L
             Ui.Run(Sub() Invoke(lo_Form, "tsmAdd_Click", Nothing, EventArgs.Empty), DialogResult.OK,
                    Sub(dlg)
                        DirectCast(Member(dlg, "cboTeamMember"), ComboBox).SelectedValue = CLng(ll_Member)

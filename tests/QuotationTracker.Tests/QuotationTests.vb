@@ -167,6 +167,7 @@ Public Class QuotationTests
         SeedMasters(ls_Prod, ls_Tax)
         Try
             FillQuotation(lo_Form, ls_Cus, ls_Prod, ls_Tax)
+            Ctl(Of ComboBox)(lo_Form, "cboCreatedBy").SelectedValue = 1L ' the Org scope leaves Created By to the user
             Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK)
             Ctl(Of TextBox)(lo_Form, "txtSCustomerName").Text = ls_Cus
             Ui.Run(Sub() Press(lo_Form, "btnSerach"), DialogResult.OK)

@@ -92,7 +92,7 @@ Public Class ReportsTests
         End Try
     End Sub
 
-    <Fact(Skip:="The SQL Server stand-in turns the report's LEFT(..) + ' ' + RIGHT(..) into LeftCONCAT(; waits for its rewrite rule")>
+    <Fact>
     Public Sub MonthlyReport_ShowsTheMonthOfANewLead()
         clsDataStore.Access.InsertStatement("INSERT INTO Enquiry (enqName, empID, enqDate, enqAmount) VALUES (@n, 1, GETDATE(), 10)", {New SqlClient.SqlParameter("@n", NewName("Monthly"))})
         Dim lo_Form = OpenByMenu("mnuOrgMonthlyReport", "objfrmMonthlyReport_Org")

@@ -3,6 +3,7 @@
 Public Module Session
 
     Public Sub Login()
+        modLogin.lg_Edition = 3 ' the edition the start form sets; a test that opens a screen in another edition sets its own
         If BasCommon.ow_Main IsNot Nothing AndAlso Not BasCommon.ow_Main.IsDisposed AndAlso BasCommon.ow_Main.Visible Then Exit Sub
         Dim lo_Splash As New frmWelcome
         Ui.Run(Sub()

@@ -4,6 +4,7 @@
 set -uo pipefail
 export MONO_IOMAP=all
 cd "$(dirname "$0")/.."
+exec 9>/tmp/qt-tests.lock; flock 9  # one run at a time: the runs share the tests' database
 QT_DATABASE=quotationtrackertest QT_FRESH=1 bash stubs/SqlServer/start.sh || exit 1
 dotnet build tests/QuotationTracker.Tests/QuotationTracker.Tests.vbproj -nologo -v q -clp:ErrorsOnly || exit 1
 out=tests/QuotationTracker.Tests/bin/Debug/net48

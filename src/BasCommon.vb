@@ -45,28 +45,13 @@ Public Module BasCommon
     ''' system administrator (gl_ProfileID = -1) has every right; no row means no right.</summary>
     Public Function gf_GetModuleRights(ByVal pe_Module As eModules) As ModuleRights
         Dim lo_Rights As New ModuleRights
-        If ObjectForm.gl_ProfileID = -1 Then
-            lo_Rights.CanView = True
-            lo_Rights.CanAdd = True
-            lo_Rights.CanEdit = True
-            lo_Rights.canDelete = True
-            lo_Rights.canExportExcel = True
-            Return lo_Rights
-        End If
-        Dim lo_Row As DataRow = modLogin.wf_GetRightsRow(CInt(pe_Module))
-        If lo_Row IsNot Nothing Then
-            lo_Rights.CanView = wf_Flag(lo_Row("prCanView"))
-            lo_Rights.CanAdd = wf_Flag(lo_Row("prCanAdd"))
-            lo_Rights.CanEdit = wf_Flag(lo_Row("prCanEdit"))
-            lo_Rights.canDelete = wf_Flag(lo_Row("prCanDelete"))
-            lo_Rights.canExportExcel = wf_Flag(lo_Row("prCanExport"))
-        End If
+        Dim lo_Row As DataRow = modLogin.wf_Row(CInt(pe_Module))
+        lo_Rights.CanView = modLogin.wf_Right(lo_Row, "prCanView")
+        lo_Rights.CanAdd = modLogin.wf_Right(lo_Row, "prCanAdd")
+        lo_Rights.CanEdit = modLogin.wf_Right(lo_Row, "prCanEdit")
+        lo_Rights.canDelete = modLogin.wf_Right(lo_Row, "prCanDelete")
+        lo_Rights.canExportExcel = modLogin.wf_Right(lo_Row, "prCanExport")
         Return lo_Rights
-    End Function
-
-    Private Function wf_Flag(ByVal po_Value As Object) As Boolean
-        If IsDBNull(po_Value) Then Return False
-        Return CBool(po_Value)
     End Function
 
     ''' <summary>Creates the licence object of this copy. The licence library is not available, so

@@ -56,14 +56,14 @@ Public Module modLogin
         Return lo_Table.Rows(0)
     End Function
 
-    Private Function wf_Right(ByVal po_Row As DataRow, ByVal ps_Column As String) As Boolean
+    Friend Function wf_Right(ByVal po_Row As DataRow, ByVal ps_Column As String) As Boolean
         If ObjectForm.gl_ProfileID = -1 Then Return True
         If po_Row Is Nothing Then Return False
         If IsDBNull(po_Row(ps_Column)) Then Return False
         Return CBool(po_Row(ps_Column))
     End Function
 
-    Private Function wf_Row(ByVal pl_ModID As Integer) As DataRow
+    Friend Function wf_Row(ByVal pl_ModID As Integer) As DataRow
         If ObjectForm.gl_ProfileID = -1 Then Return Nothing
         Return wf_GetRightsRow(pl_ModID)
     End Function

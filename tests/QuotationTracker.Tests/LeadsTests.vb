@@ -99,4 +99,151 @@ Public Class LeadsTests
         End Try
     End Sub
 
+
+    Private Shared Function P(ByVal ps_Name As String, ByVal po_Value As Object) As SqlClient.SqlParameter
+        Return New SqlClient.SqlParameter(ps_Name, po_Value)
+    End Function
+
+    Private Shared Function Unique(ByVal ps_Prefix As String) As String
+        Return ps_Prefix & " " & Guid.NewGuid().ToString("N").Substring(0, 8)
+    End Function
+
+    ''' <summary>An open lead of the admin, as the lead screen writes it.</summary>
+    Private Shared Function SavedLead(ByVal ps_Name As String) As Long
+        Session.Login()
+        Return clsDataStore.Access.InsertStatement("INSERT INTO Enquiry (enqName, empID, tID, enqDate, enqAmount, enqStatus_syscID) VALUES (@name, 1, 0, @date, 0, 0)",
+            {P("@name", ps_Name), P("@date", Today.AddDays(-2))})
+    End Function
+
+    ''' <summary>Loads a lead into the lead screen by its number, as typing it and pressing Enter does.</summary>
+    Private Shared Sub LoadByNumber(ByVal po_Form As frmNewEnquiry, ByVal pl_enqID As Long)
+        Dim lo_No = DirectCast(Member(po_Form, "txtEnquiryNo"), TextBox)
+        lo_No.Text = CStr(pl_enqID)
+        Ui.Run(Sub() Invoke(po_Form, "txtEnquiryNo_KeyPress", lo_No, New KeyPressEventArgs(ChrW(13))), DialogResult.OK)
+    End Sub
+
+    ''' <summary>Opens the lead details as the follow-up screen's View does.</summary>
+    Private Shared Function OpenDetails(ByVal pl_enqID As Long) As frmLeadDetails
+        Dim lo_Form As New frmLeadDetails With {.pEnquiyID = pl_enqID, .pCallingFrm = "Organization"}
+        Ui.Run(Sub() lo_Form.Show(), DialogResult.OK)
+        Return lo_Form
+    End Function
+
+    ''' <summary>Presses a dialog's button once the dialog handler has returned.</summary>
+    Private Shared Sub Later(ByVal po_Dialog As Form, ByVal ps_Button As String)
+        po_Dialog.BeginInvoke(New Action(Sub() Click(po_Dialog, ps_Button)))
+    End Sub
+
+    <Fact>
+    Public Sub SavedLead_IsEdited()
+        Dim ls_Name = Unique("Edit")
+        Dim ll_ID = SavedLead(ls_Name)
+        Dim lo_Form = OpenLeads("Organization")
+        Try
+            LoadByNumber(lo_Form, ll_ID)
+            Dim lo_Name = DirectCast(Member(lo_Form, "txtName"), TextBox)
+            Assert.Equal(ls_Name, lo_Name.Text)
+            lo_Name.Text = ls_Name & " edited"
+            Assert.Contains("QuotationTracker|Lead Saved.", Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK))
+            Assert.Equal(ls_Name & " edited", CStr(clsDataStore.Access.GetSingleValue("SELECT enqName FROM Enquiry WHERE enqID = @id", {P("@id", ll_ID)})))
+        Finally
+            lo_Form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LeadList_SearchByName_ShowsTheLead()
+        Dim ls_Name = Unique("Find")
+        Dim ll_ID = SavedLead(ls_Name)
+        Dim lo_Form = OpenLeads("Organization")
+        Try
+            DirectCast(Member(lo_Form, "txtSName"), TextBox).Text = ls_Name
+            Ui.Run(Sub() Click(lo_Form, "btnSerach"), DialogResult.OK)
+            Dim lo_Grid = DirectCast(Member(lo_Form, "grdNewEnquiry"), DataGridView)
+            Assert.Equal(1, lo_Grid.RowCount)
+            Assert.Equal(ll_ID, CLng(lo_Grid(0, 0).Value))
+        Finally
+            lo_Form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub NewLead_LinkedToACustomer_IsSavedWithIt()
+        Dim ls_Name = Unique("Linked")
+        Session.Login()
+        Dim ll_cusID As Long = clsDataStore.Access.InsertStatement("INSERT INTO Customer (cusName, cusAddress, cusIsActive) VALUES (@name, 'Main Road', @on)", {P("@name", ls_Name), P("@on", True)})
+        Dim lo_Form = OpenLeads("Organization")
+        Try
+            Ui.Run(Sub() Click(lo_Form, "btnCustOpen"), DialogResult.OK,
+                   Sub(dlg)
+                       Dim lo_Grid = DirectCast(Member(dlg, "grdCustomer"), DataGridView)
+                       Dim lo_Row = lo_Grid.Rows.Cast(Of DataGridViewRow)().First(Function(r) CLng(r.Cells("cusID").Value) = ll_cusID)
+                       lo_Grid.CurrentCell = lo_Row.Cells("cusName")
+                       Invoke(dlg, "grdCustomer_CellClick", lo_Grid, New DataGridViewCellEventArgs(lo_Grid.CurrentCell.ColumnIndex, lo_Row.Index))
+                       Later(dlg, "btnSave")
+                   End Sub)
+            Assert.Equal(ls_Name, DirectCast(Member(lo_Form, "txtName"), TextBox).Text)
+            DirectCast(Member(lo_Form, "cboEmpAssignedTo"), ComboBox).SelectedIndex = 0
+            Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK)
+            Assert.Equal(ll_cusID, CLng(clsDataStore.Access.GetSingleValue("SELECT cusID FROM Enquiry WHERE enqName = @name", {P("@name", ls_Name)})))
+        Finally
+            lo_Form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub WonLeadPrint_OpensTheReportForTheLead()
+        Dim ll_ID = SavedLead(Unique("Print"))
+        Dim lo_Form = OpenLeads("Organization")
+        Try
+            LoadByNumber(lo_Form, ll_ID)
+            modLogin.lg_Edition = 5 ' the edition whose won-lead report the print menu names
+            Dim lo_Report As frmReport = Nothing
+            Ui.Run(Sub() Click(lo_Form, "tsmiWonPlainPaper"), DialogResult.OK,
+                   Sub(dlg)
+                       lo_Report = TryCast(dlg, frmReport)
+                       dlg.Close()
+                   End Sub)
+            Assert.NotNull(lo_Report)
+            Assert.Equal("Won_Lead_Ent_SQL.rpt", lo_Report.ReportName)
+            Assert.Equal("{Enquiry.enqID}=" & ll_ID, lo_Report.SelectionFormula)
+        Finally
+            lo_Form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LeadDetails_ChangesTheClosureDate()
+        Dim ll_ID = SavedLead(Unique("Closure"))
+        Dim lo_Form = OpenDetails(ll_ID)
+        Try
+            Ui.Run(Sub() Click(lo_Form, "btnTentClosureDate"), DialogResult.OK,
+                   Sub(dlg)
+                       DirectCast(Member(dlg, "dtpClosureDate"), DateTimePicker).Value = Today.AddDays(20)
+                       Later(dlg, "btnSave")
+                   End Sub)
+            Assert.Equal(Today.AddDays(20), CDate(clsDataStore.Access.GetSingleValue("SELECT enqClosureDate FROM Enquiry WHERE enqID = @id", {P("@id", ll_ID)})).Date)
+        Finally
+            lo_Form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LeadDetails_ChangesTheLeadType()
+        Dim ll_ID = SavedLead(Unique("Type"))
+        Dim ll_TypeID As Long = clsDataStore.Access.InsertStatement("INSERT INTO usrChild (usrcName, usrcIsActive, usrpID) VALUES (@name, @on, @type)",
+            {P("@name", Unique("Type")), P("@on", True), P("@type", CLng(modLogin.eUsrParent.EnquiryType))})
+        Dim lo_Form = OpenDetails(ll_ID)
+        Try
+            Ui.Run(Sub() Click(lo_Form, "btnEnquiryType"), DialogResult.OK,
+                   Sub(dlg)
+                       DirectCast(Member(dlg, "cboEnquiryType"), ComboBox).SelectedValue = ll_TypeID
+                       Later(dlg, "btnSave")
+                   End Sub)
+            Assert.Equal(ll_TypeID, CLng(clsDataStore.Access.GetSingleValue("SELECT enqType_usrcID FROM Enquiry WHERE enqID = @id", {P("@id", ll_ID)})))
+        Finally
+            lo_Form.Close()
+        End Try
+    End Sub
+
 End Class

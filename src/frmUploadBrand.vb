@@ -375,7 +375,7 @@ Public Class frmUploadBrand
       strFolderPath = "C:\Temp\QuotationTracker"
       Dim strFileName As String
       If Not System.IO.Directory.Exists(strFolderPath) Then
-        System.IO.Directory.CreateDirectory(strFolderPath)
+        System.IO.Directory.CreateDirectory(strFolderPath.Replace("\"c, IO.Path.DirectorySeparatorChar))
       End If
       strFileName = strFolderPath & "\QT-Brand.xls"
       If System.IO.File.Exists(strFileName) Then

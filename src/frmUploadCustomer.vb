@@ -737,7 +737,7 @@ Public Class frmUploadCustomer
             CopyPath = "C:\Temp\QuotationTracker"
 
             If Not Directory.Exists(CopyPath) Then
-                Directory.CreateDirectory(CopyPath)
+                Directory.CreateDirectory(CopyPath.Replace("\"c, Path.DirectorySeparatorChar))
             End If
 
             Dim fileNameSourceFile As String
@@ -819,7 +819,7 @@ Public Class frmUploadCustomer
             CopyPath = "C:\Temp\QuotationTracker"
 
             If Not Directory.Exists(CopyPath) Then
-                Directory.CreateDirectory(CopyPath)
+                Directory.CreateDirectory(CopyPath.Replace("\"c, Path.DirectorySeparatorChar)) ' nested folders where "\" is no separator (Mono)
             End If
 
             fileNameSourceFile = CopyPath & "\QT-Customer.xls"

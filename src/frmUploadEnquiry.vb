@@ -1023,7 +1023,7 @@ Public Class frmUploadEnquiry
             ls_SourceFolder = "C:\Temp\QuotationTracker"
 
             If System.IO.Directory.Exists(ls_SourceFolder) = False Then
-                System.IO.Directory.CreateDirectory(ls_SourceFolder)
+                System.IO.Directory.CreateDirectory(ls_SourceFolder.Replace("\"c, IO.Path.DirectorySeparatorChar))
             End If
             ls_TargetFile = ls_SourceFolder & "\Enquiry Format.xls"
 
@@ -1291,7 +1291,7 @@ Public Class frmUploadEnquiry
             ls_SourceFolder = "C:\Temp\QuotationTracker"
 
             If System.IO.Directory.Exists(ls_SourceFolder) = False Then
-                System.IO.Directory.CreateDirectory(ls_SourceFolder)
+                System.IO.Directory.CreateDirectory(ls_SourceFolder.Replace("\"c, IO.Path.DirectorySeparatorChar))
             End If
             ls_TargetFile = ls_SourceFolder & "\ST-Lead.xls"
 

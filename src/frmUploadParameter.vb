@@ -188,7 +188,7 @@ Public Class frmUploadParameter
         Try
             Ws_Directory = "C:\Temp\QuotationTracker"
             If Not System.IO.Directory.Exists(Ws_Directory) Then
-                System.IO.Directory.CreateDirectory(Ws_Directory)
+                System.IO.Directory.CreateDirectory(Ws_Directory.Replace("\"c, IO.Path.DirectorySeparatorChar))
             End If
             Ws_UploadSampleParameter = Ws_Directory & "\QT-Parameter.xls"
             If System.IO.File.Exists(Ws_UploadSampleParameter) Then
@@ -452,7 +452,7 @@ Public Class frmUploadParameter
         Try
             Ws_Directory = "C:\Temp\QuotationTracker"
             If Not System.IO.Directory.Exists(Ws_Directory) Then
-                System.IO.Directory.CreateDirectory(Ws_Directory)
+                System.IO.Directory.CreateDirectory(Ws_Directory.Replace("\"c, IO.Path.DirectorySeparatorChar))
             End If
             Ws_UploadSampleParameter = Ws_Directory & "\Parameter Format.xls"
             If lg_Edition = 5 Then

@@ -109,21 +109,22 @@ Public Class LeadsTests
     End Function
 
     ''' <summary>An open lead of the admin, as the lead screen writes it.</summary>
-    Private Shared Function SavedLead(ByVal ps_Name As String) As Long
+    Private Shared Function SavedLead(ByVal ps_Name As String, Optional ByVal pl_Status As Long = 0) As Long
         Session.Login()
-        Return clsDataStore.Access.InsertStatement("INSERT INTO Enquiry (enqName, empID, tID, enqDate, enqAmount, enqStatus_syscID) VALUES (@name, 1, 0, @date, 0, 0)",
-            {P("@name", ps_Name), P("@date", Today.AddDays(-2))})
+        Return clsDataStore.Access.InsertStatement("INSERT INTO Enquiry (enqName, empID, tID, enqDate, enqTime, enqAmount, enqStatus_syscID) VALUES (@name, 1, 0, @date, '10:30 AM', 0, @status)",
+            {P("@name", ps_Name), P("@date", Today.AddDays(-2)), P("@status", pl_Status)})
     End Function
 
     ''' <summary>Loads a lead into the lead screen by its number, as typing it and pressing Enter does.</summary>
     Private Shared Sub LoadByNumber(ByVal po_Form As frmNewEnquiry, ByVal pl_enqID As Long)
         Dim lo_No = DirectCast(Member(po_Form, "txtEnquiryNo"), TextBox)
         lo_No.Text = CStr(pl_enqID)
-        Ui.Run(Sub() Invoke(po_Form, "txtEnquiryNo_KeyPress", lo_No, New KeyPressEventArgs(ChrW(13))), DialogResult.OK)
+        Assert.Empty(Ui.Run(Sub() Invoke(po_Form, "txtEnquiryNo_KeyPress", lo_No, New KeyPressEventArgs(ChrW(13))), DialogResult.OK))
     End Sub
 
     ''' <summary>Opens the lead details as the follow-up screen's View does.</summary>
     Private Shared Function OpenDetails(ByVal pl_enqID As Long) As frmLeadDetails
+        modLogin.lg_Edition = 5 ' the edition that shows the change buttons of the lead's fields
         Dim lo_Form As New frmLeadDetails With {.pEnquiyID = pl_enqID, .pCallingFrm = "Organization"}
         Ui.Run(Sub() lo_Form.Show(), DialogResult.OK)
         Return lo_Form
@@ -158,9 +159,12 @@ Public Class LeadsTests
         Dim lo_Form = OpenLeads("Organization")
         Try
             DirectCast(Member(lo_Form, "txtSName"), TextBox).Text = ls_Name
-            Ui.Run(Sub() Click(lo_Form, "btnSerach"), DialogResult.OK)
+            Assert.Empty(Ui.Run(Sub()
+                                    Click(lo_Form, "btnShowSearch")
+                                    Click(lo_Form, "btnSerach")
+                                End Sub, DialogResult.OK))
             Dim lo_Grid = DirectCast(Member(lo_Form, "grdNewEnquiry"), DataGridView)
-            Assert.Equal(1, lo_Grid.RowCount)
+            Assert.Equal({ll_ID}, lo_Grid.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(0).Value).ToArray())
             Assert.Equal(ll_ID, CLng(lo_Grid(0, 0).Value))
         Finally
             lo_Form.Close()
@@ -193,17 +197,18 @@ Public Class LeadsTests
 
     <Fact>
     Public Sub WonLeadPrint_OpensTheReportForTheLead()
-        Dim ll_ID = SavedLead(Unique("Print"))
+        Dim ll_ID = SavedLead(Unique("Print"), 1) ' won: the won-lead print is offered for won leads
         Dim lo_Form = OpenLeads("Organization")
         Try
             LoadByNumber(lo_Form, ll_ID)
             modLogin.lg_Edition = 5 ' the edition whose won-lead report the print menu names
             Dim lo_Report As frmReport = Nothing
-            Ui.Run(Sub() Click(lo_Form, "tsmiWonPlainPaper"), DialogResult.OK,
+            Dim lo_Msgs = Ui.Run(Sub() Click(lo_Form, "tsmiWonPlainPaper"), DialogResult.OK,
                    Sub(dlg)
                        lo_Report = TryCast(dlg, frmReport)
                        dlg.Close()
                    End Sub)
+            Assert.Empty(lo_Msgs)
             Assert.NotNull(lo_Report)
             Assert.Equal("Won_Lead_Ent_SQL.rpt", lo_Report.ReportName)
             Assert.Equal("{Enquiry.enqID}=" & ll_ID, lo_Report.SelectionFormula)
@@ -217,11 +222,11 @@ Public Class LeadsTests
         Dim ll_ID = SavedLead(Unique("Closure"))
         Dim lo_Form = OpenDetails(ll_ID)
         Try
-            Ui.Run(Sub() Click(lo_Form, "btnTentClosureDate"), DialogResult.OK,
+            Assert.Empty(Ui.Run(Sub() Invoke(lo_Form, "btnTentClosureDate_Click", Nothing, EventArgs.Empty), DialogResult.OK,
                    Sub(dlg)
                        DirectCast(Member(dlg, "dtpClosureDate"), DateTimePicker).Value = Today.AddDays(20)
                        Later(dlg, "btnSave")
-                   End Sub)
+                   End Sub))
             Assert.Equal(Today.AddDays(20), CDate(clsDataStore.Access.GetSingleValue("SELECT enqClosureDate FROM Enquiry WHERE enqID = @id", {P("@id", ll_ID)})).Date)
         Finally
             lo_Form.Close()
@@ -235,11 +240,11 @@ Public Class LeadsTests
             {P("@name", Unique("Type")), P("@on", True), P("@type", CLng(modLogin.eUsrParent.EnquiryType))})
         Dim lo_Form = OpenDetails(ll_ID)
         Try
-            Ui.Run(Sub() Click(lo_Form, "btnEnquiryType"), DialogResult.OK,
+            Assert.Empty(Ui.Run(Sub() Invoke(lo_Form, "btnEnquiryType_Click", Nothing, EventArgs.Empty), DialogResult.OK,
                    Sub(dlg)
                        DirectCast(Member(dlg, "cboEnquiryType"), ComboBox).SelectedValue = ll_TypeID
                        Later(dlg, "btnSave")
-                   End Sub)
+                   End Sub))
             Assert.Equal(ll_TypeID, CLng(clsDataStore.Access.GetSingleValue("SELECT enqType_usrcID FROM Enquiry WHERE enqID = @id", {P("@id", ll_ID)})))
         Finally
             lo_Form.Close()

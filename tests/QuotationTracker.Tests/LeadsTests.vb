@@ -251,4 +251,44 @@ Public Class LeadsTests
         End Try
     End Sub
 
+
+    <Fact>
+    Public Sub NewLead_WithALink_IsSavedWithIt()
+        Dim ls_Name = Unique("Link")
+        Dim lo_Form = OpenLeads("Organization")
+        Try
+            Ui.Run(Sub() Invoke(lo_Form, "btnAddLink_Click", Nothing, EventArgs.Empty), DialogResult.OK,
+                   Sub(dlg)
+                       DirectCast(Member(dlg, "txtLink"), TextBox).Text = "http://localhost/offers/" & ls_Name.Replace(" ", "_")
+                       Later(dlg, "btnOK")
+                   End Sub)
+            DirectCast(Member(lo_Form, "txtName"), TextBox).Text = ls_Name
+            DirectCast(Member(lo_Form, "cboEmpAssignedTo"), ComboBox).SelectedIndex = 0
+            Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK)
+            Assert.Equal(ls_Name.Replace(" ", "_"), CStr(clsDataStore.Access.GetSingleValue("SELECT elFileName FROM EnquiryLink INNER JOIN Enquiry ON Enquiry.enqID = EnquiryLink.enqID WHERE enqName = @name", {P("@name", ls_Name)})))
+        Finally
+            lo_Form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub NewLead_ProductsPastedFromTheClipboard_AreSaved()
+        Dim ls_Name = Unique("Paste")
+        Session.Login()
+        clsDataStore.Access.InsertStatement("INSERT INTO Product (prodName, prodPrice, ProdIsActive) VALUES (@name, 5, @on)", {P("@name", ls_Name), P("@on", True)})
+        Dim lo_Form = OpenLeads("Organization")
+        Try
+            ' Rows as a spreadsheet copies them: the header the screen hands out, then tab-separated cells.
+            Clipboard.SetText("Product" & vbTab & "Brand" & vbTab & "Model" & vbTab & "Qty" & vbTab & "Rate" & vbTab & "Description" & vbCrLf &
+                              ls_Name & vbTab & "" & vbTab & "M1" & vbTab & "4" & vbTab & "5" & vbTab & "pasted" & vbCrLf)
+            Assert.Equal({"QuotationTracker|1 products added sucessfully."}, Ui.Run(Sub() Click(lo_Form, "tsmProdcutBulkAddExcelPaste"), DialogResult.OK))
+            DirectCast(Member(lo_Form, "txtName"), TextBox).Text = ls_Name
+            DirectCast(Member(lo_Form, "cboEmpAssignedTo"), ComboBox).SelectedIndex = 0
+            Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK)
+            Assert.Equal(20D, CDec(clsDataStore.Access.GetSingleValue("SELECT epAmount FROM EnquiryProduct INNER JOIN Enquiry ON Enquiry.enqID = EnquiryProduct.enqID WHERE enqName = @name", {P("@name", ls_Name)})))
+        Finally
+            lo_Form.Close()
+        End Try
+    End Sub
+
 End Class

@@ -90,39 +90,30 @@ Public Module Globals
 
     ''' <summary>Creates the test subfolder QT_DMS\DMSTemp of an attachment folder.</summary>
     Public Function wf_CreateDirectory_DMS(ByVal ps_Path As String) As Boolean
-        Try
-            Directory.CreateDirectory(ps_Path & "\QT_DMS\DMSTemp")
-            Return True
-        Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
-            Return False
-        End Try
+        Return wf_TestFolder(ps_Path & "\QT_DMS\DMSTemp", True)
     End Function
 
     Public Function wf_DeleteDirectory_DMS(ByVal ps_Path As String) As Boolean
-        Try
-            If Directory.Exists(ps_Path & "\QT_DMS\DMSTemp") Then Directory.Delete(ps_Path & "\QT_DMS\DMSTemp", True)
-            Return True
-        Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
-            Return False
-        End Try
+        Return wf_TestFolder(ps_Path & "\QT_DMS\DMSTemp", False)
     End Function
 
     ''' <summary>Creates the test subfolder BkTemp of a backup folder.</summary>
     Public Function wf_CreateDirectory_Backup(ByVal ps_Path As String) As Boolean
-        Try
-            Directory.CreateDirectory(ps_Path & "\BkTemp")
-            Return True
-        Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
-            Return False
-        End Try
+        Return wf_TestFolder(ps_Path & "\BkTemp", True)
     End Function
 
     Public Function wf_DeleteDirectory_Backup(ByVal ps_Path As String) As Boolean
+        Return wf_TestFolder(ps_Path & "\BkTemp", False)
+    End Function
+
+    ''' <summary>Creates or removes a test folder; False (after the message) when that fails.</summary>
+    Private Function wf_TestFolder(ByVal ps_Folder As String, ByVal pb_Create As Boolean) As Boolean
         Try
-            If Directory.Exists(ps_Path & "\BkTemp") Then Directory.Delete(ps_Path & "\BkTemp", True)
+            If pb_Create Then
+                Directory.CreateDirectory(ps_Folder)
+            ElseIf Directory.Exists(ps_Folder) Then
+                Directory.Delete(ps_Folder, True)
+            End If
             Return True
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")

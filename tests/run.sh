@@ -5,7 +5,7 @@ set -uo pipefail
 export MONO_IOMAP=all
 cd "$(dirname "$0")/.."
 exec 9>/tmp/qt-tests.lock; flock 9  # one run at a time: the runs share the tests' database
-QT_DATABASE=quotationtrackertest QT_FRESH=1 bash stubs/SqlServer/start.sh || exit 1
+QT_DATABASE=quotationtrackertest QT_FRESH=1 bash stubs/SqlServer/start.sh 9>&- || exit 1  # its servers outlive the run: not with the lock
 dotnet build tests/QuotationTracker.Tests/QuotationTracker.Tests.vbproj -nologo -v q -clp:ErrorsOnly || exit 1
 out=tests/QuotationTracker.Tests/bin/Debug/net48
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)

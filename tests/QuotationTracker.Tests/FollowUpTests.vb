@@ -26,8 +26,9 @@ Public Class FollowUpTests
 
     ''' <summary>Opens a screen as the main menu does (scope set, MDI child of frmMain); the licence object is the
     ''' one the program's start makes.</summary>
-    Private Shared Function Open(Of T As Form)(ByVal po_Form As T) As T
+    Private Shared Function Open(Of T As Form)(ByVal po_Form As T, Optional ByVal pl_Edition As Long = 3) As T
         Session.Login()
+        modLogin.lg_Edition = pl_Edition
         If og_License Is Nothing Then BasCommon.gf_SetLicenseObject()
         po_Form.MdiParent = BasCommon.ow_Main
         Ui.Run(Sub() po_Form.Show(), DialogResult.OK)
@@ -136,6 +137,38 @@ Public Class FollowUpTests
         Finally
             lo_Form.Close()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub Assign_InEdition5_MailsTheEmployee()
+        Dim ll_ID = NewLead(Unique("AsgMail"), 0)
+        Dim ls_Mail = Guid.NewGuid().ToString("N").Substring(0, 8) & "@qt.localhost"
+        Dim ll_Emp = NewEmployee(Unique("Emp"))
+        clsDataStore.Access.UpdateStatement("UPDATE Employee SET empEmail = @mail, empShowNoTeam = @on WHERE empID = @id",
+            {New SqlParameter("@mail", ls_Mail), New SqlParameter("@on", True), New SqlParameter("@id", ll_Emp)})
+        Using lo_Smtp As New SmtpSink
+            Session.Login()
+            ' The employee mail settings point at the local sink, as the Control Panel writes them.
+            clsDataStore.Access.UpdateStatement("UPDATE SystemSettingsChild SET sscText2 = 'office@localhost', sscText3 = 'localhost', sscNumber1 = @port, sscText4 = '', sscYesNo1 = @on WHERE sscID = 9",
+                {New SqlParameter("@port", lo_Smtp.Port), New SqlParameter("@on", True)})
+            Dim lo_Form = Open(New frmAssgin With {.CallingFrm = "Organization"}, 5)
+            Try
+                SelectRow(Grid(lo_Form, "grdAssginEnquiry"), "EnqID", ll_ID).Cells(0).Value = True
+                Dim lo_Msgs = Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK,
+                       Sub(dlg)
+                           ' No team: the employees shown without a team, as picking " - NO TEAM - " lists them.
+                           Dim lo_Team = DirectCast(Member(dlg, "cboTeam"), ComboBox)
+                           lo_Team.SelectedValue = 0L
+                           Invoke(dlg, "cboTeam_SelectionChangeCommitted", lo_Team, EventArgs.Empty)
+                           DirectCast(Member(dlg, "chkEmployeeMail"), CheckBox).Checked = True
+                           Assignee(ll_Emp)(dlg)
+                       End Sub)
+                Assert.Contains("QuotationTracker|Leads Assigned.", lo_Msgs)
+                Assert.Contains(lo_Smtp.Messages, Function(m) m.Contains(ls_Mail) AndAlso m.Contains("1 New Leads have been assigned to you."))
+            Finally
+                lo_Form.Close()
+            End Try
+        End Using
     End Sub
 
     <Fact>

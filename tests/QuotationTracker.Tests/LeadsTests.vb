@@ -2,9 +2,9 @@
 Public Class LeadsTests
 
     ''' <summary>Opens the lead screen in a scope the way the main menu does (slot + CallingFrm, MDI child).</summary>
-    Private Shared Function OpenLeads(ByVal scope As String) As frmNewEnquiry
+    Private Shared Function OpenLeads(ByVal scope As String, Optional ByVal edition As Long = 3) As frmNewEnquiry
         Session.Login()
-        modLogin.lg_Edition = 3 ' the edition frmWelcome sets; other tests change it
+        modLogin.lg_Edition = edition ' 3 is the edition frmWelcome sets; other tests change it
         Dim lo_Form As New frmNewEnquiry With {.CallingFrm = scope}
         ObjectForm.ObjFrmNewEnquiry_Org = lo_Form
         lo_Form.MdiParent = BasCommon.ow_Main
@@ -286,6 +286,43 @@ Public Class LeadsTests
             DirectCast(Member(lo_Form, "cboEmpAssignedTo"), ComboBox).SelectedIndex = 0
             Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK)
             Assert.Equal(20D, CDec(clsDataStore.Access.GetSingleValue("SELECT epAmount FROM EnquiryProduct INNER JOIN Enquiry ON Enquiry.enqID = EnquiryProduct.enqID WHERE enqName = @name", {P("@name", ls_Name)})))
+        Finally
+            lo_Form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub NewLead_WithAnAttachment_StoresTheFile()
+        Dim ls_Name = Unique("Attach")
+        Dim ls_Dir = IO.Path.Combine(IO.Path.GetTempPath(), "qt_att_" & Guid.NewGuid().ToString("N"))
+        Dim ls_File = IO.Path.Combine(IO.Path.GetTempPath(), ls_Name.Replace(" ", "_") & ".txt")
+        IO.Directory.CreateDirectory(ls_Dir)
+        IO.File.WriteAllText(ls_File, "offer")
+        Session.Login()
+        ' The attachment folder setting points at a local folder, as the Control Panel writes it.
+        clsDataStore.Access.UpdateStatement("UPDATE SystemSettingsChild SET sscText1 = @dir, sscNumber1 = 5, sscNumber2 = 100, sscNumber3 = 0, sscYesNo1 = @on WHERE sscID = 2",
+            {P("@dir", ls_Dir), P("@on", True)})
+        ' A team with one member, as the Team screen writes it.
+        Dim ll_Emp As Long = clsDataStore.Access.InsertStatement("INSERT INTO Employee (empName, empIsActive, empAssignLeads, profID) VALUES (@name, @on, @on, 1)", {P("@name", ls_Name), P("@on", True)})
+        Dim ll_Team As Long = clsDataStore.Access.InsertStatement("INSERT INTO Team (tName, empID, tCreatedDate, tRemarks, tIsActive, tType_usrcID, tShowAllProduct, tShowAllBrand) VALUES (@name, 1, @date, '', @on, 0, @on, @on)",
+            {P("@name", ls_Name), P("@date", Today), P("@on", True)})
+        clsDataStore.Access.InsertStatement("INSERT INTO TeamEmployee (tID, empID) VALUES (@team, @emp)", {P("@team", ll_Team), P("@emp", ll_Emp)})
+        Dim lo_Form = OpenLeads("Organization", 5) ' attachments are offered in editions 5 and 7
+        Try
+            Assert.Empty(Ui.Run(Sub() Invoke(lo_Form, "btnAddFile_Click", Nothing, EventArgs.Empty), DialogResult.OK,
+                   Sub(dlg)
+                       DirectCast(Member(dlg, "txtFileName"), TextBox).Text = ls_File
+                       Later(dlg, "btnOK")
+                   End Sub))
+            DirectCast(Member(lo_Form, "txtName"), TextBox).Text = ls_Name
+            Dim lo_Team = DirectCast(Member(lo_Form, "cboTeam"), ComboBox)
+            lo_Team.SelectedValue = ll_Team
+            Invoke(lo_Form, "cboTeam_SelectionChangeCommitted", lo_Team, EventArgs.Empty)
+            DirectCast(Member(lo_Form, "cboEmpAssignedTo"), ComboBox).SelectedValue = ll_Emp
+            Assert.Contains(Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK), Function(m) m.StartsWith("QuotationTracker|New Lead no. "))
+            Dim ll_ID As Long = CLng(clsDataStore.Access.GetSingleValue("SELECT enqID FROM Enquiry WHERE enqName = @name", {P("@name", ls_Name)}))
+            Assert.Equal(IO.Path.GetFileName(ls_File), CStr(clsDataStore.Access.GetSingleValue("SELECT eaFileName FROM EnquiryAttachment WHERE enqID = @id", {P("@id", ll_ID)})))
+            Assert.Single(IO.Directory.GetFiles(ls_Dir, IO.Path.GetFileName(ls_File), IO.SearchOption.AllDirectories))
         Finally
             lo_Form.Close()
         End Try

@@ -123,10 +123,11 @@ Public Module Globals
 
     ''' <summary>Local folder used while testing the FTP attachment settings.</summary>
     Public Sub wp_CreateDirectory_FTP(ByVal ps_Path As String)
-        wp_CreateDirectory(ps_Path)
+        wp_CreateDirectory(ps_Path.Replace("\"c, Path.DirectorySeparatorChar)) ' nested folders where "\" is no separator (Mono)
     End Sub
 
     Public Sub wp_DeleteDirectory_FTP(ByVal ps_Path As String)
+        ps_Path = ps_Path.Replace("\"c, Path.DirectorySeparatorChar)
         If Directory.Exists(ps_Path) Then Directory.Delete(ps_Path, True)
     End Sub
 #End Region

@@ -882,7 +882,8 @@ ByVal FileName As String)
         ls_Pwd = ws_Password
         lo_FtpRequest = CType(System.Net.WebRequest.Create(DirPath), System.Net.FtpWebRequest)
         lo_FtpRequest.Credentials = New System.Net.NetworkCredential(ls_UserID, ls_Pwd)
-        lo_FtpRequest.Method = System.Net.WebRequestMethods.Ftp.PrintWorkingDirectory
+        ' A listing, not PWD: Mono sends PWD without changing to the path first, so PWD alone proves nothing.
+        lo_FtpRequest.Method = System.Net.WebRequestMethods.Ftp.ListDirectory
         lo_FtpResponse = CType(lo_FtpRequest.GetResponse, System.Net.FtpWebResponse)
       Catch ex As Exception
         lb_DirExists = False
@@ -1098,7 +1099,7 @@ ByVal FileName As String)
 
         If ls_UserID <> "Not Defined" And ls_Password <> "Not Defined" And ls_FTPSite <> "Not Defined" Then
           If Not System.IO.Directory.Exists("C:\Temp\QT_DMS") Then
-            System.IO.Directory.CreateDirectory("C:\Temp\QT_DMS")
+            System.IO.Directory.CreateDirectory("C:\Temp\QT_DMS".Replace("\"c, System.IO.Path.DirectorySeparatorChar)) ' nested folders where "\" is no separator (Mono)
           End If
 
           lo_FTPRequest = System.Net.WebRequest.Create(ls_FTPSite & "/QT_DMS/DMSTemp/" & ls_ViewFileName)

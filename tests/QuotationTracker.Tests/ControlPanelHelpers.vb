@@ -1,6 +1,6 @@
 ' Local stand-ins for the services the Control Panel settings point at, on this machine only: a one-connection-at-a-time
 ' SMTP sink (STARTTLS with a throw-away self-signed certificate, because the program always turns SSL on) and an HTTP
-' listener for the SMS gateway URL. Both record what they receive.
+' listener for the SMS gateway URL. Both record what they receive. FtpServer runs Debian's pyftpdlib as a child process.
 Imports System.IO
 Imports System.Net
 Imports System.Net.Security
@@ -147,6 +147,48 @@ Public Class HttpSink
 
     Public Sub Dispose() Implements IDisposable.Dispose
         wo_Listener.Stop()
+    End Sub
+
+End Class
+
+''' <summary>A local FTP server (python3-pyftpdlib) on 127.0.0.1 sharing a scratch folder, for user "qtftp" /
+''' "secret"; Log holds its log lines (one per command and transfer). Killed on Dispose.</summary>
+Public Class FtpServer
+    Implements IDisposable
+
+    Public ReadOnly Port As Integer
+    Public ReadOnly Folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "qt_ftp_" & Guid.NewGuid().ToString("N"))).FullName
+    Public ReadOnly Log As New List(Of String)
+    Private ReadOnly wo_Process As Process
+
+    Public Sub New()
+        Dim lo_Free As New TcpListener(IPAddress.Loopback, 0)
+        lo_Free.Start()
+        Port = CType(lo_Free.LocalEndpoint, IPEndPoint).Port
+        lo_Free.Stop()
+        wo_Process = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m pyftpdlib -i 127.0.0.1 -p " & Port & " -u qtftp -P secret -w -d " & Folder) With {
+            .UseShellExecute = False, .RedirectStandardError = True, .RedirectStandardOutput = True})
+        AddHandler wo_Process.ErrorDataReceived, Sub(s, e)
+                                                     If e.Data Is Nothing Then Exit Sub
+                                                     SyncLock Log
+                                                         Log.Add(e.Data)
+                                                     End SyncLock
+                                                 End Sub
+        wo_Process.BeginErrorReadLine()
+        For li = 1 To 100
+            Try
+                Using lo_Client As New TcpClient("127.0.0.1", Port)
+                End Using
+                Exit For
+            Catch ex As SocketException
+                Thread.Sleep(100)
+            End Try
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not wo_Process.HasExited Then wo_Process.Kill()
+        wo_Process.WaitForExit()
     End Sub
 
 End Class

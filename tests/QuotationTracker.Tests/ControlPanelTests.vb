@@ -128,6 +128,37 @@ Public Class ControlPanelTests
     End Sub
 
     <Fact>
+    Public Sub AttachmentServer_IsVerifiedAgainstTheLocalFtpServer_ThenSaved()
+        Dim lo_Cp = OpenControlPanel()
+        Using lo_Ftp As New FtpServer
+            Directory.CreateDirectory(Path.Combine(lo_Ftp.Folder, "QT_DMS"))
+            Ctl(Of CheckBox)(lo_Cp, "chkAttachS").Checked = True
+            Ctl(Of TextBox)(lo_Cp, "txtFTPUrl").Text = "ftp://localhost:" & lo_Ftp.Port
+            Ctl(Of TextBox)(lo_Cp, "txtFTPUserID").Text = "qtftp"
+            Ctl(Of TextBox)(lo_Cp, "txtFTPPass").Text = "secret"
+            Ctl(Of TextBox)(lo_Cp, "txtMaxFileSize_FTP").Text = "4"
+            ' The check's local copy goes to C:\temp\QT_DMS (read back as C:\Temp): here below a scratch working folder that
+            ' holds no other spelling of it.
+            Dim ls_Cwd = Environment.CurrentDirectory
+            Environment.CurrentDirectory = TempFolder()
+            Try
+                Assert.Contains("QuotationTracker|Attachment(S) Path ... OK", Ui.Run(Sub() Press(lo_Cp, "btnFTPVerify"), DialogResult.OK))
+            Finally
+                Environment.CurrentDirectory = ls_Cwd
+            End Try
+            ' The check file went up to QT_DMS/DMSTemp and was removed again with its folder.
+            Assert.Contains(lo_Ftp.Log, Function(l) l.Contains("STOR ") AndAlso l.Contains("QT_DMS/DMSTemp/QT.txt completed=1"))
+            Assert.Empty(Directory.GetFileSystemEntries(Path.Combine(lo_Ftp.Folder, "QT_DMS")))
+            Assert.Contains("QuotationTracker|Attachment(S) settings saved!", Ui.Run(Sub() Press(lo_Cp, "btnFTPSave"), DialogResult.OK))
+            Dim lo_Saved As New clsControlPanel.AttachmentS
+            Assert.Equal("ftp://localhost:" & lo_Ftp.Port, lo_Saved.pURL)
+            Assert.Equal("secret", lo_Saved.pPassword)
+            Assert.Equal(4L, lo_Saved.pFileSize)
+        End Using
+        lo_Cp.Close()
+    End Sub
+
+    <Fact>
     Public Sub SystemCheck_ListsTheDatabaseAsOK()
         Dim lo_Cp = OpenControlPanel()
         Ui.Run(Sub() Press(lo_Cp, "btnSystemCheck"), DialogResult.OK)

@@ -2231,7 +2231,7 @@ Partial Public Class clsApp
                 Dim objWebRequest As System.Net.FtpWebRequest
                 objWebRequest = System.Net.WebRequest.Create(DirPath)
                 objWebRequest.Credentials = New System.Net.NetworkCredential(ls_UserNess, ls_Password)
-                objWebRequest.Method = System.Net.WebRequestMethods.Ftp.PrintWorkingDirectory
+                objWebRequest.Method = System.Net.WebRequestMethods.Ftp.ListDirectory ' a listing: Mono sends PWD without changing to the path first
                 objFtpWebresponse = objWebRequest.GetResponse()
             Catch ex As Exception
                 fg_Exist = False

@@ -253,14 +253,15 @@ Partial Public Class frmDash_My_Pro
     End Sub
 
     ''' <summary>
-    ''' Fills the shared pie with cancel reasons. Unlike the won and lost pies, it does not change
-    ''' the title label.
+    ''' Fills the shared pie with cancel reasons.
     ''' </summary>
     Private Sub wp_Fill_Piechart_Cancel()
         Me.Cursor = Cursors.WaitCursor
         Dim ldt_Date1 As Date, ldt_Date2 As Date
         Dim lo_conditionBuilder As New ClsConditionBuilder
         Try
+            lblPchartProducts.Text = "Cancel"
+            ws_PieChartTitle_Lead = "Cancel"
             clsApp.DatePeriod.Current.Month(ldt_Date1, ldt_Date2)
             Dim ldt_Result As DataTable
             Dim lstr_query As String = "" &
@@ -432,6 +433,7 @@ Partial Public Class frmDash_My_Pro
         Dim ldt_Date1 As Date, ldt_Date2 As Date
         Dim lo_conditionBuilder As New ClsConditionBuilder
         Try
+            ws_PieChartTitle_FollowUp = "Quotation Type"
 
             clsApp.DatePeriod.Current.Month(ldt_Date1, ldt_Date2)
             Dim ldt_Result As DataTable

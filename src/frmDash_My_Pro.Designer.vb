@@ -122,6 +122,7 @@ Partial Class frmDash_My_Pro
         '
         Me.lblQuotationType.AutoSize = True
         Me.lblQuotationType.BackColor = System.Drawing.Color.Transparent
+        Me.lblQuotationType.ContextMenuStrip = Me.cmsFollowUp
         Me.lblQuotationType.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.lblQuotationType.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.lblQuotationType.Location = New System.Drawing.Point(594, 246)
@@ -575,6 +576,7 @@ Partial Class frmDash_My_Pro
         '
         Me.lblPchartProducts.AutoSize = True
         Me.lblPchartProducts.BackColor = System.Drawing.Color.Transparent
+        Me.lblPchartProducts.ContextMenuStrip = Me.cmsEnquiry
         Me.lblPchartProducts.Font = New System.Drawing.Font("Verdana", 9.0!)
         Me.lblPchartProducts.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.lblPchartProducts.Location = New System.Drawing.Point(600, 60)

@@ -352,6 +352,8 @@ Partial Public Class frmDash_Org_Pro
         Dim lf_From, lf_To As DateTime
         Dim cls As New ClsConditionBuilder
         Try
+            lblPchartProducts.Text = "Closure"
+            ws_PieChartTitle_Lead = "Closure"
             clsApp.DatePeriod.Current.Month(lf_From, lf_To)
 
             Dim dt As DataTable
@@ -372,7 +374,7 @@ Partial Public Class frmDash_Org_Pro
             If dt.Rows.Count > 0 Then
                 If dt.Rows.Item(0).IsNull("Status") = True Then dt.Rows.Item(0).Item("Status") = " - No-Status - "
             End If
-            ucPcCustomers.DataSource = dt
+            ucPieChartProducts.DataSource = dt
             dt = Nothing : cls = Nothing
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")

@@ -416,6 +416,7 @@ Partial Public Class frmDash_Org
 
         Try
             lblPchartQuotation.Text = "Quotation Type ..."
+            ws_PieChartTitle_Quotation = "Quotation Type"
             Call clsApp.DatePeriod.Current.Month(dtpStartDate, dtpEndDate)
 
             ' ucPieChartQuotation is bound in turn to the type, brand and customer results. Those
@@ -497,6 +498,7 @@ Partial Public Class frmDash_Org
 
         Try
             lblPchartQuotation.Text = "Brand ..."
+            ws_PieChartTitle_Quotation = "Brand"
             Call clsApp.DatePeriod.Current.Month(dtpStartDate, dtpEndDate)
 
             ' Counting qdID rather than rows means a quotation without detail lines adds 0 to the
@@ -536,6 +538,7 @@ Partial Public Class frmDash_Org
 
         Try
             lblPchartQuotation.Text = "Customer ..."
+            ws_PieChartTitle_Quotation = "Customer"
             Call clsApp.DatePeriod.Current.Month(dtpStartDate, dtpEndDate)
 
             Dim strQuery As String = "select Customer.cusName as [Customer] , Count(QuotationHeader.qhID) AS [Count],0.01 AS [%] FROM QuotationHeader LEFT JOIN Customer on QuotationHeader.cusID= Customer.cusID"

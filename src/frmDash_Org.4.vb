@@ -71,6 +71,7 @@ Partial Public Class frmDash_Org
         Dim conBuilder As New ClsConditionBuilder
         Try
             lblPchartTeams.Text = "Team"
+            ws_PieChartTitle_Lead = "Team"
 
             DatePeriod.Current.Month(monthStart, monthEnd)
             Dim dt As DataTable

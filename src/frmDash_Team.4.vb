@@ -142,6 +142,7 @@ Partial Public Class frmDash_Team
             Me.Cursor = Cursors.WaitCursor
             lo_Criteria = New ClsConditionBuilder
             Me.lblPchartQuotation.Text = "Quotation Type ..."
+            ws_PieChartTitle_FollowUp = "Quotation Type"
             clsApp.DatePeriod.Current.Month(ld_StartDate, ld_EndDate)
             ' [%] is the same constant on every row. Nothing in this method computes it from
             ' Count.
@@ -229,6 +230,7 @@ Partial Public Class frmDash_Team
             lo_Criteria = New ClsConditionBuilder
 
             Me.lblPchartQuotation.Text = "Brand ..."
+            ws_PieChartTitle_FollowUp = "Brand"
 
             Dim ld_StartDate As DateTime
             Dim ld_EndDate As DateTime
@@ -275,6 +277,7 @@ Partial Public Class frmDash_Team
             Dim lo_Criteria As ClsConditionBuilder
             lo_Criteria = New ClsConditionBuilder
             Me.lblPchartQuotation.Text = "Customer ..."
+            ws_PieChartTitle_FollowUp = "Customer"
             Dim ld_StartDate As DateTime
             Dim ld_EndDate As DateTime
             clsApp.DatePeriod.Current.Month(ld_StartDate, ld_EndDate)
@@ -282,6 +285,8 @@ Partial Public Class frmDash_Team
                                          "FROM QuotationHeader LEFT JOIN Customer on QuotationHeader.cusID= Customer.cusID"
             lo_Criteria.BaseQuery = ls_Sql
 
+            lo_Criteria.Add("QuotationHeader.tID", ClsConditionBuilder.ComparisionOperator.Equals, _
+            ClsConditionBuilder.DataType.NumericType, Me.wl_Title_TeamID, Nothing, True)
             lo_Criteria.Add("qhDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ld_StartDate, ld_EndDate, True)
             ls_Sql = lo_Criteria.GetQuery()
 

@@ -132,6 +132,20 @@ Public Class DashboardTests
     End Sub
 
     <Fact>
+    Public Sub OrgProDashboard_ClosureRegroupsTheLeadChart_AndLeavesTheCustomers()
+        Dim lo_Form = OpenByMenu("mnuOrgReportDashboard", 4)
+        Try
+            AddWonLead(Tag())
+            Dim lo_Customers = Chart(lo_Form, "ucPcCustomers")
+            Ui.Run(Sub() DirectCast(Member(lo_Form, "tsmiClosure"), ToolStripMenuItem).PerformClick(), DialogResult.OK)
+            Assert.Contains(Chart(lo_Form, "ucPieChartProducts").Rows.Cast(Of DataRow)(), Function(r) CStr(r("Status")) = "Won")
+            Assert.Same(lo_Customers, Chart(lo_Form, "ucPcCustomers"))
+        Finally
+            CloseAll()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub OrgStdDashboard_ShowsTheMonthsQuotationsAndProducts()
         Dim lo_Form = OpenByMenu("mnuOrgReportDashboard", 3)
         Try
@@ -244,6 +258,19 @@ Public Class DashboardTests
             Dim lo_Rows = DrillDown(lo_Form, "lblDiscountAmount_DoubleClick")
             Assert.Equal("Prod " & ls_Tag, CStr(lo_Rows.Rows.Cast(Of DataRow)().Single()("Product Name")))
             Assert.Same(Chart(lo_Form, "ucPieChartQuotation"), Zoom(lo_Form, "tsmiZoom"))
+        Finally
+            CloseTeam(lo_Form, ll_tID)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TeamDashboard_CustomerChart_LeavesOutOtherTeamsQuotations()
+        Dim ls_Tag = Tag(), ll_tID As Long, lo_Form As Form = Nothing
+        Try
+            lo_Form = OpenTeamDashboard(ls_Tag, ll_tID)
+            AddQuotation(ls_Tag, clsDataStore.Access.InsertStatement("INSERT INTO Team (tName, empID, tIsActive) VALUES (@n, 1, 0)", {P("@n", "Other " & ls_Tag)}))
+            Ui.Run(Sub() DirectCast(Member(lo_Form, "tsmiCustomer"), ToolStripMenuItem).PerformClick(), DialogResult.OK)
+            Assert.Empty(Chart(lo_Form, "ucPieChartQuotation").Rows)
         Finally
             CloseTeam(lo_Form, ll_tID)
         End Try

@@ -1419,7 +1419,7 @@ Partial Public Class clsApp
                 End If
                 'here create a Dir path too show  file
                 If Not System.IO.Directory.Exists("C:\Temp\QT_DMS") Then
-                    System.IO.Directory.CreateDirectory("C:\Temp\QT_DMS")
+                    System.IO.Directory.CreateDirectory("C:\Temp\QT_DMS".Replace("\"c, IO.Path.DirectorySeparatorChar))
                 End If
                 ' The local copy in C:\Temp\QT_DMS is keyed by file name alone. When one exists it
                 ' is opened as is, and the stored file is not copied again.
@@ -1854,7 +1854,7 @@ Partial Public Class clsApp
                 ' when any of the three carries it.
                 If ls_UserID <> "Not Defined" And ls_Password <> "Not Defined" And ls_ServerPath <> "Not Defined" Then
                     If Not System.IO.Directory.Exists("C:\Temp\QT_DMS") Then
-                        System.IO.Directory.CreateDirectory("C:\Temp\QT_DMS")
+                        System.IO.Directory.CreateDirectory("C:\Temp\QT_DMS".Replace("\"c, IO.Path.DirectorySeparatorChar))
                     End If
 
                     If System.IO.File.Exists("C:\Temp\QT_DMS\" & ViewFileName) Then
@@ -2079,7 +2079,7 @@ Partial Public Class clsApp
 
                 If ls_UserID <> "Not Defined" And ls_Password <> "Not Defined" And ls_ServerPath <> "Not Defined" Then
                     If Not System.IO.Directory.Exists("C:\Temp\QT_DMS") Then
-                        System.IO.Directory.CreateDirectory("C:\Temp\QT_DMS")
+                        System.IO.Directory.CreateDirectory("C:\Temp\QT_DMS".Replace("\"c, IO.Path.DirectorySeparatorChar))
                     End If
                     Dim objFtpWebRequst As System.Net.FtpWebRequest
                     objFtpWebRequst = System.Net.WebRequest.Create(ls_ServerPath & "/" & "QT_DMS/" & "DMSTemp" & "/" & ls_ViewFileName)

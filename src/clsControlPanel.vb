@@ -189,7 +189,7 @@ Public Class clsControlPanel
         End If
 
         If Not System.IO.Directory.Exists("C:\Temp\QT_DMS") Then
-          System.IO.Directory.CreateDirectory("C:\Temp\QT_DMS")
+          System.IO.Directory.CreateDirectory("C:\Temp\QT_DMS".Replace("\"c, IO.Path.DirectorySeparatorChar))
         End If
 
         ' The local copy is keyed by file name only. An existing copy of that name is opened as is
@@ -643,7 +643,7 @@ ByVal FileName As String)
         ' settings prompt.
         If ls_UserID <> "Not Defined" And ls_Password <> "Not Defined" And ls_FTPSite <> "Not Defined" Then
           If Not System.IO.Directory.Exists("C:\Temp\QT_DMS") Then
-            System.IO.Directory.CreateDirectory("C:\Temp\QT_DMS")
+            System.IO.Directory.CreateDirectory("C:\Temp\QT_DMS".Replace("\"c, IO.Path.DirectorySeparatorChar))
           End If
 
           If System.IO.File.Exists("C:\Temp\QT_DMS\" & ViewFileName) Then

@@ -345,7 +345,7 @@ Partial Public Class frmCpNew
 				' The local folder must exist before File.Create, which does not create missing
 				' directories.
 				If System.IO.Directory.Exists("C:\Temp\QT_DMS") = False Then
-					System.IO.Directory.CreateDirectory("C:\Temp\QT_DMS")
+					System.IO.Directory.CreateDirectory("C:\Temp\QT_DMS".Replace("\"c, IO.Path.DirectorySeparatorChar))
 				End If
 
 				' No Method is set, so FtpWebRequest uses its default, a file download (RETR).

@@ -393,7 +393,7 @@ Public Class frmMonthlyReport
             ls_AppTempPath = "C:\Temp\QuotationTracker"
 
             If Not System.IO.Directory.Exists(ls_AppTempPath) Then
-                System.IO.Directory.CreateDirectory(ls_AppTempPath)
+                System.IO.Directory.CreateDirectory(ls_AppTempPath.Replace("\"c, IO.Path.DirectorySeparatorChar))
             End If
 
             ls_FileName = ls_AppTempPath & "\QT_" & ls_Name & "_" & ls_Date & "_" & ls_Time & ".xls"

@@ -260,7 +260,7 @@ Partial Public Class frmMyMIS
             rptExcelDirectory = "C:\Temp\QuotationTracker"
 
             If Not Directory.Exists(rptExcelDirectory) Then
-                Directory.CreateDirectory(rptExcelDirectory)
+                Directory.CreateDirectory(rptExcelDirectory.Replace("\"c, Path.DirectorySeparatorChar))
             End If
 
             ' The name follows the pattern QT_<node text>_<date>_<time>.xls, for example

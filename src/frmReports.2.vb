@@ -255,7 +255,7 @@ Partial Public Class frmReports
             If Not System.IO.Directory.Exists(ls_ExcelFilePath) Then
                 ' CreateDirectory also creates any missing parent folders, so C:\Temp does not
                 ' need to exist beforehand.
-                System.IO.Directory.CreateDirectory(ls_ExcelFilePath)
+                System.IO.Directory.CreateDirectory(ls_ExcelFilePath.Replace("\"c, IO.Path.DirectorySeparatorChar))
             End If
 
             'This is File Name of Excel
@@ -366,7 +366,7 @@ Partial Public Class frmReports
             ls_ExcelFilePath = "C:\Temp\QuotationTracker"
 
             If Not System.IO.Directory.Exists(ls_ExcelFilePath) Then
-                System.IO.Directory.CreateDirectory(ls_ExcelFilePath)
+                System.IO.Directory.CreateDirectory(ls_ExcelFilePath.Replace("\"c, IO.Path.DirectorySeparatorChar))
             End If
 
             'This is File Name of Excel
@@ -415,7 +415,7 @@ Partial Public Class frmReports
             ls_ExcelFilePath = "C:\Temp\QuotationTracker"
 
             If Not System.IO.Directory.Exists(ls_ExcelFilePath) Then
-                System.IO.Directory.CreateDirectory(ls_ExcelFilePath)
+                System.IO.Directory.CreateDirectory(ls_ExcelFilePath.Replace("\"c, IO.Path.DirectorySeparatorChar))
             End If
 
             'This is File Name of Excel

@@ -188,7 +188,7 @@ Public Class frmZoomDetails
             ' CreateDirectory also creates any missing parent folders, so one call covers a fresh
             ' machine.
             If Directory.Exists(folName) = False Then
-                Directory.CreateDirectory(folName)
+                Directory.CreateDirectory(folName.Replace("\"c, Path.DirectorySeparatorChar))
             End If
             ' The name has the form QT_<title>_<date>_<time>.xls, so a time of "10:05:30 AM"
             ' becomes "10_05_30 AM" in the name. The title is inserted as it is and must hold only

@@ -266,9 +266,7 @@ Public Class DashboardTests
     <Fact>
     Public Sub DrillDownGrid_ExportsToAnExcelFile()
         Session.Login()
-        ' The export folder is C:\Temp\QuotationTracker; here (no drive letters) the file calls take it relative to the
-        ' working folder with "/" for "\", so the folder a Windows machine has is made there.
-        IO.Directory.CreateDirectory("C:/Temp/QuotationTracker")
+        NoTempFolder()
         Dim ls_Tag = Tag()
         AddQuotation(ls_Tag)
         Dim lo_Zoom As New frmZoomDetails With {.pTitle = "Export " & ls_Tag, .pCanExportToExcel = True, .MdiParent = BasCommon.ow_Main,
@@ -276,8 +274,7 @@ Public Class DashboardTests
         Try
             Ui.Run(Sub() lo_Zoom.Show(), DialogResult.OK)
             Dim lo_Msgs = Ui.Run(Sub() Click(lo_Zoom, "tsbExportToExcel"), DialogResult.OK)
-            Dim ls_File = lo_Msgs.First(Function(m) m.StartsWith("Export Report|Data exported to Excel ! Filename: ")).Split({"Filename: "}, StringSplitOptions.None)(1)
-            Dim ls_Text = IO.File.ReadAllText(ls_File)
+            Dim ls_Text = IO.File.ReadAllText(ExportedFile(lo_Msgs, "Export Report"))
             Assert.Contains("Quot " & ls_Tag, ls_Text)
             Assert.Contains("1045", ls_Text)
         Finally

@@ -12,20 +12,25 @@ Public Class ReportsTests
     End Function
 
     <Fact>
-    Public Sub SmartReport_EmployeeReport_ShowsTheEmployeesInTheGrid()
+    Public Sub SmartReport_EmployeeReport_ShowsTheEmployeesInTheGrid_AndExportsThem()
+        NoTempFolder()
         Dim lo_Form = OpenByMenu("mnuOrgReport", "ObjFrmReports")
         Try
             Assert.Empty(SelectNode(lo_Form, "tvReports", "1001"))
             Dim lo_Grid = RpCtl(Of DataGridView)(lo_Form, "ultragrdReports")
             Dim ll_Employees = CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(*) FROM Employee"))
             Assert.Equal(ll_Employees, CLng(lo_Grid.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow)))
+            Dim lo_Msgs = Ui.Run(Sub() Invoke(lo_Form, "frmReports_KeyDown", lo_Form, New KeyEventArgs(Keys.Control Or Keys.E)), DialogResult.OK)
+            Assert.True(IO.File.Exists(ExportedFile(lo_Msgs, "Export Report")))
         Finally
             Ui.Run(Sub() lo_Form.Close())
         End Try
     End Sub
 
     <Fact>
-    Public Sub MIS_TypeWise_CountsThisMonthsQuotations()
+    Public Sub MIS_TypeWise_CountsThisMonthsQuotations_AndExportsThem()
+        NoTempFolder()
+        clsDataStore.Access.InsertStatement("INSERT INTO QuotationHeader (qhName, empID, qhDate, qhNetAmount, qhNo) VALUES (@n, 1, GETDATE(), 10, 1)", {New SqlClient.SqlParameter("@n", NewName("MIS"))})
         Dim lo_Form = OpenByMenu("mnuOrgMIS", "objfrmMyMIS_Org")
         Try
             Assert.Empty(SelectNode(lo_Form, "tvMIS", "1001"))
@@ -34,6 +39,7 @@ Public Class ReportsTests
             Dim lo_Grid = RpCtl(Of DataGridView)(lo_Form, "grdMIS")
             Assert.Equal("Count", lo_Grid.Columns(1).Name)
             Assert.Equal(If(ll_Quotes = 0, "", CStr(ll_Quotes)), RpCtl(Of TextBox)(lo_Form, "txtCount").Text)
+            Assert.True(IO.File.Exists(ExportedFile(Ui.Run(Sub() Click(lo_Form, "tsbExportToExcel"), DialogResult.OK), "QuotationTracker")))
         Finally
             Ui.Run(Sub() lo_Form.Close())
         End Try
@@ -93,13 +99,15 @@ Public Class ReportsTests
     End Sub
 
     <Fact>
-    Public Sub MonthlyReport_ShowsTheMonthOfANewLead()
+    Public Sub MonthlyReport_ShowsTheMonthOfANewLead_AndExportsIt()
+        NoTempFolder()
         clsDataStore.Access.InsertStatement("INSERT INTO Enquiry (enqName, empID, enqDate, enqAmount) VALUES (@n, 1, GETDATE(), 10)", {New SqlClient.SqlParameter("@n", NewName("Monthly"))})
         Dim lo_Form = OpenByMenu("mnuOrgMonthlyReport", "objfrmMonthlyReport_Org")
         Try
             Assert.Empty(Ui.Run(Sub() Click(lo_Form, "btnShow"), DialogResult.OK))
             Dim lo_Grid = RpCtl(Of DataGridView)(lo_Form, "ugMonthlyReport")
             Assert.Contains(lo_Grid.Rows.Cast(Of DataGridViewRow)(), Function(r) CStr(r.Cells("Month").Value) = Format(Today, "MMM yy"))
+            Assert.True(IO.File.Exists(ExportedFile(Ui.Run(Sub() Click(lo_Form, "tsbExportToExcel"), DialogResult.OK), "QuotationTracker")))
         Finally
             Ui.Run(Sub() lo_Form.Close())
         End Try

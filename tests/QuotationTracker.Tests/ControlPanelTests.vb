@@ -74,6 +74,23 @@ Public Class ControlPanelTests
     End Sub
 
     <Fact>
+    Public Sub QuotationReport_WithAValidName_IsCopiedIntoTheRptFolder()
+        Dim lo_Cp = OpenControlPanel()
+        Dim ls_File = Path.Combine(TempFolder(), "QT_Std_Quote_SQL.rpt")
+        Dim ls_Copy = Path.Combine(modConnection.sl_ApplicationPath, "rpt", "QT_Std_Quote_SQL.rpt")
+        File.WriteAllText(ls_File, "report")
+        Ctl(Of TextBox)(lo_Cp, "txtReportPath").Text = ls_File
+        Try
+            Assert.Contains("QuotationTracker|Report path Ok", Ui.Run(Sub() Press(lo_Cp, "btnVerifyReport"), DialogResult.OK))
+            Assert.Contains("QuotationTracker|Report replaced successfully", Ui.Run(Sub() Press(lo_Cp, "btnSaveReport"), DialogResult.OK))
+            Assert.Equal("report", File.ReadAllText(ls_Copy))
+        Finally
+            File.Delete(ls_Copy)
+            lo_Cp.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub QuotationNotes_AreSaved()
         Dim lo_Cp = OpenControlPanel()
         Dim ls_Note = "Thanks " & Guid.NewGuid().ToString("N").Substring(0, 8)

@@ -91,14 +91,14 @@ Partial Public Class frmQuotation
 
             wl_frmCustomer.ShowDialog()
 
-            ' A CustomerID of 0 unlinks the customer and hides its button. -1 leaves the current
-            ' link as it is. Any other value loads that customer and clears the error mark.
+            ' A CustomerID of -1 (Detach) unlinks the customer and hides its button. 0 (Close) leaves
+            ' the current link as it is. Any other value loads that customer and clears the error mark.
             Select Case wl_frmCustomer.CustomerID
-                Case Is = 0
+                Case Is = -1
                     wl_cusID = 0
                     btnCustomer.Visible = False
                     btnCustomer.Tag = ""
-                Case Is = -1
+                Case Is = 0
                 Case Else
                     Call wp_RetrieveBy_Customer(wl_frmCustomer.CustomerID)
                     errProvider.SetError(btnAddCustomer, "")

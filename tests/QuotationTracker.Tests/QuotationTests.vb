@@ -144,7 +144,7 @@ Public Class QuotationTests
     Public Sub Customer_IsLinkedThroughTheCustomerDialog()
         Dim lo_Form = OpenQuotation("mnuOrgQuotation", 4)
         Dim ls_Cus = Unique("QLink")
-        clsDataStore.Access.InsertStatement("INSERT INTO Customer (cusName, cusAddress, cusContactPerson, cusIsActive) VALUES (@n, 'Street 1', 'Ann', 1)", {New SqlParameter("@n", ls_Cus)})
+        Dim ll_Cus = clsDataStore.Access.InsertStatement("INSERT INTO Customer (cusName, cusAddress, cusContactPerson, cusIsActive) VALUES (@n, 'Street 1', 'Ann', 1)", {New SqlParameter("@n", ls_Cus)})
         Try
             Ui.Run(Sub() Click(lo_Form, "btnAddCustomer"), DialogResult.OK,
                    Sub(dlg)
@@ -155,6 +155,11 @@ Public Class QuotationTests
                    End Sub)
             Assert.Equal(ls_Cus, Ctl(Of TextBox)(lo_Form, "txtCusName").Text)
             Assert.Equal("Street 1", Ctl(Of TextBox)(lo_Form, "txtAddress").Text)
+            ' Close keeps the link, More > Unlink (Detach) drops it.
+            Ui.Run(Sub() Click(lo_Form, "btnAddCustomer"), DialogResult.OK, Sub(dlg) Click(dlg, "btnClose"))
+            Assert.Equal(ll_Cus, CLng(Member(lo_Form, "wl_cusID")))
+            Ui.Run(Sub() Click(lo_Form, "btnAddCustomer"), DialogResult.OK, Sub(dlg) Click(dlg, "tsmiDetach"))
+            Assert.Equal(0L, CLng(Member(lo_Form, "wl_cusID")))
         Finally
             lo_Form.Close()
         End Try

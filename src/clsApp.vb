@@ -796,11 +796,11 @@ Partial Public Class clsApp
                     Dim wClient = New System.Net.WebClient
 
                     strURL = URL
-                    strURL = strURL.Replace(UN, UserName)
-                    strURL = strURL.Replace(PWD, Password)
-                    strURL = strURL.Replace(sID, SenderName)
-                    strURL = strURL.Replace(MNO, ToMobileNo)
-                    strURL = strURL.Replace(MSG, ToSMSMessage)
+                    strURL = strURL.Replace(UN, Uri.EscapeDataString(UserName))
+                    strURL = strURL.Replace(PWD, Uri.EscapeDataString(Password))
+                    strURL = strURL.Replace(sID, Uri.EscapeDataString(SenderName))
+                    strURL = strURL.Replace(MNO, Uri.EscapeDataString(ToMobileNo))
+                    strURL = strURL.Replace(MSG, Uri.EscapeDataString(ToSMSMessage))
 
                     Dim rurl = strURL
                     Dim gc_Result As String
@@ -842,8 +842,8 @@ Partial Public Class clsApp
                         Dim wClient = New System.Net.WebClient
 
                         strURL = ws_CP_url
-                        strURL = strURL.Replace(MNO, MobileNo)
-                        strURL = strURL.Replace(MSG, SMSMessage)
+                        strURL = strURL.Replace(MNO, Uri.EscapeDataString(MobileNo))
+                        strURL = strURL.Replace(MSG, Uri.EscapeDataString(SMSMessage))
 
                         Dim rurl = strURL
                         Dim gc_Result As String
@@ -920,9 +920,9 @@ Partial Public Class clsApp
 
                     ' Substitution happens only here, so changed settings take effect only in a
                     ' new instance.
-                    ws_CP_url = ws_CP_url.Replace(ws_userness, UserName)
-                    ws_CP_url = ws_CP_url.Replace(ws_password, Password)
-                    ws_CP_url = ws_CP_url.Replace(ws_SenderId, SenderId)
+                    ws_CP_url = ws_CP_url.Replace(ws_userness, Uri.EscapeDataString(UserName))
+                    ws_CP_url = ws_CP_url.Replace(ws_password, Uri.EscapeDataString(Password))
+                    ws_CP_url = ws_CP_url.Replace(ws_SenderId, Uri.EscapeDataString(SenderId))
 
                 End Sub
             End Class
@@ -957,8 +957,8 @@ Partial Public Class clsApp
                         Dim wClient = New System.Net.WebClient
 
                         strURL = ws_CP_url
-                        strURL = strURL.Replace(MNO, MobileNo)
-                        strURL = strURL.Replace(MSG, SMSMessage)
+                        strURL = strURL.Replace(MNO, Uri.EscapeDataString(MobileNo))
+                        strURL = strURL.Replace(MSG, Uri.EscapeDataString(SMSMessage))
 
                         Dim rurl = strURL
                         Dim gc_Result As String
@@ -1028,9 +1028,9 @@ Partial Public Class clsApp
                     Dim ws_SenderId As String = "@sID@"
 
 
-                    ws_CP_url = ws_CP_url.Replace(ws_userness, UserName)
-                    ws_CP_url = ws_CP_url.Replace(ws_password, Password)
-                    ws_CP_url = ws_CP_url.Replace(ws_SenderId, SenderId)
+                    ws_CP_url = ws_CP_url.Replace(ws_userness, Uri.EscapeDataString(UserName))
+                    ws_CP_url = ws_CP_url.Replace(ws_password, Uri.EscapeDataString(Password))
+                    ws_CP_url = ws_CP_url.Replace(ws_SenderId, Uri.EscapeDataString(SenderId))
 
                 End Sub
 
@@ -1069,11 +1069,10 @@ Partial Public Class clsApp
                 Try
                     Dim wClient = New System.Net.WebClient
 
-                    ' Builds the wa.me chat link from the number and the message, both inserted as
-                    ' given, without encoding.
+                    ' Builds the wa.me chat link from the number and the message, the message encoded.
                     wsurl = "https://wa.me/"
                     wsurl = wsurl & ToMobileNo
-                    wsurl = wsurl & "/" & "?text=" & ToMessage
+                    wsurl = wsurl & "/" & "?text=" & Uri.EscapeDataString(ToMessage)
 
                     wp_ProcessInfo(wsurl)
 

@@ -110,12 +110,14 @@ Public Class SmtpSink
 
 End Class
 
-''' <summary>Answers every request on http://localhost:port/ with "OK" and records its path and query.</summary>
+''' <summary>Answers every request on http://localhost:port/ with "OK" and records its path and query, unescaped, and
+''' its query as the listener parses it (Queries).</summary>
 Public Class HttpSink
     Implements IDisposable
 
     Public ReadOnly Port As Integer
     Public ReadOnly Requests As New List(Of String)
+    Public ReadOnly Queries As New List(Of Specialized.NameValueCollection)
     Private ReadOnly wo_Listener As New HttpListener
 
     Public Sub New()
@@ -135,6 +137,7 @@ Public Class HttpSink
                 Dim lo_Context = wo_Listener.GetContext()
                 SyncLock Requests
                     Requests.Add(Uri.UnescapeDataString(lo_Context.Request.Url.PathAndQuery))
+                    Queries.Add(lo_Context.Request.QueryString)
                 End SyncLock
                 Dim lo_Bytes = Text.Encoding.ASCII.GetBytes("OK")
                 lo_Context.Response.OutputStream.Write(lo_Bytes, 0, lo_Bytes.Length)

@@ -232,6 +232,28 @@ Public Class ControlPanelTests
     End Sub
 
     <Fact>
+    Public Sub NewLead_SmsToTheCustomer_ReachesTheGatewayWhole()
+        Session.Login()
+        Using lo_Http As New HttpSink
+            clsDataStore.Access.UpdateStatement("UPDATE SystemSettingsChild SET sscText1 = @url, sscText2 = 'u', sscText3 = '', sscText4 = 'S', sscText5 = 'Sales', sscYesNo1 = @on WHERE sscID = 6",
+                                                {New SqlClient.SqlParameter("@url", "http://localhost:" & lo_Http.Port & "/sms?to=@mno@&text=@msg@"), New SqlClient.SqlParameter("@on", True)})
+            Dim lo_Form = LeadsTests.OpenLeads("Organization", 5)
+            Dim ls_Name = "SmsLead " & Guid.NewGuid().ToString("N").Substring(0, 8)
+            Ctl(Of TextBox)(lo_Form, "txtName").Text = ls_Name
+            Ctl(Of TextBox)(lo_Form, "txtMobileNo").Text = "9990003333"
+            Ctl(Of ComboBox)(lo_Form, "cboTeam").SelectedValue = 0L
+            Invoke(lo_Form, "cboTeam_SelectionChangeCommitted", Ctl(Of ComboBox)(lo_Form, "cboTeam"), EventArgs.Empty)
+            Ctl(Of ComboBox)(lo_Form, "cboEmpAssignedTo").SelectedValue = 1L
+            Ctl(Of CheckBox)(lo_Form, "chkCusSMS").Checked = True
+            Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK)
+            lo_Form.Close()
+            Dim ll_ID = CLng(clsDataStore.Access.GetSingleValue("SELECT enqID FROM Enquiry WHERE enqName = @n", {New SqlClient.SqlParameter("@n", ls_Name)}))
+            Assert.Equal("Thanks for your interest in our products & services." & vbNewLine & vbNewLine & "Your Reference No. is " & ll_ID & "." &
+                         vbNewLine & vbNewLine & "We will attend you shortly." & vbNewLine & "Sales", lo_Http.Queries.Single()("text"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SmsAndWhatsApp_WithoutAMobile_AreRefused()
         Session.Login()
         Dim lo_Sms As New frmSMS With {.SMSName = "C", .SMSMobile = "", .SMSMessage = "M", .p_CallingFrm = "Customer", .pCanSendSMS = False}

@@ -2,7 +2,7 @@
 Public Class LeadsTests
 
     ''' <summary>Opens the lead screen in a scope the way the main menu does (slot + CallingFrm, MDI child).</summary>
-    Private Shared Function OpenLeads(ByVal scope As String, Optional ByVal edition As Long = 3) As frmNewEnquiry
+    Friend Shared Function OpenLeads(ByVal scope As String, Optional ByVal edition As Long = 3) As frmNewEnquiry
         Session.Login()
         modLogin.lg_Edition = edition ' 3 is the edition frmWelcome sets; other tests change it
         Dim lo_Form As New frmNewEnquiry With {.CallingFrm = scope}

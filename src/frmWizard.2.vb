@@ -70,6 +70,7 @@ Partial Public Class frmWizard
                     If lvl_EmplCount = lvl_count Then Exit For
                     lvs_command = "INSERT INTO Employee(empName,empPassword,empLoginID,empAssignLeads,empShowNoTeam,empIsActive) VALUES('" & lvs_short.Replace("'", "''") & "'," & "'" & lvs_Team.Replace("'", "''") & "','" & lvs_Team.Replace("'", "''") & "'," & ClsValueParser.BooleanValue(True) & "," & ClsValueParser.BooleanValue(True) & "," & ClsValueParser.BooleanValue(True) & ")"
                     lvl_TMID = OTrans.InsertStatement(lvs_command)
+                    odt_Employee.Rows.Add(lvl_TMID)
                     ' Every wizard employee gets ProfID 13 first. The one picked as team leader is
                     ' changed to 14 below.
                     lvs_command = "UPDATE Employee SET ProfID = 13 WHERE empID = " & lvl_TMID

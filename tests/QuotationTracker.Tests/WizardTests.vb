@@ -12,7 +12,15 @@ Public Class WizardTests
         Ctl(Of TextBox)(lo_Wizard, "txtReEnterPassword").Text = "admin"
         Ctl(Of TextBox)(lo_Wizard, "txtProduct").Text = "Pump " & ls_Tag & ",250" & vbNewLine & "Valve " & ls_Tag
         Ctl(Of TextBox)(lo_Wizard, "txtRegion").Text = "North " & ls_Tag
+        Ctl(Of TextBox)(lo_Wizard, "txtEmployee").Text = "Ann" & ls_Tag & vbNewLine & "Bob" & ls_Tag
+        Ctl(Of RadioButton)(lo_Wizard, "rbTeam").Checked = True
+        Ctl(Of ComboBox)(lo_Wizard, "cboTM").SelectedIndex = 0
+        Ctl(Of TextBox)(lo_Wizard, "txtTeam").Text = "Team " & ls_Tag
         Assert.Empty(Ui.Run(Sub() Press(lo_Wizard, "btnFinish"), DialogResult.OK))
+        ' Both employees belong to the team: Ann as its owner (Team.empID), Bob as its member (TeamEmployee).
+        Dim ls_Team = "(SELECT tID FROM Team WHERE tName = 'Team " & ls_Tag & "')"
+        Assert.Equal("Ann" & ls_Tag, CStr(clsDataStore.Access.GetSingleValue("SELECT empName FROM Employee WHERE empID = (SELECT empID FROM Team WHERE tID = " & ls_Team & ")")))
+        Assert.Equal("Bob" & ls_Tag, CStr(clsDataStore.Access.GetSingleValue("SELECT empName FROM Employee WHERE empID = (SELECT empID FROM TeamEmployee WHERE tID = " & ls_Team & ")")))
         Assert.Equal(250D, CDec(clsDataStore.Access.GetSingleValue("SELECT ProdPrice FROM Product WHERE ProdName = 'Pump " & ls_Tag & "'")))
         Assert.Equal(1D, CDec(clsDataStore.Access.GetSingleValue("SELECT ProdPrice FROM Product WHERE ProdName = 'Valve " & ls_Tag & "'")))
         Assert.Equal(8L, CLng(clsDataStore.Access.GetSingleValue("SELECT usrpID FROM UsrChild WHERE usrcName = 'North " & ls_Tag & "'")))

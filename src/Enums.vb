@@ -399,19 +399,19 @@ End Enum
 Public Enum usrValues
     CustomerType = 1
     Source = 2
-    Priority = 3
+    Priority = 11
     Region = 8
-    LeadType = 14
-    LeadStage = 16
+    LeadType = 10
+    LeadStage = 12
 End Enum
 
 Public Enum EnmParent
     CustType = 1
     Source = 2
-    Priority = 3
+    Priority = 11
     Region = 8
-    LeadType = 14
-    Stage = 16
+    LeadType = 10
+    Stage = 12
 End Enum
 
 #End Region

@@ -1557,7 +1557,7 @@ Public Class frmAssgin
         Try
 
 
-            ls_sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 3 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
+            ls_sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 11 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
             Me.cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_sql)
             Me.cboSearchValue.ValueMember = "usrcID"
             Me.cboSearchValue.DisplayMember = "usrcName"
@@ -1574,7 +1574,7 @@ Public Class frmAssgin
         Try
 
 
-            ls_sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 16 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
+            ls_sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 12 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
             Me.cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_sql)
             Me.cboSearchValue.ValueMember = "usrcID"
             Me.cboSearchValue.DisplayMember = "usrcName"
@@ -1771,7 +1771,7 @@ Public Class frmAssgin
         Try
 
 
-            ls_sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 14 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
+            ls_sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 10 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
             Me.cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_sql)
             Me.cboSearchValue.ValueMember = "usrcID"
             Me.cboSearchValue.DisplayMember = "usrcName"

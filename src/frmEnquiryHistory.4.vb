@@ -117,7 +117,7 @@ Partial Public Class frmEnquiryHistory
         Try
             Dim ls_SQL As String
             ' usrChild holds several lookup lists told apart by usrpID. This method reads list 1,
-            ' and the sibling methods read lists 8, 14, 2, 3 and 16.
+            ' and the sibling methods read lists 8, 10, 2, 11 and 12.
             ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 1 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
 
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
@@ -160,7 +160,7 @@ Partial Public Class frmEnquiryHistory
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim ls_SQL As String
-            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 14 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
+            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 10 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
 
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
             cboSearchValue.ValueMember = "usrcID"
@@ -202,7 +202,7 @@ Partial Public Class frmEnquiryHistory
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim ls_SQL As String
-            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 3 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
+            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 11 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
 
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
             cboSearchValue.ValueMember = "usrcID"
@@ -223,7 +223,7 @@ Partial Public Class frmEnquiryHistory
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim ls_SQL As String
-            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 16 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
+            ls_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 12 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
 
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
             cboSearchValue.ValueMember = "usrcID"

@@ -1429,7 +1429,7 @@ Public Class frmEnquiryStatus
         Me.Cursor = Cursors.WaitCursor
         Try
 
-            Dim ls_sql As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 3 & _
+            Dim ls_sql As String = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 11 & _
                                  " AND usrcIsActive = " & BooleanValue(True) & _
                                "  ORDER BY usrcName"
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_sql)
@@ -1446,7 +1446,7 @@ Public Class frmEnquiryStatus
         Try
             Dim ls_sql As String
 
-            ls_sql = "SELECT usrcID, usrcName from usrChild Where usrpID = " & 14 & _
+            ls_sql = "SELECT usrcID, usrcName from usrChild Where usrpID = " & 10 & _
                                                  "" & " AND usrcIsActive = " & BooleanValue(True) & " ORDER BY usrcName ASC"
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_sql)
 
@@ -1464,7 +1464,7 @@ Public Class frmEnquiryStatus
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim ls_sql As String
-            ls_sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 16 & _
+            ls_sql = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 12 & _
                                  " AND usrcIsActive = " & BooleanValue(True) & _
                                "  ORDER BY usrcName"
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_sql)

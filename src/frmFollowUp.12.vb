@@ -233,7 +233,7 @@ Partial Public Class frmFollowUp
         Try
             Dim ls_SQL As String
             ' Each usrChild list is picked out by usrpID. This loader uses 1; region, source,
-            ' priority, lead type and stage use 8, 2, 3, 14 and 16. Only active rows are loaded,
+            ' priority, lead type and stage use 8, 2, 11, 10 and 12. Only active rows are loaded,
             ' sorted by name.
             ls_SQL = "SELECT usrcID,usrcName FROM usrChild " & _
                   "WHERE usrpID= " & 1 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & _
@@ -272,7 +272,7 @@ Partial Public Class frmFollowUp
         Try
             Dim ls_SQL As String
             ls_SQL = "SELECT usrcID,usrcName FROM usrChild " & _
-                     "WHERE usrpID= " & 14 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & _
+                     "WHERE usrpID= " & 10 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & _
                      "  ORDER BY usrcName"
             Me.cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
             Me.cboSearchValue.ValueMember = "usrcID"
@@ -307,7 +307,7 @@ Partial Public Class frmFollowUp
         Try
             Dim ls_SQL As String
             ls_SQL = "SELECT usrcID,usrcName FROM usrChild " & _
-                  "WHERE usrpID= " & 3 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & _
+                  "WHERE usrpID= " & 11 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & _
                   "  ORDER BY usrcName"
 
             Me.cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
@@ -325,7 +325,7 @@ Partial Public Class frmFollowUp
         Try
             Dim ls_SQL As String
             ls_SQL = "SELECT usrcID,usrcName FROM usrChild " & _
-                  "WHERE usrpID= " & 16 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & _
+                  "WHERE usrpID= " & 12 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & _
                   "  ORDER BY usrcName"
 
             Me.cboSearchValue.DataSource = clsDataStore.Access.FillStatement(ls_SQL)

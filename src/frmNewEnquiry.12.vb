@@ -196,7 +196,7 @@ Partial Public Class frmNewEnquiry
     Private Sub wp_Fill_Combo_PriorityType()
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim _Str As String = "SELECT usrcID, usrcName from usrChild Where usrpID = " & 3 & "" & _
+            Dim _Str As String = "SELECT usrcID, usrcName from usrChild Where usrpID = " & 11 & "" & _
                             " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "" & _
                             " ORDER BY usrcName ASC"
 
@@ -218,7 +218,7 @@ Partial Public Class frmNewEnquiry
     Private Sub wp_Fill_Combo_LeadStage()
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim _Str As String = "SELECT usrcID, usrcName from usrChild Where usrpID = " & 16 & "" & _
+            Dim _Str As String = "SELECT usrcID, usrcName from usrChild Where usrpID = " & 12 & "" & _
                             " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "" & _
                             " ORDER BY usrcName ASC"
 
@@ -240,7 +240,7 @@ Partial Public Class frmNewEnquiry
     Private Sub wp_Fill_Combo_LeadType()
         Me.Cursor = Cursors.WaitCursor
         Try
-            Dim _Str As String = "SELECT usrcID, usrcName from usrChild Where usrpID = " & 14 & "" & _
+            Dim _Str As String = "SELECT usrcID, usrcName from usrChild Where usrpID = " & 10 & "" & _
                             " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "" & _
                             " ORDER BY usrcName ASC"
             Me.cboEnqType.DataSource = clsDataStore.Access.FillStatement(_Str)

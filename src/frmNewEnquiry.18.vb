@@ -656,7 +656,7 @@ Partial Public Class frmNewEnquiry
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim lp_SQL As String
-            lp_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 14 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
+            lp_SQL = "SELECT usrcID,usrcName FROM usrChild WHERE usrpID= " & 10 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & "  ORDER BY usrcName"
 
             cboSearchValue.DataSource = clsDataStore.Access.FillStatement(lp_SQL)
             cboSearchValue.ValueMember = "usrcID"

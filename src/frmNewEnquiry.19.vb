@@ -127,7 +127,7 @@ Partial Public Class frmNewEnquiry
         Try
             ' Reloads the enquiry type list so that types added in the parameter form become
             ' selectable here.
-            wp_RefreshComboBox(eUsrParent.EnquiryType)
+            wp_RefreshComboBox(6)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try

@@ -341,19 +341,19 @@ Partial Public Class frmNewEnquiry
                     Me.cboSource.ValueMember = "usrcID"
                     If cboSource.Items.Count > 0 Then Me.cboSource.SelectedIndex = -1
                 Case 4
-                    ls_SQL = "SELECT usrcID, usrcName from usrChild Where usrpID = " & 3 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName ASC"
+                    ls_SQL = "SELECT usrcID, usrcName from usrChild Where usrpID = " & 11 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName ASC"
                     Me.cboPriority.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
                     Me.cboPriority.DisplayMember = "usrcName"
                     Me.cboPriority.ValueMember = "usrcID"
                     If cboPriority.Items.Count > 0 Then Me.cboPriority.SelectedIndex = -1
                 Case 5
-                    ls_SQL = "SELECT usrcID, usrcName from usrChild Where usrpID = " & 16 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName ASC"
+                    ls_SQL = "SELECT usrcID, usrcName from usrChild Where usrpID = " & 12 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName ASC"
                     Me.cboEnqStage.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
                     Me.cboEnqStage.DisplayMember = "usrcName"
                     Me.cboEnqStage.ValueMember = "usrcID"
                     If cboEnqStage.Items.Count > 0 Then Me.cboEnqStage.SelectedIndex = -1
                 Case 6
-                    ls_SQL = "SELECT usrcID, usrcName from usrChild Where usrpID = " & 14 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName ASC"
+                    ls_SQL = "SELECT usrcID, usrcName from usrChild Where usrpID = " & 10 & " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & " ORDER BY usrcName ASC"
                     Me.cboEnqType.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
                     Me.cboEnqType.DisplayMember = "usrcName"
                     Me.cboEnqType.ValueMember = "usrcID"

@@ -1363,7 +1363,7 @@ Public Class frmReOpenEnquiry
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim sqry As String = "SELECT usrcID,usrcName FROM usrChild" & _
-                    " WHERE usrpID= " & 3 & _
+                    " WHERE usrpID= " & 11 & _
                     " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & _
                      "  ORDER BY usrcName"
             Me.cboSearchValue.DataSource = clsDataStore.Access.FillStatement(sqry)
@@ -1379,7 +1379,7 @@ Public Class frmReOpenEnquiry
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim sQry As String = "SELECT usrcID,usrcName FROM usrChild" & _
-                    " WHERE usrpID= " & 16 & _
+                    " WHERE usrpID= " & 12 & _
                     " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & _
                      "  ORDER BY usrcName"
             Me.cboSearchValue.DataSource = clsDataStore.Access.FillStatement(sQry)
@@ -1396,7 +1396,7 @@ Public Class frmReOpenEnquiry
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim SQry As String = "SELECT usrcID, usrcName from usrChild" & _
-                                 " Where usrpID = " & 14 & _
+                                 " Where usrpID = " & 10 & _
                                  " AND usrcIsActive = " & ClsValueParser.BooleanValue(True) & _
                                  " ORDER BY usrcName ASC"
             Me.cboSearchValue.DataSource = clsDataStore.Access.FillStatement(SQry)

@@ -14,19 +14,20 @@ Public Module modLogin
     ''' <summary>Maximum number of records a trial copy may save ("25 Trial Entries").</summary>
     Public Const log_DataLock As Integer = 25
 
-    ''' <summary>usrParent.usrpID of each user-maintained code list.</summary>
+    ''' <summary>usrParent.usrpID of each user-maintained code list, among the IDs that frmParameter's edition lists
+    ''' leave in: 9 to 12 in every edition, 4 in 1, 2, 3 and 6, 2 in 2 and 3, 1, 8 and 17 in 4, 5 and 7, 18 to 20 in 5.</summary>
     Public Enum eUsrParent
         CustomerType = 1
         EnquirySource = 2
         Source = 2
-        EnquiryPriority = 3
-        Priority = 3
-        FollowupType = 4
+        EnquiryPriority = 11
+        Priority = 11
+        FollowupType = 13
         Region = 8
-        AttachmentType = 13
-        EnquiryType = 14
-        EnquiryStage = 16
-        LeadStage = 16
+        AttachmentType = 4
+        EnquiryType = 10
+        EnquiryStage = 12
+        LeadStage = 12
         QuotationType = 17
         ProductType = 18
         TeamType = 19

@@ -500,9 +500,9 @@ INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (1, 'Customer Type')
 GO
 INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (2, 'Lead Source')
 GO
-INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (3, 'Lead Priority')
+INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (3, 'FTP Type')
 GO
-INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (4, 'Follow-up Type')
+INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (4, 'Attachment Type')
 GO
 INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (5, 'Payment Mode')
 GO
@@ -514,19 +514,19 @@ INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (8, 'Region')
 GO
 INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (9, 'Contact Designation')
 GO
-INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (10, 'Link Type')
+INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (10, 'Lead Type')
 GO
-INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (11, 'FTP Type')
+INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (11, 'Lead Priority')
 GO
-INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (12, 'Employee Leaving Reason')
+INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (12, 'Lead Stage')
 GO
-INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (13, 'Attachment Type')
+INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (13, 'Follow-up Type')
 GO
-INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (14, 'Lead Type')
+INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (14, 'Link Type')
 GO
 INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (15, 'Other')
 GO
-INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (16, 'Lead Stage')
+INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (16, 'Employee Leaving Reason')
 GO
 INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (17, 'Quotation Type')
 GO

@@ -160,8 +160,8 @@ Public Class MasterTests
     Public Sub Priority_AndLeadStage_AreSetOnALead()
         Session.Login()
         Dim ll_Enq = DbInsert("INSERT INTO Enquiry (enqName, empID, enqDate) VALUES (@p0, 1, GETDATE())", NewName("Lead"))
-        Dim ll_Pri = DbInsert("INSERT INTO usrChild (usrpID, usrcName, usrcIsActive) VALUES (3, @p0, 1)", NewName("Hot"))
-        Dim ll_Stage = DbInsert("INSERT INTO usrChild (usrpID, usrcName, usrcIsActive) VALUES (16, @p0, 1)", NewName("Demo"))
+        Dim ll_Pri = DbInsert("INSERT INTO usrChild (usrpID, usrcName, usrcIsActive) VALUES (11, @p0, 1)", NewName("Hot"))
+        Dim ll_Stage = DbInsert("INSERT INTO usrChild (usrpID, usrcName, usrcIsActive) VALUES (12, @p0, 1)", NewName("Demo"))
         Dim lo_Pri As New frmPriority With {.EnquiryID = ll_Enq}
         Ui.Run(Sub() lo_Pri.ShowDialog(), DialogResult.OK,
                Sub(dlg)

@@ -15,24 +15,25 @@ Public Module modLogin
     Public Const log_DataLock As Integer = 25
 
     ''' <summary>usrParent.usrpID of each user-maintained code list, among the IDs that frmParameter's edition lists
-    ''' leave in: 9 to 12 in every edition, 4 in 1, 2, 3 and 6, 2 in 2 and 3, 1, 8 and 17 in 4, 5 and 7, 18 to 20 in 5.</summary>
-    Public Enum eUsrParent
-        CustomerType = 1
-        EnquirySource = 2
-        Source = 2
-        EnquiryPriority = 11
-        Priority = 11
-        FollowupType = 13
-        Region = 8
-        AttachmentType = 4
-        EnquiryType = 10
-        EnquiryStage = 12
-        LeadStage = 12
-        QuotationType = 17
-        ProductType = 18
-        TeamType = 19
-        Designation = 20
-    End Enum
+    ''' leave in: 9 to 12 in every edition, 4 in 1, 2, 3 and 6, 2 in 2 and 3, 1, 8 and 17 in 4, 5 and 7, 18 to 20 in 5.
+    ''' Long constants, not an Enum: usrpID is BIGINT, and Mono's ComboBox selects a SelectedValue only of its own type.</summary>
+    Public NotInheritable Class eUsrParent
+        Public Const CustomerType As Long = 1
+        Public Const EnquirySource As Long = 2
+        Public Const Source As Long = 2
+        Public Const EnquiryPriority As Long = 11
+        Public Const Priority As Long = 11
+        Public Const FollowupType As Long = 13
+        Public Const Region As Long = 8
+        Public Const AttachmentType As Long = 4
+        Public Const EnquiryType As Long = 10
+        Public Const EnquiryStage As Long = 12
+        Public Const LeadStage As Long = 12
+        Public Const QuotationType As Long = 17
+        Public Const ProductType As Long = 18
+        Public Const TeamType As Long = 19
+        Public Const Designation As Long = 20
+    End Class
 
     ''' <summary>SystemSettingsChild.sscID of each settings row.</summary>
     Public Enum eSystemSettingsChild

@@ -179,6 +179,31 @@ Public Class MasterTests
     End Sub
 
     <Fact>
+    Public Sub LeadStage_AddOpensTheParameterMasterOnLeadStage_AndRefreshListsTheNewStage()
+        Session.Login()
+        modLogin.lg_Edition = 5 ' an edition whose follow-up screen shows the lead stage button
+        Dim ll_Enq = DbInsert("INSERT INTO Enquiry (enqName, empID, enqDate) VALUES (@p0, 1, GETDATE())", NewName("Lead"))
+        Dim ls_Name = NewName("Stage")
+        Ui.Run(Sub() Call New frmLeadStage With {.EnquiryID = ll_Enq}.ShowDialog(), DialogResult.OK, Sub(dlg) dlg.BeginInvoke(New Action(Sub() Click(dlg, "btnAddStage"))))
+        Dim lo_Para = ObjectForm.ObjFrmParameter
+        Try
+            Assert.Equal(eUsrParent.LeadStage, CLng(DirectCast(Member(lo_Para, "cboParaType"), ComboBox).SelectedValue))
+            SetText(lo_Para, "TxtParameterName", ls_Name)
+            Assert.Contains("QuotationTracker|Parameter Saved.", Ui.Run(Sub() Click(lo_Para, "btnSave"), DialogResult.OK))
+        Finally
+            lo_Para.Close()
+        End Try
+        Dim lo_Names As New List(Of String)
+        Ui.Run(Sub() Call New frmLeadStage With {.EnquiryID = ll_Enq}.ShowDialog(), DialogResult.OK,
+               Sub(dlg)
+                   Click(dlg, "btnRefreshStage")
+                   lo_Names.AddRange(DirectCast(Member(dlg, "cboStage"), ComboBox).Items.Cast(Of DataRowView)().Select(Function(r) CStr(r("usrcName"))))
+                   dlg.Close()
+               End Sub)
+        Assert.Contains(ls_Name, lo_Names)
+    End Sub
+
+    <Fact>
     Public Sub UpdateLastNo_ChangesTheSelectedNumber()
         Dim lo_Form = OpenChild(New frmUpdateLastNo)
         Try

@@ -160,8 +160,8 @@ Public Class MasterTests
     Public Sub Priority_AndLeadStage_AreSetOnALead()
         Session.Login()
         Dim ll_Enq = DbInsert("INSERT INTO Enquiry (enqName, empID, enqDate) VALUES (@p0, 1, GETDATE())", NewName("Lead"))
-        Dim ll_Pri = DbInsert("INSERT INTO usrChild (usrpID, usrcName, usrcIsActive) VALUES (3, @p0, 1)", NewName("Hot"))
-        Dim ll_Stage = DbInsert("INSERT INTO usrChild (usrpID, usrcName, usrcIsActive) VALUES (16, @p0, 1)", NewName("Demo"))
+        Dim ll_Pri = DbInsert("INSERT INTO usrChild (usrpID, usrcName, usrcIsActive) VALUES (11, @p0, 1)", NewName("Hot"))
+        Dim ll_Stage = DbInsert("INSERT INTO usrChild (usrpID, usrcName, usrcIsActive) VALUES (12, @p0, 1)", NewName("Demo"))
         Dim lo_Pri As New frmPriority With {.EnquiryID = ll_Enq}
         Ui.Run(Sub() lo_Pri.ShowDialog(), DialogResult.OK,
                Sub(dlg)
@@ -176,6 +176,31 @@ Public Class MasterTests
                End Sub)
         Assert.Equal(ll_Pri, CLng(DbValue("SELECT enqPriority_usrcID FROM Enquiry WHERE enqID = @p0", ll_Enq)))
         Assert.Equal(ll_Stage, CLng(DbValue("SELECT enqStage_usrcID FROM Enquiry WHERE enqID = @p0", ll_Enq)))
+    End Sub
+
+    <Fact>
+    Public Sub LeadStage_AddOpensTheParameterMasterOnLeadStage_AndRefreshListsTheNewStage()
+        Session.Login()
+        modLogin.lg_Edition = 5 ' an edition whose follow-up screen shows the lead stage button
+        Dim ll_Enq = DbInsert("INSERT INTO Enquiry (enqName, empID, enqDate) VALUES (@p0, 1, GETDATE())", NewName("Lead"))
+        Dim ls_Name = NewName("Stage")
+        Ui.Run(Sub() Call New frmLeadStage With {.EnquiryID = ll_Enq}.ShowDialog(), DialogResult.OK, Sub(dlg) dlg.BeginInvoke(New Action(Sub() Click(dlg, "btnAddStage"))))
+        Dim lo_Para = ObjectForm.ObjFrmParameter
+        Try
+            Assert.Equal(eUsrParent.LeadStage, CLng(DirectCast(Member(lo_Para, "cboParaType"), ComboBox).SelectedValue))
+            SetText(lo_Para, "TxtParameterName", ls_Name)
+            Assert.Contains("QuotationTracker|Parameter Saved.", Ui.Run(Sub() Click(lo_Para, "btnSave"), DialogResult.OK))
+        Finally
+            lo_Para.Close()
+        End Try
+        Dim lo_Names As New List(Of String)
+        Ui.Run(Sub() Call New frmLeadStage With {.EnquiryID = ll_Enq}.ShowDialog(), DialogResult.OK,
+               Sub(dlg)
+                   Click(dlg, "btnRefreshStage")
+                   lo_Names.AddRange(DirectCast(Member(dlg, "cboStage"), ComboBox).Items.Cast(Of DataRowView)().Select(Function(r) CStr(r("usrcName"))))
+                   dlg.Close()
+               End Sub)
+        Assert.Contains(ls_Name, lo_Names)
     End Sub
 
     <Fact>

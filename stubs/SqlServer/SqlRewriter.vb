@@ -565,7 +565,8 @@ Public Class SqlRewriter
                     If ls_Type.StartsWith("CHAR") Then
                         lo_It.IsText = True
                         If ll_Style >= 0 Then
-                            ls_Text = "DATE_FORMAT(" & R(1) & ", '" & StyleFormat(ll_Style) & "')"
+                            ' A string that is no date ('10:30 AM', '') is kept as it is, as SQL Server keeps a string operand.
+                            ls_Text = "IFNULL(DATE_FORMAT(" & R(1) & ", '" & StyleFormat(ll_Style) & "'), " & R(1) & ")"
                             If ls_Type.Length > 4 Then ls_Text = "LEFT(" & ls_Text & ", " & ls_Type.Substring(5).TrimEnd(")"c) & ")"
                         Else
                             ls_Text = "CAST(" & R(1) & " AS " & ls_Type & ")"

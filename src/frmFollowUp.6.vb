@@ -131,6 +131,7 @@ Partial Public Class frmFollowUp
             ' CInt limits the lead number to the Integer range, even though wl_enqID is a Long. A
             ' larger value raises an overflow, and the Catch below reports it.
             wl_enqID = CInt(grdEnquiry.Item("Lead No", grdEnquiry.CurrentRow.Index).Value) 'To Store Enquiry Id // As the Same Form is Called Twice // Dynamic
+            wp_Retrieve()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")

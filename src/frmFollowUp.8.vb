@@ -472,6 +472,8 @@ Partial Public Class frmFollowUp
             End If
             frmFollowup.dt_FollowUpDeatil = dt_FollowUpDetail
             frmFollowup.Text = "Followup Details: " & grdEnquiry.Item("Name", grdEnquiry.CurrentRow.Index).Value
+            frmFollowup.SetFollowupID = grdFollowUp.CurrentRow.Cells("fupID").Value
+            frmFollowup.pEnquiryID = wl_enqID
             frmFollowup.SetEditMode = True
             frmFollowup.ShowDialog()
         Catch ex As Exception
@@ -484,9 +486,9 @@ Partial Public Class frmFollowUp
             'Do you wish to delete followup from the grid
             Dim wr_Row As DataRow
             Dim ll_StaticID As Long
-            ' This requires a current row in grdFollowUp and fupStaticID as the primary key of
+            ' This requires a current row in grdFollowUp and fupID as the primary key of
             ' dt_FollowUpDetail.
-            ll_StaticID = grdFollowUp.CurrentRow.Cells("fupStaticID").Value
+            ll_StaticID = grdFollowUp.CurrentRow.Cells("fupID").Value
             wr_Row = dt_FollowUpDetail.Rows.Find(ll_StaticID) ' Find static id in datsource
 
             ' The database delete runs first. If it throws, the row stays in the table and in the

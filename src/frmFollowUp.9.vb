@@ -13,6 +13,7 @@ Partial Public Class frmFollowUp
                 ' A non-numeric, null or out-of-Int32 value throws and leaves wl_enqID at its
                 ' previous lead.
                 wl_enqID = CInt(Me.grdEnquiry.Item("Lead No", Me.grdEnquiry.CurrentRow.Index).Value)
+                wp_Retrieve()
             End If
 
         Catch ex As Exception

@@ -333,7 +333,7 @@ Public Class frmFollowupDetails
                 Else
                     With dt_followup
                         .Rows(index)("Lead No") = wl_EnquiryID
-                        .Rows(index)("Followup Due Date") = Format(dtpNextFupDate.Value.Date, "dd/MM/yyyy")
+                        .Rows(index)("Followup Due Date") = dtpNextFupDate.Value.Date
                         .Rows(index)("Next Followup Time") = dtpNextFupTime.Value.ToShortTimeString
                         .Rows(index)("Followup Details") = Trim(txtFupRemarks.Text.Replace("'", "''"))
                     End With
@@ -389,13 +389,13 @@ Public Class frmFollowupDetails
             '--- Assigning Values ---
             '--- tabFollowup ---
             dtpFupDate.Text = drFollowups.Item("fupDate")
-            dtpFupTime.Text = drFollowups.Item("fupTime")
+            dtpFupTime.Value = Date.Parse(drFollowups.Item("fupTime"))
             wp_SetCboType(drFollowups.Item("fupType_usrcID"))
 
             txtFupRemarks.Text = drFollowups.Item("fupRemarks")
 
             dtpNextFupDate.Value = drFollowups.Item("fupNextDate")
-            dtpNextFupTime.Text = drFollowups.Item("fupNextTime")
+            dtpNextFupTime.Value = Date.Parse(drFollowups.Item("fupNextTime"))
             txtNextFupRemarks.Text = drFollowups.Item("fupNextRemarks")
 
             chkRemindme.Checked = drFollowups.Item("enqIsReminderNeeded")

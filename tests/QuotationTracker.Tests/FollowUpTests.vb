@@ -6,8 +6,8 @@ Public Class FollowUpTests
 
     ''' <summary>Writes a lead the way the lead screen does (Enquiry row); empID 0 leaves it unassigned.</summary>
     Private Shared Function NewLead(ByVal ps_Name As String, Optional ByVal pl_EmpID As Long = 1, Optional ByVal pl_Status As Long = 0) As Long
-        Return clsDataStore.Access.InsertStatement("INSERT INTO Enquiry (enqName, empID, tID, enqDate, enqStatus_syscID) VALUES (@name, @emp, 0, @date, @status)",
-            {New SqlParameter("@name", ps_Name), New SqlParameter("@emp", pl_EmpID), New SqlParameter("@date", Today.AddDays(-10)), New SqlParameter("@status", pl_Status)})
+        Return clsDataStore.Access.InsertStatement("INSERT INTO Enquiry (enqName, empID, tID, enqDate, enqTime, enqStatus_syscID) VALUES (@name, @emp, 0, @date, @time, @status)",
+            {New SqlParameter("@name", ps_Name), New SqlParameter("@time", "10:30 AM"), New SqlParameter("@emp", pl_EmpID), New SqlParameter("@date", Today.AddDays(-10)), New SqlParameter("@status", pl_Status)})
     End Function
 
     ''' <summary>An active employee who may be given leads.</summary>
@@ -76,6 +76,39 @@ Public Class FollowUpTests
             Assert.Equal({"QuotationTracker|Followup Saved"}, lo_Msgs)
             Assert.Equal(ls_Name & " called", CStr(Value("SELECT fupRemarks FROM Followup WHERE enqID = @id", ll_ID)))
             Assert.Equal(Today.AddDays(3), CDate(Value("SELECT enqNextFupDate FROM Enquiry WHERE enqID = @id", ll_ID)).Date)
+        Finally
+            lo_Form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FollowUp_PickedLeadLoads_AndItsFollowUpIsEditedAndDeleted()
+        Dim ls_A = Unique("FupA"), ls_B = Unique("FupB")
+        Dim ll_A = NewLead(ls_A), ll_B = NewLead(ls_B)
+        clsDataStore.Access.InsertStatement("INSERT INTO Followup (enqID, empID, fupDate, fupTime, fupRemarks, fupNextDate, fupNextTime) VALUES (@id, 1, @date, '10:30 AM', 'called', @date, '11:00 AM')",
+            {New SqlParameter("@id", ll_A), New SqlParameter("@date", Today.AddDays(-2))})
+        Dim lo_Form = Open(New frmFollowUp With {.CallingFrm = "My"}, 2)
+        Dim lo_Grid = Grid(lo_Form, "grdEnquiry"), lo_Fups = Grid(lo_Form, "grdFollowUp")
+        Dim lo_Pick = Sub(ll_ID As Long) Invoke(lo_Form, "grdEnquiry_CellClick", lo_Grid, New DataGridViewCellEventArgs(0, SelectRow(lo_Grid, "Lead No", ll_ID).Index))
+        Try
+            Assert.Empty(Ui.Run(Sub() lo_Pick(ll_A), DialogResult.OK))
+            Assert.Equal({ls_A, "10:30"}, {DirectCast(Member(lo_Form, "txtName"), TextBox).Text, DirectCast(Member(lo_Form, "txtEnqTime"), TextBox).Text})
+            Assert.Equal("called", CStr(lo_Fups.Rows.Cast(Of DataGridViewRow)().Single().Cells("fupRemarks").Value))
+            Dim ls_Shown = ""
+            Dim lo_Msgs = Ui.Run(Sub() Click(lo_Form, "btnFollowUpEdit"), DialogResult.OK,
+                   Sub(dlg)
+                       ls_Shown = DirectCast(Member(dlg, "txtFupRemarks"), TextBox).Text
+                       DirectCast(Member(dlg, "txtFupRemarks"), TextBox).Text = "called again"
+                       Later(dlg, "btnSave")
+                   End Sub)
+            Assert.Equal({"QuotationTracker|Followup Saved"}, lo_Msgs)
+            Assert.Equal("called", ls_Shown)
+            Assert.Equal("called again", CStr(Value("SELECT fupRemarks FROM Followup WHERE enqID = @id", ll_A)))
+            Assert.Equal({"Delete Followup|Do you wish to delete selected Followup ?", "QuotationTracker|Followup Deleted"}, Ui.Run(Sub() Click(lo_Form, "btnFollowUpDelete"), DialogResult.Yes))
+            Assert.Equal(0, lo_Fups.Rows.Count)
+            Assert.Equal(0L, CLng(Value("SELECT COUNT(*) FROM Followup WHERE enqID = @id", ll_A)))
+            Ui.Run(Sub() lo_Pick(ll_B), DialogResult.OK)
+            Assert.Equal(ls_B, DirectCast(Member(lo_Form, "txtName"), TextBox).Text)
         Finally
             lo_Form.Close()
         End Try

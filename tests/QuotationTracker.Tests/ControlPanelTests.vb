@@ -235,12 +235,17 @@ Public Class ControlPanelTests
         lo_Mail.Close()
     End Sub
 
+    ''' <summary>Points the customer SMS settings (sscID 6, signed "Sales") at the local gateway, and turns them on.</summary>
+    Private Shared Sub UseCustomerGateway(ByVal po_Http As HttpSink)
+        clsDataStore.Access.UpdateStatement("UPDATE SystemSettingsChild SET sscText1 = @url, sscText2 = 'u', sscText3 = '', sscText4 = 'S', sscText5 = 'Sales', sscYesNo1 = @on WHERE sscID = 6",
+                                            {New SqlClient.SqlParameter("@url", "http://localhost:" & po_Http.Port & "/sms?to=@mno@&text=@msg@"), New SqlClient.SqlParameter("@on", True)})
+    End Sub
+
     <Fact>
     Public Sub SmsDialog_SendsThroughTheCustomerGateway()
         Session.Login()
         Using lo_Http As New HttpSink
-            clsDataStore.Access.UpdateStatement("UPDATE SystemSettingsChild SET sscText1 = @url, sscText2 = 'u', sscText3 = '', sscText4 = 'S', sscYesNo1 = @on WHERE sscID = 6",
-                                                {New SqlClient.SqlParameter("@url", "http://localhost:" & lo_Http.Port & "/sms?to=@mno@&text=@msg@"), New SqlClient.SqlParameter("@on", True)})
+            UseCustomerGateway(lo_Http)
             Dim lo_Sms As New frmSMS With {.SMSName = "Customer", .SMSMobile = "9990002222", .SMSMessage = "Thank you", .p_CallingFrm = "Customer", .pCanSendSMS = True}
             lo_Sms.Show()
             Assert.Contains("QuotationTracker|SMS sent successfully", Ui.Run(Sub() Click(lo_Sms, "tsbSendSMS"), DialogResult.OK))
@@ -252,8 +257,7 @@ Public Class ControlPanelTests
     Public Sub NewLead_SmsToTheCustomer_ReachesTheGatewayWhole()
         Session.Login()
         Using lo_Http As New HttpSink
-            clsDataStore.Access.UpdateStatement("UPDATE SystemSettingsChild SET sscText1 = @url, sscText2 = 'u', sscText3 = '', sscText4 = 'S', sscText5 = 'Sales', sscYesNo1 = @on WHERE sscID = 6",
-                                                {New SqlClient.SqlParameter("@url", "http://localhost:" & lo_Http.Port & "/sms?to=@mno@&text=@msg@"), New SqlClient.SqlParameter("@on", True)})
+            UseCustomerGateway(lo_Http)
             Dim lo_Form = LeadsTests.OpenLeads("Organization", 5)
             Dim ls_Name = "SmsLead " & Guid.NewGuid().ToString("N").Substring(0, 8)
             Ctl(Of TextBox)(lo_Form, "txtName").Text = ls_Name

@@ -321,7 +321,9 @@ Public Class SqlRewriter
                 Case TK.Ident
                     lo_It.Text = "`" & lo_T.N.Replace("`", "``") & "`"
                 Case TK.Str
-                    lo_It.Text = TimeLiteral(lo_T.S)
+                    ' Compared with text (CONVERT(varchar(8), x, 108) <= '19:10:13') it stays text: SQL Server compares strings.
+                    Dim lo_Prev = lo_Items.Where(Function(x) x.K <> TK.Ws).Reverse().Take(2).ToList()
+                    lo_It.Text = If(lo_Prev.Count = 2 AndAlso lo_Prev(0).K = TK.Op AndAlso lo_Prev(1).IsText, lo_T.S, TimeLiteral(lo_T.S))
                 Case TK.Word
                     If ls_Up = "@@IDENTITY" Then lo_It.Text = "LAST_INSERT_ID()"
                     If lb_Ddl Then lo_It.Text = DdlType(ls_Up, Nothing, lo_It.Text)

@@ -142,7 +142,7 @@ Public Class frmFollowupAttacment
     Public Sub wp_Fill() Implements ITransaction.wp_Fill
         Try
             Dim Sqlstring As String
-            Sqlstring = " SELECT usrcID,usrcName FROM usrChild WHERE usrpID =" & 4 & "" & _
+            Sqlstring = " SELECT usrcID,usrcName FROM usrChild WHERE usrpID =" & 13 & "" & _
                         " AND usrcIsActive = " & clsValueParser.BooleanValue(True) & " ORDER BY usrcName"
             cboAttachmentType.DataSource = clsDataStore.Access.FillStatement(Sqlstring)
             cboAttachmentType.DisplayMember = "usrcName"

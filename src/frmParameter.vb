@@ -652,7 +652,7 @@ Public Class frmParameter
                     Select Case usrpID
                         Case 2
                             lsl_Name = " - Lead"
-                        Case 13
+                        Case 4
                             lsl_Name = " - FollowUp "
                     End Select
 

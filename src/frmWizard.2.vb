@@ -167,7 +167,7 @@ Partial Public Class frmWizard
                 lvs_short = lvs_array2(lvi_counter).ToString
                 If lvs_short <> "" Then
                     lvs_short = Mid(lvs_short, 1, 50)
-                    ' Regions are stored in UsrChild under usrpID 8. The lists below use 13 for
+                    ' Regions are stored in UsrChild under usrpID 8. The lists below use 4 for
                     ' follow-up, 5 for booked, 6 for lost and 7 for cancel reasons.
                     lvs_command = "INSERT INTO UsrChild(usrpID,usrcName,usrcIsActive) VALUES(" & 8 & ",'" & lvs_short.Replace("'", "''") & "'," & ClsValueParser.BooleanValue(True) & ")"
                     OTrans.InsertStatement(lvs_command)
@@ -180,7 +180,7 @@ Partial Public Class frmWizard
                 lvs_text = lvs_array1(lvi_counter).ToString
                 If lvs_text <> "" Then
                     lvs_text = Mid(lvs_text, 1, 50)
-                    lvs_command = "INSERT INTO UsrChild(usrpID,usrcName,usrcIsActive) VALUES(" & 13 & ",'" & lvs_text.Replace("'", "''") & "'," & ClsValueParser.BooleanValue(True) & ")"
+                    lvs_command = "INSERT INTO UsrChild(usrpID,usrcName,usrcIsActive) VALUES(" & 4 & ",'" & lvs_text.Replace("'", "''") & "'," & ClsValueParser.BooleanValue(True) & ")"
                     OTrans.InsertStatement(lvs_command)
                 End If
             Next lvi_counter

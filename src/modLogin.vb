@@ -15,7 +15,8 @@ Public Module modLogin
     Public Const log_DataLock As Integer = 25
 
     ''' <summary>usrParent.usrpID of each user-maintained code list, among the IDs that frmParameter's edition lists
-    ''' leave in: 9 to 12 in every edition, 4 in 1, 2, 3 and 6, 2 in 2 and 3, 1, 8 and 17 in 4, 5 and 7, 18 to 20 in 5.
+    ''' leave in: 9 to 12 in every edition, 4 in 1, 2, 3 and 6, 2 in 2 and 3, 1, 8 and 17 in 4, 5 and 7, 18 to 20 in 5;
+    ''' follow-up types on 4 and attachment types on 13, as the wizard, frmParameter and frmFollowupAttacment number them.
     ''' Long constants, not an Enum: usrpID is BIGINT, and Mono's ComboBox selects a SelectedValue only of its own type.</summary>
     Public NotInheritable Class eUsrParent
         Public Const CustomerType As Long = 1
@@ -23,9 +24,9 @@ Public Module modLogin
         Public Const Source As Long = 2
         Public Const EnquiryPriority As Long = 11
         Public Const Priority As Long = 11
-        Public Const FollowupType As Long = 13
+        Public Const FollowupType As Long = 4
         Public Const Region As Long = 8
-        Public Const AttachmentType As Long = 4
+        Public Const AttachmentType As Long = 13
         Public Const EnquiryType As Long = 10
         Public Const EnquiryStage As Long = 12
         Public Const LeadStage As Long = 12

@@ -502,7 +502,7 @@ INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (2, 'Lead Source')
 GO
 INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (3, 'FTP Type')
 GO
-INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (4, 'Attachment Type')
+INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (4, 'Follow-up Type')
 GO
 INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (5, 'Payment Mode')
 GO
@@ -520,7 +520,7 @@ INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (11, 'Lead Priority')
 GO
 INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (12, 'Lead Stage')
 GO
-INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (13, 'Follow-up Type')
+INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (13, 'Attachment Type')
 GO
 INSERT INTO [usrParent] ([usrpID], [usrpName]) VALUES (14, 'Link Type')
 GO

@@ -82,6 +82,38 @@ Public Class FollowUpTests
     End Sub
 
     <Fact>
+    Public Sub FollowUpType_AddOpensTheParameterMasterOnFollowUpType_AndTheSavedTypeIsListedAndSaved()
+        Dim ls_Type = Unique("Visit")
+        Dim ll_ID = NewLead(Unique("FupType"))
+        Dim lo_Form = Open(New frmFollowUp With {.CallingFrm = "My"}, 2)
+        Try
+            SelectRow(Grid(lo_Form, "grdEnquiry"), "Lead No", ll_ID)
+            Ui.Run(Sub() Click(lo_Form, "btnFollowupAdd"), DialogResult.OK, Sub(dlg) Later(dlg, "btnAddFollowupType"))
+            Dim lo_Para = ObjectForm.ObjFrmParameter
+            Try
+                Assert.Equal(eUsrParent.FollowupType, CLng(DirectCast(Member(lo_Para, "cboParaType"), ComboBox).SelectedValue))
+                SetText(lo_Para, "TxtParameterName", ls_Type)
+                Assert.Contains("QuotationTracker|Parameter Saved.", Ui.Run(Sub() Click(lo_Para, "btnSave"), DialogResult.OK))
+            Finally
+                lo_Para.Close()
+            End Try
+            Dim lo_Names As New List(Of String)
+            Ui.Run(Sub() Click(lo_Form, "btnFollowupAdd"), DialogResult.OK,
+                   Sub(dlg)
+                       Click(dlg, "btnRefreshFollowupType")
+                       Dim lo_Types = DirectCast(Member(dlg, "cboFupType"), ComboBox)
+                       lo_Names.AddRange(lo_Types.Items.Cast(Of DataRowView)().Select(Function(r) CStr(r("usrcName"))))
+                       lo_Types.SelectedIndex = lo_Names.IndexOf(ls_Type)
+                       Later(dlg, "btnSave")
+                   End Sub)
+            Assert.Contains(ls_Type, lo_Names)
+            Assert.Equal(ls_Type, CStr(Value("SELECT usrcName FROM usrChild INNER JOIN Followup ON fupType_usrcID = usrcID WHERE enqID = @id", ll_ID)))
+        Finally
+            lo_Form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub FollowUp_PickedLeadLoads_AndItsFollowUpIsEditedAndDeleted()
         Dim ls_A = Unique("FupA"), ls_B = Unique("FupB")
         Dim ll_A = NewLead(ls_A), ll_B = NewLead(ls_B)

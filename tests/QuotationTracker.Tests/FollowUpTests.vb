@@ -89,14 +89,7 @@ Public Class FollowUpTests
         Try
             SelectRow(Grid(lo_Form, "grdEnquiry"), "Lead No", ll_ID)
             Ui.Run(Sub() Click(lo_Form, "btnFollowupAdd"), DialogResult.OK, Sub(dlg) Later(dlg, "btnAddFollowupType"))
-            Dim lo_Para = ObjectForm.ObjFrmParameter
-            Try
-                Assert.Equal(eUsrParent.FollowupType, CLng(DirectCast(Member(lo_Para, "cboParaType"), ComboBox).SelectedValue))
-                SetText(lo_Para, "TxtParameterName", ls_Type)
-                Assert.Contains("QuotationTracker|Parameter Saved.", Ui.Run(Sub() Click(lo_Para, "btnSave"), DialogResult.OK))
-            Finally
-                lo_Para.Close()
-            End Try
+            SaveInOpenedParameterMaster(eUsrParent.FollowupType, ls_Type)
             Dim lo_Names As New List(Of String)
             Ui.Run(Sub() Click(lo_Form, "btnFollowupAdd"), DialogResult.OK,
                    Sub(dlg)

@@ -19,6 +19,19 @@ Public Module MasterHelpers
         DirectCast(Member(po_Form, ps_Control), Control).Text = ps_Text
     End Sub
 
+    ''' <summary>In the Parameter master a screen's add-type button opened: checks that the button chose the type,
+    ''' saves the name under it, closes the master.</summary>
+    Public Sub SaveInOpenedParameterMaster(ByVal pl_Type As Long, ByVal ps_Name As String)
+        Dim lo_Para = ObjectForm.ObjFrmParameter
+        Try
+            Assert.Equal(pl_Type, CLng(DirectCast(Member(lo_Para, "cboParaType"), ComboBox).SelectedValue))
+            SetText(lo_Para, "TxtParameterName", ps_Name)
+            Assert.Contains("QuotationTracker|Parameter Saved.", Ui.Run(Sub() Click(lo_Para, "btnSave"), DialogResult.OK))
+        Finally
+            lo_Para.Close()
+        End Try
+    End Sub
+
     ''' <summary>Makes the grid row whose column holds the value current and raises the grid's
     ''' CellClick handler, as a mouse click on it does. False when no row holds the value.</summary>
     Public Function ClickRow(ByVal po_Form As Object, ByVal ps_Grid As String, ByVal ps_Column As String, ByVal po_Value As Object,

@@ -185,14 +185,7 @@ Public Class MasterTests
         Dim ll_Enq = DbInsert("INSERT INTO Enquiry (enqName, empID, enqDate) VALUES (@p0, 1, GETDATE())", NewName("Lead"))
         Dim ls_Name = NewName("Stage")
         Ui.Run(Sub() Call New frmLeadStage With {.EnquiryID = ll_Enq}.ShowDialog(), DialogResult.OK, Sub(dlg) dlg.BeginInvoke(New Action(Sub() Click(dlg, "btnAddStage"))))
-        Dim lo_Para = ObjectForm.ObjFrmParameter
-        Try
-            Assert.Equal(eUsrParent.LeadStage, CLng(DirectCast(Member(lo_Para, "cboParaType"), ComboBox).SelectedValue))
-            SetText(lo_Para, "TxtParameterName", ls_Name)
-            Assert.Contains("QuotationTracker|Parameter Saved.", Ui.Run(Sub() Click(lo_Para, "btnSave"), DialogResult.OK))
-        Finally
-            lo_Para.Close()
-        End Try
+        SaveInOpenedParameterMaster(eUsrParent.LeadStage, ls_Name)
         Dim lo_Names As New List(Of String)
         Ui.Run(Sub() Call New frmLeadStage With {.EnquiryID = ll_Enq}.ShowDialog(), DialogResult.OK,
                Sub(dlg)

@@ -70,6 +70,7 @@ Partial Public Class frmCustomer
 
             ' An empty e-mail field is accepted. Otherwise the separators are checked before the
             ' addresses themselves, so a bad separator is reported instead of an invalid address.
+            errProvider.SetError(txtCusEmail, "")
             If Not Trim(txtCusEmail.Text) = "" Then
                 If (ClsValidation.IsVaildEmailSeperator(txtCusEmail.Text) = True) Then
                     If Not (ClsValidation.IsValidEmail(txtCusEmail.Text)) Then

@@ -4,6 +4,7 @@
 Public Class FrmDeactivateEmployee
     Dim ls_EmployeeName As String
     Dim wl_EmpID As Long
+    Dim wb_Saved As Boolean
 
     Public Property EmployeeName() As String
         Get
@@ -121,11 +122,14 @@ Public Class FrmDeactivateEmployee
         Try
             If wf_Isvalid() Then
                 ' wp_Save catches its own errors and returns quietly on Cancel. The grid refresh
-                ' and Close below still run whenever the name is valid.
+                ' and Close below run only when wp_Save committed.
+                wb_Saved = False
                 Call wp_Save()
-                ObjFrmEmployee.wp_fillgrdEmployee()
-                ObjFrmEmployee.wp_Clear()
-                Me.Close()
+                If wb_Saved Then
+                    ObjFrmEmployee.wp_fillgrdEmployee()
+                    ObjFrmEmployee.wp_Clear()
+                    Me.Close()
+                End If
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
@@ -193,6 +197,7 @@ Public Class FrmDeactivateEmployee
                 ls_SQL = "UPDATE Team SET empID=" & ll_NewEmpID & " WHERE empID=" & wl_EmpID
                 lTran.UpdateStatement(ls_SQL)
                 lTran.CommitTransaction()
+                wb_Saved = True
                 MsgBox("Data successfully transferred from '" & EmployeeName & "' To '" & ls_NewEmployeeName & "' " & vbCrLf _
                 & "Employee '" & EmployeeName & "' has been deactivated." & vbCrLf _
                 & "For New Employee '" & ls_NewEmployeeName & "' Kindly update details such as Login Name, Password, Profile etc.", MsgBoxStyle.Information, "QuotationTracker")
@@ -202,7 +207,7 @@ Public Class FrmDeactivateEmployee
             lTran.RollbackTransaction()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
-        Me.Cursor = Cursors.WaitCursor
+        Me.Cursor = Cursors.Arrow
     End Sub
 
     Private Function wf_Isvalid() As Boolean
@@ -222,7 +227,7 @@ Public Class FrmDeactivateEmployee
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
-        Me.Cursor = Cursors.WaitCursor
+        Me.Cursor = Cursors.Arrow
     End Function
 
     Private Sub wp_showMessage()

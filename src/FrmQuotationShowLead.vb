@@ -303,7 +303,7 @@ Public Class frmQuotationShowLead
                         Case 3 ' Region
                             cquotation.Add("Enquiry.enqRegion_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, cboSearchValue.SelectedValue)
                         Case 4 ' Lead Type
-                            cquotation.Add("Enquiry.enqType_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.StringType, cboSearchValue.SelectedValue)
+                            cquotation.Add("Enquiry.enqType_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, cboSearchValue.SelectedValue)
                         Case 5 ' Source
                             cquotation.Add("Enquiry.enqSource_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, cboSearchValue.SelectedValue)
                         Case 6 ' Priority

@@ -82,6 +82,15 @@ Public Class FrmTeamMember
     Public Sub wp_Edit() Implements ITransaction.wp_Edit
         Try
             Dim odr_Team As DataRow = odt_Team.Rows.Find(wl_TMemberID)
+            Dim ll_EmpId As Long = cboTeamMember.SelectedValue
+            For Each odr_Check As DataRow In odt_Team.Rows
+                If Not odr_Check Is odr_Team AndAlso odr_Check("IsDeleted") = False AndAlso _
+                   odr_Check("empID") = ll_EmpId Then
+                    errProvider.SetError(cboTeamMember, "The employee already exists")
+                    Exit Sub
+                End If
+            Next
+            errProvider.SetError(cboTeamMember, "")
             Dim ll_RowIndex As Long = odt_Team.Rows.IndexOf(odr_Team)
             odt_Team.Rows(ll_RowIndex).Item("empID") = cboTeamMember.SelectedValue
             odt_Team.Rows(ll_RowIndex).Item("empName") = cboTeamMember.Text

@@ -87,6 +87,14 @@ Public Class frmAdhocEmployee
             ' Rows.Find needs a primary key on the table; StaticID must equal the key value of the
             ' row being edited.
             odr_AdhocEmployee = odt_Employee.Rows.Find(wl_AdhocEmployeeID)
+            Dim wl_EmployeeID As Long = CType(CType(cboTeam.SelectedValue, Object), Long)
+            For Each odr_Other As DataRow In odt_Employee.Rows
+                If odr_Other IsNot odr_AdhocEmployee AndAlso odr_Other.Item("empID") = wl_EmployeeID AndAlso odr_Other("IsDeleted") = False Then
+                    errProvider.SetError(cboTeam, "The employee already exists")
+                    Exit Sub
+                End If
+            Next
+            errProvider.SetError(cboTeam, "")
             wlindexRowPosition = odt_Employee.Rows.IndexOf(odr_AdhocEmployee)
             odt_Employee.Rows(wlindexRowPosition).Item("empID") = cboTeam.SelectedValue
             odt_Employee.Rows(wlindexRowPosition).Item("empName") = cboTeam.Text

@@ -82,6 +82,13 @@ Public Class frmAdhocTeam
             ' Rows.Find needs a primary key on the table the caller supplies. The key value looked
             ' up is StaticID.
             odr_Team = odt_Team.Rows.Find(wl_AdhocTeamID)
+            For Each odr_Other As DataRow In odt_Team.Rows
+                If odr_Other IsNot odr_Team AndAlso odr_Other("IsDeleted") = False AndAlso odr_Other("tID") = CLng(cboTeam.SelectedValue) Then
+                    errProvider.SetError(cboTeam, "Team already exists")
+                    Exit Sub
+                End If
+            Next
+            errProvider.SetError(cboTeam, "")
             ol_Index = odt_Team.Rows.IndexOf(odr_Team)
             odt_Team.Rows(CInt(ol_Index))("tID") = cboTeam.SelectedValue
             odt_Team.Rows(CInt(ol_Index))("tName") = cboTeam.Text
@@ -194,7 +201,7 @@ Public Class frmAdhocTeam
         Try
             Dim os_SQLStatement As String
 
-            os_SQLStatement = " SELECT tID, tName FROM Team ORDER BY tName asc"
+            os_SQLStatement = " SELECT tID, tName FROM Team WHERE tIsActive= " & ClsValueParser.BooleanValue(True) & " ORDER BY tName asc"
             cboTeam.DataSource = clsDataStore.Access.FillStatement(os_SQLStatement)
             cboTeam.DisplayMember = "tName"
             cboTeam.ValueMember = "tID"
@@ -263,6 +270,7 @@ Public Class frmAdhocTeam
             End If
 
         Catch ex As Exception
+            btnAddTeam.Enabled = False
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
 
         End Try

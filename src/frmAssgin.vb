@@ -817,6 +817,7 @@ Public Class frmAssgin
 
             Me.grdAssginEnquiry.DataSource = clsDataStore.Access.FillStatement(ls_sql)
             Me.grdAssginEnquiry.ClearSelection()
+            wp_AddTableStyles()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
@@ -1688,6 +1689,7 @@ Public Class frmAssgin
                             wp_SetIcon()
                             wp_Fill_AssignGrid()
                         End If
+                        lo_ChangeTitle_Team_Frm.Dispose()
                         lo_ChangeTitle_Team_Frm = Nothing
 
                     Case "Organization"
@@ -1704,6 +1706,7 @@ Public Class frmAssgin
                             wp_Fill_AssignGrid()
                         End If
 
+                        lo_ChangeTitle_Organization_Frm.Dispose()
                         lo_ChangeTitle_Organization_Frm = Nothing
 
 

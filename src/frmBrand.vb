@@ -302,7 +302,8 @@ Public Class frmBrand
             clsDataStore.Access.FillStatement(ls_sql)
             MsgBox("Brand Saved", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "QuotationTracker")
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+            Me.Cursor = Cursors.Arrow
+            Throw
         End Try
         Me.Cursor = Cursors.Arrow
     End Sub
@@ -598,12 +599,13 @@ EventExitSub:
         Dim ls_UsedModules As String = ""
         Try
             Select Case lg_Edition
-                Case 4, 7
+                Case 1, 2, 3, 4, 6, 7
                     ls_UsedModules = " - Quotation Product "
                 Case 5
                     ls_UsedModules = " - Quotation Product " & vbCrLf & _
                                      " - Team Product "
             End Select
+            ls_UsedModules = " - Enquiry Product " & vbCrLf & ls_UsedModules & vbCrLf & " - Order Product "
             wf_UsedInModules = ls_UsedModules
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
@@ -676,7 +678,8 @@ EventExitSub:
             wp_Fill()
             wp_Clear()
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+            Me.Cursor = Cursors.Arrow
+            Throw
         End Try
         Me.Cursor = Cursors.Arrow
     End Sub

@@ -88,8 +88,8 @@ Public Class frmChangeEnquiryType
 
             ls_SQL = "SELECT prCanView FROM ProfileRights WHERE modID = " & eModules.Enquiry & " AND profID = " & gl_ProfileID
 
-            ' The value is read as a Boolean. If the query throws, the catch below does nothing
-            ' and the button keeps its current state.
+            ' The value is read as a Boolean. If the query throws, the catch below disables
+            ' the button.
             lb_AllowRights = clsDataStore.Access.GetSingleValue(ls_SQL)
 
             If lb_AllowRights = True Then
@@ -99,7 +99,7 @@ Public Class frmChangeEnquiryType
             End If
 
         Catch exp As Exception
-
+            btnAddEnquiryType.Enabled = False
         End Try
         Me.Cursor = Cursors.Arrow
     End Sub
@@ -321,7 +321,7 @@ Public Class frmChangeEnquiryType
             clsDataStore.Access.UpdateStatement("UPDATE Enquiry SET " & _
                                                 "enqType_usrcID=" & ll_EnqTypeid & " WHERE Enqid =" & ll_EnqId)
 
-            ls_TypeName = cboEnquiryType.SelectedText
+            ls_TypeName = cboEnquiryType.Text
             ' The error is cleared only after the update has run.
             errProvider.SetError(cboEnquiryType, "")
             Me.Close()

@@ -44,7 +44,7 @@ Partial Public Class frmCpNew
     Public Function wf_Isvalid_Employee() As Boolean
         Me.Cursor = Cursors.WaitCursor
         Try
-            If txtEmpEmail.Text = "" Then
+            If Trim(txtEmpEmail.Text) = "" Then
                 ''error
                 epControlPanel.SetError(txtEmpEmail, "Please enter emailId")
                 txtEmpEmail.Focus()
@@ -82,9 +82,9 @@ Partial Public Class frmCpNew
             End If
             epControlPanel.SetError(txtEmpHostName, "")
 
-            ' Or evaluates all three tests. The zero test compares the text, so only an exact "0"
-            ' is refused; any other value IsNumeric accepts passes.
-            If Trim(txtEmpSMTP.Text) = "" Or Not IsNumeric(txtEmpSMTP.Text) Or txtEmpSMTP.Text = "0" Then
+            ' The port must be a whole number from 1 to 65535.
+            Dim lc_intEmpPort As Integer
+            If Not Integer.TryParse(Trim(txtEmpSMTP.Text), lc_intEmpPort) OrElse lc_intEmpPort < 1 OrElse lc_intEmpPort > 65535 Then
                 ''error
                 epControlPanel.SetError(txtEmpSMTP, "Please enter Port no. in figures only" & vbCrLf & "Avoid the use of any Characters")
                 txtEmpSMTP.Focus()
@@ -98,8 +98,9 @@ Partial Public Class frmCpNew
             ' After this message the function ends without a Return, so it yields the Boolean
             ' default, False.
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            Me.Cursor = Cursors.Arrow
         End Try
-        Me.Cursor = Cursors.Arrow
     End Function
 
     ''' <summary>
@@ -108,7 +109,7 @@ Partial Public Class frmCpNew
     Public Function wf_Isvalid_Customer() As Boolean
         Me.Cursor = Cursors.WaitCursor
         Try
-            If txtCusEmail.Text = "" Then
+            If Trim(txtCusEmail.Text) = "" Then
                 ''error
                 epControlPanel.SetError(txtCusEmail, "Please enter emailId")
                 txtCusEmail.Focus()
@@ -142,7 +143,8 @@ Partial Public Class frmCpNew
             End If
             epControlPanel.SetError(txtCusHostname, "")
 
-            If Trim(txtCusSMTP.Text) = "" Or Not IsNumeric(txtCusSMTP.Text) Or txtCusSMTP.Text = "0" Then
+            Dim lc_intCusPort As Integer
+            If Not Integer.TryParse(Trim(txtCusSMTP.Text), lc_intCusPort) OrElse lc_intCusPort < 1 OrElse lc_intCusPort > 65535 Then
                 ''error
                 epControlPanel.SetError(txtCusSMTP, "Please enter Port no. in figures only" & vbCrLf & "Avoid the use of any Characters")
                 txtCusSMTP.Focus()
@@ -154,8 +156,9 @@ Partial Public Class frmCpNew
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            Me.Cursor = Cursors.Arrow
         End Try
-        Me.Cursor = Cursors.Arrow
     End Function
 
 #End Region

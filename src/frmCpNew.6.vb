@@ -154,7 +154,7 @@ Partial Public Class frmCpNew
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
-        Me.Cursor = Cursors.WaitCursor
+        Me.Cursor = Cursors.Arrow
     End Sub
 
     Private Sub frmCpNew_ClientSizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.ClientSizeChanged

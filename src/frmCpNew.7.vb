@@ -270,6 +270,8 @@ Partial Public Class frmCpNew
 
 					ftpReq.Credentials = New System.Net.NetworkCredential(ls_FTPUserID, ls_Password)
 					ftpResponse = ftpReq.GetResponse()
+					ftpResponse.Close()
+					ftpResponse = Nothing
 
 				End If
 

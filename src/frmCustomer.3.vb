@@ -384,12 +384,14 @@ Partial Public Class frmCustomer
         Dim _Command As String
         Try
             If lg_Edition = 5 Then
-                _Command = " SELECT cusID,cusName,cusContactPerson,cusAddress,cusEmail,cusWebsite,cusTelNo, cusMobileNo,usrcName AS [Customer Type],usrcName AS [Region],cusFaxNo,cusRemarks,cusIsActive,Team.tName " & _
-                " FROM (Customer LEFT JOIN usrChild AS usr ON Customer.cusRegion_usrcID = usr.usrcID)" & _
+                _Command = " SELECT cusID,cusName,cusContactPerson,cusAddress,cusEmail,cusWebsite,cusTelNo, cusMobileNo,typ.usrcName AS [Customer Type],usr.usrcName AS [Region],cusFaxNo,cusRemarks,cusIsActive,Team.tName " & _
+                " FROM ((Customer LEFT JOIN usrChild AS usr ON Customer.cusRegion_usrcID = usr.usrcID)" & _
+                " LEFT JOIN usrChild AS typ ON Customer.cusType_usrcID = typ.usrcID)" & _
                 " LEFT JOIN Team ON Team.tID=Customer.tID ORDER BY CusName asc"
             Else
-                _Command = " SELECT cusID,cusName,cusContactPerson,cusAddress,cusEmail,cusWebsite,cusTelNo, cusMobileNo,usrcName AS [Customer Type],usrcName AS [Region],cusFaxNo,cusRemarks,cusIsActive,'' AS Team " & _
-                " FROM Customer LEFT JOIN usrChild AS usr ON Customer.cusRegion_usrcID = usr.usrcID ORDER BY CusName asc"
+                _Command = " SELECT cusID,cusName,cusContactPerson,cusAddress,cusEmail,cusWebsite,cusTelNo, cusMobileNo,typ.usrcName AS [Customer Type],usr.usrcName AS [Region],cusFaxNo,cusRemarks,cusIsActive,'' AS Team " & _
+                " FROM (Customer LEFT JOIN usrChild AS usr ON Customer.cusRegion_usrcID = usr.usrcID)" & _
+                " LEFT JOIN usrChild AS typ ON Customer.cusType_usrcID = typ.usrcID ORDER BY CusName asc"
             End If
             grdCustomer.DataSource = clsDataStore.Access.FillStatement(_Command)
 

@@ -543,8 +543,9 @@ Partial Public Class frmCustomer
 
             'Retrieval for Customer
             str_Select = " SELECT cusID,cusName,cusContactPerson,cusAddress,cusEmail,cusWebsite,cusTelNo,"
-            str_Select += " cusMobileNo,usrcName AS [Customer Type],usrcName AS [Region],cusFaxNo,cusRemarks,cusIsActive "
-            str_Select += " FROM Customer LEFT JOIN usrChild AS usr ON Customer.cusRegion_usrcID = usr.usrcID "
+            str_Select += " cusMobileNo,usrType.usrcName AS [Customer Type],usrReg.usrcName AS [Region],cusFaxNo,cusRemarks,cusIsActive "
+            str_Select += " FROM (Customer LEFT JOIN usrChild AS usrReg ON Customer.cusRegion_usrcID = usrReg.usrcID)"
+            str_Select += " LEFT JOIN usrChild AS usrType ON Customer.cusType_usrcID = usrType.usrcID "
 
             grdCustomer.DataSource = clsDataStore.Access.FillStatement(str_Select)
             grdCustomer.ClearSelection()
@@ -665,6 +666,7 @@ Partial Public Class frmCustomer
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+            Me.Cursor = Cursors.Arrow
         End Try
     End Sub
 

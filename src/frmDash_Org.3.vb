@@ -486,6 +486,7 @@ Partial Public Class frmDash_Org
 
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
 
     End Sub

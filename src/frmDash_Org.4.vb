@@ -102,7 +102,7 @@ Partial Public Class frmDash_Org
             dt = Nothing
             conBuilder = Nothing
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
     End Sub
 

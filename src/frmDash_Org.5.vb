@@ -20,17 +20,18 @@ Partial Public Class frmDash_Org
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim dt_Closure As New DataTable
-            Dim frm As New frmMISZoom
-            frm.pTitle = ws_PieChartTitle_Closure
-            frm.pCanExportToPng = wb_CanExportToExcel
-            ' This replaces the empty table made above with the table the chart is bound to now,
-            ' so the zoom view shows the current brand, product or customer grouping. If the chart
-            ' is bound to something other than a DataTable, the conversion throws and the error
-            ' goes to the message box.
-            dt_Closure = ucPcClosure.DataSource
-            frm.pDataTable = dt_Closure
-            ' The zoom view is modal, so this form keeps the wait cursor until it closes.
-            frm.ShowDialog()
+            Using frm As New frmMISZoom
+                frm.pTitle = ws_PieChartTitle_Closure
+                frm.pCanExportToPng = wb_CanExportToExcel
+                ' This replaces the empty table made above with the table the chart is bound to now,
+                ' so the zoom view shows the current brand, product or customer grouping. If the chart
+                ' is bound to something other than a DataTable, the conversion throws and the error
+                ' goes to the message box.
+                dt_Closure = ucPcClosure.DataSource
+                frm.pDataTable = dt_Closure
+                ' The zoom view is modal, so this form keeps the wait cursor until it closes.
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "QuotationTracker")
         End Try
@@ -99,12 +100,13 @@ Partial Public Class frmDash_Org
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim dt_Quotation As New DataTable
-            Dim frm As New frmMISZoom
-            frm.pTitle = ws_PieChartTitle_Quotation
-            frm.pCanExportToPng = wb_CanExportToExcel
-            dt_Quotation = ucPieChartQuotation.DataSource
-            frm.pDataTable = dt_Quotation
-            frm.ShowDialog()
+            Using frm As New frmMISZoom
+                frm.pTitle = ws_PieChartTitle_Quotation
+                frm.pCanExportToPng = wb_CanExportToExcel
+                dt_Quotation = ucPieChartQuotation.DataSource
+                frm.pDataTable = dt_Quotation
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "QuotationTracker")
         End Try

@@ -132,8 +132,9 @@ Partial Public Class frmDash_Org_Pro
             grdEmployee.DisplayLayout.Bands(0).Columns(1).CellAppearance.FontData.SizeInPoints = 10
             grdEmployee.DisplayLayout.Bands(0).Columns(2).CellAppearance.FontData.SizeInPoints = 10
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
+        Me.Cursor = Cursors.Arrow
 
 
     End Sub

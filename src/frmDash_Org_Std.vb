@@ -263,11 +263,12 @@ Public Class frmDash_Org_Std
             objTable = clsDataStore.Access.FillStatement(strQuery)
 
             If objTable.Rows.Count > 0 Then
-                ' Only the first row is checked. A NULL product group in any other position keeps
-                ' a null label.
-                If objTable.Rows(0).IsNull("Product") Then
-                    objTable.Rows(0)("Product") = " -NONE- "
-                End If
+                ' Every row is checked, so the NULL product group gets a label in any position.
+                For Each objProdRow As DataRow In objTable.Rows
+                    If objProdRow.IsNull("Product") Then
+                        objProdRow("Product") = " -NONE- "
+                    End If
+                Next
             End If
 
             ucPieChartFollowUp.DataSource = objTable

@@ -271,6 +271,7 @@ Partial Public Class frmDash_Team
                 wp_setTitle()
                 wp_Fill()
             End If
+            lo_Form.Dispose()
             lo_Form = Nothing
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")

@@ -71,7 +71,7 @@ Partial Public Class frmDash_Team
         Me.Cursor = Cursors.WaitCursor
         Try
             Dim dt_DataSource As New DataTable
-            Dim frmZoom As New frmMISZoom
+            Using frmZoom As New frmMISZoom
             frmZoom.pTitle = ws_PieChartTitle_Closure
             ' The zoom window's export right follows this form's export flag.
             frmZoom.pCanExportToPng = wb_CanExportToExcel
@@ -82,6 +82,7 @@ Partial Public Class frmDash_Team
             ' ShowDialog blocks until the zoom window closes, so the wait cursor stays on this
             ' form until then.
             frmZoom.ShowDialog()
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, vbOKOnly + vbCritical, "QuotationTracker")
         End Try

@@ -154,7 +154,7 @@ Partial Public Class frmEmployee
                                                                     "empLoginID,empPassword,profID, empIsActive,empShowCustomer_syscID,empMonthlyTarget,empSMSLead, empEmailLead,empDesignation_usrcID, empCoordinator_empID,empAssignLeads,empShowNoTeam,empDefaultTeam_tid)" & _
                                                 " VALUES('" & ws_Name & "', '" & ws_Address & "', '" & ws_TelNo & "'," & _
                                                         " '" & ws_MobNo & "', '" & ws_Email & "', " & ws_JoiningDate & ", " & ws_leavingDate & "," & _
-                                                        " '" & ws_LeaveReason & "', '" & ws_Remarks & "','" & Me.txtLogin.Text.Replace("'", "''") & " ','" & Me.txtPassword.Text.Replace("'", "''") & "'," & Me.cboProfile.SelectedValue & "," & "'" & Me.chkIsActive.CheckState & "'," & wl_ShowCustomerID & "," & wd_MonthlyTarget & "," & _
+                                                        " '" & ws_LeaveReason & "', '" & ws_Remarks & "','" & Trim(Me.txtLogin.Text.Replace("'", "''")) & "','" & Me.txtPassword.Text.Replace("'", "''") & "'," & Me.cboProfile.SelectedValue & "," & "'" & Me.chkIsActive.CheckState & "'," & wl_ShowCustomerID & "," & wd_MonthlyTarget.ToString(Globalization.CultureInfo.InvariantCulture) & "," & _
                                                         " " & ClsValueParser.BooleanValue(wb_SMSleads) & "," & ClsValueParser.BooleanValue(wb_Emailleads) & "," & "" & wl_DesignationID & "," & wl_CoordinatorID & "," & ClsValueParser.BooleanValue(wb_AssignLeads) & "," & ClsValueParser.BooleanValue(wb_AllowNoTeam) & "," & wl_DefaultTeamID & ")")
 
 

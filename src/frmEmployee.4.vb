@@ -163,12 +163,12 @@ Partial Public Class frmEmployee
                                                              " empEmail = '" & ls_Email & "',empReason_usrcID = '" & ll_Reason & "'," & _
                                                              " empJoinDate = " & ldt_Date & ", empLeaveDate = " & ldt_LeaveDate & ", " & _
                                                              " empRemarks = '" & ls_Remarks & "'," & _
-                                                             " empLoginID = '" & (Me.txtLogin.Text.Replace("'", "''")) & "'," & _
+                                                             " empLoginID = '" & Trim(Me.txtLogin.Text.Replace("'", "''")) & "'," & _
                                                              " empPassword= '" & (Me.txtPassword.Text.Replace("'", "''")) & "'," & _
                                                              " profID     = " & Me.cboProfile.SelectedValue & "," & _
                                                              " empIsActive = '" & chkIsActive.CheckState & "'," & _
                                                              " empShowCustomer_syscID = " & ll_ShowCustomer & "," & _
-                                                             " empMonthlyTarget = " & ln_MonthlyTarget & "," & _
+                                                             " empMonthlyTarget = " & ln_MonthlyTarget.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & _
                                                              " empSMSLead = " & ClsValueParser.BooleanValue(lb_SendSMSLeads) & "," & _
                                                              " empEmailLead = " & ClsValueParser.BooleanValue(lb_SendEmailLeads) & "," & _
                                                              " empDesignation_usrcID=" & ll_Designation & "," & _

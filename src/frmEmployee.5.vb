@@ -227,9 +227,10 @@ Partial Public Class frmEmployee
                 End If
 
             End If
-            Me.Cursor = Cursors.Arrow
         Catch e As Exception
             MsgBox(e.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            Me.Cursor = Cursors.Arrow
         End Try
 
     End Sub
@@ -499,10 +500,10 @@ Partial Public Class frmEmployee
 
             wp_CheckRightsOnGridClick()
 
-            Me.Cursor = Cursors.Arrow
-
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            Me.Cursor = Cursors.Arrow
         End Try
     End Sub
 

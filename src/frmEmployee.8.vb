@@ -299,6 +299,8 @@ Partial Public Class frmEmployee
             lObjfrmAdhocTeam.ShowDialog()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            lObjfrmAdhocTeam.Dispose()
         End Try
     End Sub
 
@@ -339,6 +341,8 @@ Partial Public Class frmEmployee
             lObjfrmAdhocEmp.ShowDialog()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            lObjfrmAdhocEmp.Dispose()
         End Try
     End Sub
 

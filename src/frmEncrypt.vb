@@ -27,7 +27,8 @@ Public Class frmEncrypt
         Try
             Me.txtCopy.Text = ClsEncryptDecrypt.Encrypt(Me.txtEncrypt.Text)
         Catch ex As Exception
-
+            Me.txtCopy.Text = String.Empty
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
     End Sub
 

@@ -123,7 +123,7 @@ Public Class frmEnqAttachment
                     dt_NewEnqAtt("eaType_UsrcID") = cboAttachmentType.SelectedValue
                     dt_NewEnqAtt("Document Type") = cboAttachmentType.Text
                 End If
-                dt_NewEnqAtt("eaRemarks") = IIf(IsDBNull(Trim(txtAttachRemarks.Text.Replace("'", "''"))), "", Trim(txtAttachRemarks.Text.Replace("'", "''")))
+                dt_NewEnqAtt("eaRemarks") = IIf(IsDBNull(Trim(txtAttachRemarks.Text)), "", Trim(txtAttachRemarks.Text))
 
                 odt_EnqAttachment.Rows.Add(dt_NewEnqAtt)
                 Me.Close()
@@ -141,9 +141,9 @@ Public Class frmEnqAttachment
                 Dim ls_GetFileName As String = Path.GetFileName(txtFileName.Text)
 
                 dr_newFTP("efFilePath") = Trim(txtFileName.Text)
-                dr_newFTP("efFileName") = ls_GetFileName.Replace("'", "''")
+                dr_newFTP("efFileName") = ls_GetFileName
                 dr_newFTP("efDate") = dtpAttchement.Value.Date
-                dr_newFTP("efRemarks") = IIf(IsDBNull(Trim(txtAttachRemarks.Text.Replace("'", "''"))), "", Trim(txtAttachRemarks.Text.Replace("'", "''")))
+                dr_newFTP("efRemarks") = IIf(IsDBNull(Trim(txtAttachRemarks.Text)), "", Trim(txtAttachRemarks.Text))
                 dr_newFTP("efFileSize") = wd_FileSize
 
                 If IsNothing(cboAttachmentType.SelectedValue) Then

@@ -612,7 +612,7 @@ Public Class frmEnquiryCustomer
         Try
             Me.Cursor = Cursors.WaitCursor
             Select Case modLogin.lg_Edition
-                Case 3, 4
+                Case 3, 4, 7
                     ls_Query = "SELECT Customer.cusID, Customer.cusName, Customer.cusContactPerson, Region.usrcName, Customer.cusAddress FROM Customer LEFT JOIN usrChild AS Region ON Customer.cusRegion_usrcID = Region.usrcID WHERE cusIsActive = " & ClsValueParser.BooleanValue(True)
                 Case 5
                     If CallingFrm = "My" Then

@@ -338,6 +338,7 @@ Partial Public Class frmEnquiryHistory
                 wp_GetReport_Quotation_View()
             Else
                 MsgBox("Please select the Quotation File to view", MsgBoxStyle.Exclamation, "QuotationTracker")
+                Me.Cursor = Cursors.Arrow
                 Exit Sub
             End If
 

@@ -96,7 +96,7 @@ Partial Public Class frmEnquiryHistory
                         picCustomer.Tag = ""
                     Else
                         ProjectID = odt_Header.Rows(0)("cusID")
-                        ProjectName = odt_Header.Rows(0)("cusName")
+                        ProjectName = odt_Header.Rows(0)("cusName").ToString()
 
                         picCustomer.Visible = True
                         ' The customer name is kept in the picture's Tag, and it is cleared when
@@ -261,6 +261,7 @@ Partial Public Class frmEnquiryHistory
             End If
 
             'Next Followupdate
+            If odt_Header.Rows.Count > 0 Then
             If odt_Header.Rows(0).IsNull("enqNextFupDate") Then
                 txtNextFollowupDate.Text = ""
             Else
@@ -294,6 +295,7 @@ Partial Public Class frmEnquiryHistory
                 txtAssignedTo.Text = ""
             Else
                 txtAssignedTo.Text = odt_Header.Rows(0)("empName")
+            End If
             End If
 
             '******************** Enquiry Product

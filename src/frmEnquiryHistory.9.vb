@@ -34,8 +34,8 @@ Partial Public Class frmEnquiryHistory
 
 
             ' The count includes inactive teams, so when every adhoc team is inactive this branch
-            ' is still taken, the query finds no row, and the current title values are left as
-            ' they were.
+            ' is still taken, the query finds no row, and the employee query below is used
+            ' instead.
             If l_team_Count > 0 Then
 
                 ' The WHERE condition on att keeps only teams that have an AdhocTeam row for this
@@ -56,8 +56,9 @@ Partial Public Class frmEnquiryHistory
                     ws_Title_empName = ""
                 End If
              
-            Else
-                ' This branch runs only when the manager has no adhoc teams at all. The
+            End If
+            If ldt_team.Rows.Count = 0 Then
+                ' This branch runs when no active adhoc team was found for the manager. The
                 ' alphabetically first active adhoc employee is chosen, and the team is cleared.
                 lsql = "SELECT Top 1 emp.empID, emp.empName from Employee emp " & _
                 "LEFT JOIN AdhocEmployee ade ON ade.empID = emp.empID " & _
@@ -176,6 +177,7 @@ Partial Public Class frmEnquiryHistory
 
                         End If
 
+                        lfrmMy.Dispose()
                         lfrmMy = Nothing
 
                     Case "Team"
@@ -193,6 +195,7 @@ Partial Public Class frmEnquiryHistory
                             wp_Fill()
 
                         End If
+                        lfrmTeam.Dispose()
                         lfrmTeam = Nothing
 
                     Case "Adhoc"
@@ -212,6 +215,7 @@ Partial Public Class frmEnquiryHistory
 
                         End If
 
+                        Lfrm.Dispose()
                         Lfrm = Nothing
 
                     Case "Organization"
@@ -231,6 +235,7 @@ Partial Public Class frmEnquiryHistory
                             wp_Fill()
 
                         End If
+                        lfrmOrganization.Dispose()
                         lfrmOrganization = Nothing
                 End Select
             Else
@@ -246,6 +251,7 @@ Partial Public Class frmEnquiryHistory
                             wp_SetIcon()
                             wp_Fill()
                         End If
+                        lfrmOrganization_Others.Dispose()
                         lfrmOrganization_Others = Nothing
                 End Select
             End If

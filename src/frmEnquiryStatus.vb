@@ -454,6 +454,7 @@ Public Class frmEnquiryStatus
             ' ClearSelection removes the highlight only. Lead actions still read CurrentRow.
             grdOpenEnquiry.DataSource = clsDataStore.Access.FillStatement(ls_sql)
             grdOpenEnquiry.ClearSelection()
+            wp_AddTableStyles()
 
 
         Catch ex As Exception
@@ -625,6 +626,14 @@ Public Class frmEnquiryStatus
         Dim lsb_Builder As New ClsConditionBuilder()
         Try
             Me.Cursor = Cursors.WaitCursor
+            Select Case CallingFrm
+                Case "My"
+                    wl_ModID = 39
+                Case "Team"
+                    wl_ModID = 46
+                Case "Organization"
+                    wl_ModID = 11
+            End Select
             Select Case wl_ModID
                 Case 39
                     ls_Sql = "SELECT Enquiry.enqID, Enquiry.enqDate," & _
@@ -712,6 +721,14 @@ Public Class frmEnquiryStatus
         Dim ls_Sql As String = ""
         Try
             Me.Cursor = Cursors.WaitCursor
+            Select Case CallingFrm
+                Case "My"
+                    wl_ModID = 39
+                Case "Team"
+                    wl_ModID = 46
+                Case "Organization"
+                    wl_ModID = 11
+            End Select
             Select Case wl_ModID
                 Case 39
                     ls_Sql = "SELECT Enquiry.enqID, Enquiry.enqDate," & _
@@ -845,7 +862,7 @@ Public Class frmEnquiryStatus
             ' A non-numeric lead number stops the search before any query is built. Exit Sub still
             ' runs the Finally block, so the cursor is restored and the grid keeps its previous
             ' rows.
-            If Not (txtSEnqNo.Text = "") And Not (IsNumeric(txtSEnqNo.Text)) Then
+            If Not showAll And Not (txtSEnqNo.Text = "") And Not (IsNumeric(txtSEnqNo.Text)) Then
                 errProvider.SetError(txtSEnqNo, "Please enter Numeric value")
                 Exit Sub
             End If
@@ -1796,7 +1813,7 @@ Public Class frmEnquiryStatus
 
             End If
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.MsgBoxHelp, "QuotationTracker")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
     End Sub
 

@@ -622,10 +622,10 @@ Partial Public Class frmFollowUp
                 Case 1, 6
                     With Me.utcFollowup
                         ' These tabs were already hidden by the first pass for these editions.
-                        ' Here they are looked up through VisibleTabs rather than Tabs.
-                        .VisibleTabs("FUAttachment").Visible = False
-                        .VisibleTabs("FUAttachments").Visible = False
-                        .VisibleTabs("FUQuotation").Visible = False
+                        ' Here they are looked up through Tabs rather than VisibleTabs.
+                        .Tabs("FUAttachment").Visible = False
+                        .Tabs("FUAttachments").Visible = False
+                        .Tabs("FUQuotation").Visible = False
                     End With
 
                     With Me.contextFollowupMenu
@@ -636,10 +636,10 @@ Partial Public Class frmFollowUp
                     End With
                 Case 2
                     With Me.utcFollowup
-                        .VisibleTabs("FULink").Visible = False
-                        .VisibleTabs("FUAttachments").Visible = False
-                        .VisibleTabs("FUAttachment").Visible = False
-                        .VisibleTabs("FUQuotation").Visible = False
+                        .Tabs("FULink").Visible = False
+                        .Tabs("FUAttachments").Visible = False
+                        .Tabs("FUAttachment").Visible = False
+                        .Tabs("FUQuotation").Visible = False
                     End With
 
                     With Me.contextFollowupMenu
@@ -649,12 +649,12 @@ Partial Public Class frmFollowUp
                     End With
                 Case 3
                     With Me.utcFollowup
-                        .VisibleTabs("FULink").Visible = False
-                        .VisibleTabs("FUAttachments").Visible = False
-                        .VisibleTabs("FUAttachment").Visible = False
+                        .Tabs("FULink").Visible = False
+                        .Tabs("FUAttachments").Visible = False
+                        .Tabs("FUAttachment").Visible = False
                         ' Edition 3 gets the quotation tab even though its first-pass branch hides
                         ' it.
-                        .VisibleTabs("FUQuotation").Visible = True
+                        .Tabs("FUQuotation").Visible = True
                     End With
 
                     With Me.contextFollowupMenu
@@ -665,8 +665,8 @@ Partial Public Class frmFollowUp
                 Case 4
                     With Me.utcFollowup
                         .VisibleTabs("FULink").Visible = False
-                        .VisibleTabs("FUAttachments").Visible = False
-                        .VisibleTabs("FUAttachment").Visible = False
+                        .Tabs("FUAttachments").Visible = False
+                        .Tabs("FUAttachment").Visible = False
                         .VisibleTabs("FUQuotation").Visible = True
                     End With
 
@@ -700,7 +700,7 @@ Partial Public Class frmFollowUp
 
             ' The link tab is hidden for every edition, after both Selects, so no edition case can
             ' leave it visible. If an earlier step threw an exception, this line is not reached.
-            Me.utcFollowup.VisibleTabs("FULink").Visible = False
+            Me.utcFollowup.Tabs("FULink").Visible = False
 
         Catch ex As Exception
             ' Any failure shows its message and leaves the layout partly applied. Controls after

@@ -512,7 +512,7 @@ Partial Public Class frmFollowUp
 
         ' Rows.Find needs dt_followup to have a primary key set, or it throws. It returns Nothing
         ' when no row has this key.
-        Dim orow As DataRow = ObjectForm.dt_followup.Rows.Find(wl_enqID)
+        Dim orow As DataRow = ObjectForm.dt_followup.Rows.Find(enqID)
 
         Dim lIndex As Long
 

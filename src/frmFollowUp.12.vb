@@ -465,7 +465,7 @@ Partial Public Class frmFollowUp
                 ObjectForm.go_frmLeadDetails.Show()
             End If
         Catch ex As Exception
-            MsgBox(ex.Message, MsgBoxStyle.MsgBoxHelp, "QuotationTracker")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
     End Sub
 

@@ -170,6 +170,7 @@ Partial Public Class frmFollowUp
                             wp_Fill_PendingFollowup()
                         End If
 
+                        lfrm_My_Title.Dispose()
                         lfrm_My_Title = Nothing
                     Case "Team"
                         Dim lfrm_Team_Title As New frmSetTitleTeam
@@ -186,6 +187,7 @@ Partial Public Class frmFollowUp
                             wp_Fill_PendingFollowup()
                         End If
 
+                        lfrm_Team_Title.Dispose()
                         lfrm_Team_Title = Nothing
                     Case "Coordinator"
                         Dim lfrm_Coordinator_Title As New frmSetTitleCoordinator
@@ -203,6 +205,7 @@ Partial Public Class frmFollowUp
                             wp_Fill_PendingFollowup()
                         End If
 
+                        lfrm_Coordinator_Title.Dispose()
                         lfrm_Coordinator_Title = Nothing
                     Case "Organization"
                         Dim lfrm_Organization_Title As New frmSetTitleOrganization
@@ -220,6 +223,7 @@ Partial Public Class frmFollowUp
                             wp_Fill_PendingFollowup()
                         End If
 
+                        lfrm_Organization_Title.Dispose()
                         lfrm_Organization_Title = Nothing
 
                 End Select

@@ -273,7 +273,7 @@ Partial Public Class frmFollowUp
             ls_sql = "SELECT efID,enqID,efFileName,efDate,efType_UsrcID,efRemarks FROM EnquiryFTP WHERE EnqID =" & wl_enqID
             clsDataStore.Access.FillStatement(ls_sql, dt_FollowupFTP)
 
-            If dt_FollowUpAttachment.Rows.Count > 0 Then
+            If dt_FollowupFTP.Rows.Count > 0 Then
                 grdFTP.DataSource = dt_FollowupFTP
                 wp_AddTableStyles()
                 grdFTP.Columns(0).Visible = False
@@ -351,6 +351,7 @@ Partial Public Class frmFollowUp
             Me.Cursor = Cursors.Arrow
             ls_sql = Nothing
         Catch Err As Exception
+            Me.Cursor = Cursors.Arrow
             MsgBox(Err.Message, MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "QuotationTracker")
         End Try
 

@@ -130,7 +130,8 @@ Partial Public Class frmFollowUp
             If grdEnquiry.RowCount = 0 Then Exit Try
             ' CInt limits the lead number to the Integer range, even though wl_enqID is a Long. A
             ' larger value raises an overflow, and the Catch below reports it.
-            wl_enqID = CInt(grdEnquiry.Item("Lead No", grdEnquiry.CurrentRow.Index).Value) 'To Store Enquiry Id // As the Same Form is Called Twice // Dynamic
+            Dim ls_LeadCol As String = If(grdEnquiry.Columns.Contains("Lead No"), "Lead No", "Enquiry No")
+            wl_enqID = CInt(grdEnquiry.Item(ls_LeadCol, grdEnquiry.CurrentRow.Index).Value) 'To Store Enquiry Id // As the Same Form is Called Twice // Dynamic
             wp_Retrieve()
 
         Catch ex As Exception

@@ -71,6 +71,7 @@ Partial Public Class frmFollowUp
                             If IO.File.Exists(ws_TempAttachmentPath & "\" & actValue) Then
                                 MsgBox("The target file " & actValue & " already exists.", MsgBoxStyle.Critical, "QuotationTracker")
                                 wb_Result = False
+                                Exit For
                             Else
                                 wb_Result = True
                             End If
@@ -84,8 +85,8 @@ Partial Public Class frmFollowUp
             Else
                 wb_Result = True
             End If
-            ' wb_Result is overwritten on every row that matches a branch, so the value returned
-            ' is the one set by the last such row. If an exception is caught, the function returns
+            ' wb_Result is set on every row that matches a branch, and the first clash found
+            ' stops the loop with False. If an exception is caught, the function returns
             ' the Boolean default False.
             Return wb_Result
         Catch ex As Exception

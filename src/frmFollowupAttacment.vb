@@ -311,7 +311,7 @@ Public Class frmFollowupAttacment
             ' Cancelling the dialog leaves FileName empty, so nothing changes.
             ws_FilePath = ofd.FileName.ToString()
             If ws_FilePath <> "" Then
-                wd_FileSize = Convert.ToDouble(wf_GetFileSizeInMB(ws_FilePath)) 'check file size
+                Dim wd_NewFileSize As Double = Convert.ToDouble(wf_GetFileSizeInMB(ws_FilePath)) 'check file size
 
 
 
@@ -323,9 +323,10 @@ Public Class frmFollowupAttacment
                     wcs_Info = "Cannot Attach File." & vbNewLine & _
                     "Your selected file has exceeded the maximum limit of " & wo_cpAttachment.pFileSize & " MB." & vbNewLine & _
                     "For more details contact your system admin or Galbetia."
-                    If wd_FileSize > wo_cpAttachment.pFileSize Then
+                    If wd_NewFileSize > wo_cpAttachment.pFileSize Then
                         MsgBox(wcs_Info, MsgBoxStyle.Critical, "QuotationTracker")
                     Else
+                        wd_FileSize = wd_NewFileSize
                         txtFileName.Text = ws_FilePath
 
                     End If
@@ -336,9 +337,10 @@ Public Class frmFollowupAttacment
                     ftp_msg = "Cannot Attach File." & vbNewLine & _
                     "Your selected file has exceeded the maximum limit of " & wo_cpAttachmentS.pFileSize & " MB." & vbNewLine & _
                     "For more details contact your system admin or Galbetia."
-                    If wd_FileSize > wo_cpAttachmentS.pFileSize Then
+                    If wd_NewFileSize > wo_cpAttachmentS.pFileSize Then
                         MsgBox(ftp_msg, MsgBoxStyle.Critical, "QuotationTracker")
                     Else
+                        wd_FileSize = wd_NewFileSize
                         txtFileName.Text = ws_FilePath
 
                     End If
@@ -477,9 +479,9 @@ Public Class frmFollowupAttacment
                         dr_Row("Document Type") = cboAttachmentType.Text
                     End If
 
-                    ' Quotes are doubled because the notes are later concatenated into the INSERT
-                    ' as a string literal. The row keeps the doubled form too.
-                    dr_Row("eaRemarks") = IIf(IsDBNull(Trim(txtAttachRemarks.Text.Replace("'", "''"))), "", Trim(txtAttachRemarks.Text.Replace("'", "''")))
+                    ' The row keeps the notes as typed. Quotes are doubled only in the INSERT
+                    ' below, where the notes are concatenated as a string literal.
+                    dr_Row("eaRemarks") = IIf(IsDBNull(Trim(txtAttachRemarks.Text)), "", Trim(txtAttachRemarks.Text))
                     dr_Row("eaFileSize") = wd_FileSize
                     dr_Row("enqID") = wl_enqId
                 Else
@@ -492,7 +494,7 @@ Public Class frmFollowupAttacment
                         dr_Row("efType_UsrcID") = cboAttachmentType.SelectedValue
                         dr_Row("Document Type") = cboAttachmentType.Text
                     End If
-                    dr_Row("efRemarks") = IIf(IsDBNull(Trim(txtAttachRemarks.Text.Replace("'", "''"))), "", Trim(txtAttachRemarks.Text.Replace("'", "''")))
+                    dr_Row("efRemarks") = IIf(IsDBNull(Trim(txtAttachRemarks.Text)), "", Trim(txtAttachRemarks.Text))
                     dr_Row("efFileSize") = wd_FileSize
                     dr_Row("enqID") = wl_enqId
                 End If
@@ -511,7 +513,7 @@ Public Class frmFollowupAttacment
                         ' concatenated as numbers.
                         l_AttachmentID = ob_Transaction.InsertStatement( _
                         "INSERT INTO EnquiryAttachment(enqID,eaFileName,eaDate,eaType_usrcID,eaRemarks, eaFileSize)" _
-                        & " VALUES (" & wl_enqId & ",'" & arrPath(intContent).Replace("'", "''") & "','" & Format(dr_Row("eadate"), "yyyy-MM-dd") & "'," & dr_Row("eatype_usrcid") & ",'" & dr_Row("eaRemarks") & "'," & dr_Row("eaFileSize") & ")")
+                        & " VALUES (" & wl_enqId & ",'" & arrPath(intContent).Replace("'", "''") & "','" & Format(dr_Row("eadate"), "yyyy-MM-dd") & "'," & dr_Row("eatype_usrcid") & ",'" & CStr(dr_Row("eaRemarks")).Replace("'", "''") & "'," & dr_Row("eaFileSize") & ")")
                         dr_Row("eaID") = l_AttachmentID
                         wp_Attachment()
                         ob_Transaction.CommitTransaction()
@@ -524,7 +526,7 @@ Public Class frmFollowupAttacment
                             ob_Transaction.BeginTransaction()
                             al_FTPID = ob_Transaction.InsertStatement( _
                             "INSERT INTO EnquiryFTP(enqID,efFileName,efDate,efType_usrcID,efRemarks,efFilesize)" _
-                            & " VALUES (" & wl_enqId & ",'" & arrPath(intContent).Replace("'", "''") & "','" & Format(dr_Row("efdate"), "yyyy-MM-dd") & "'," & dr_Row("eftype_usrcid") & ",'" & dr_Row("efRemarks") & "'," & dr_Row("efFileSize") & ")")
+                            & " VALUES (" & wl_enqId & ",'" & arrPath(intContent).Replace("'", "''") & "','" & Format(dr_Row("efdate"), "yyyy-MM-dd") & "'," & dr_Row("eftype_usrcid") & ",'" & CStr(dr_Row("efRemarks")).Replace("'", "''") & "'," & dr_Row("efFileSize") & ")")
                             dr_Row("efID") = al_FTPID
                             wp_Attachment_S(ws_FileFrom)
                             ob_Transaction.CommitTransaction()
@@ -547,6 +549,9 @@ Public Class frmFollowupAttacment
             ' or argument" error; it is reported as an attachment settings problem and the form
             ' closes.
             ob_Transaction.RollbackTransaction()
+            If dr_Row IsNot Nothing AndAlso dr_Row.RowState <> DataRowState.Detached Then
+                dt_FollowUpAttachment.Rows.Remove(dr_Row)
+            End If
             If Err.Number = 5 Then
                 MsgBox("Please Check Attachment's Setting", MsgBoxStyle.Critical, "QuotationTracker")
                 Close()
@@ -562,6 +567,7 @@ Public Class frmFollowupAttacment
             wo_cpAttachment.AddFile(ws_FileFrom, clsControlPanel.Attachment.eAttachmentModule.Lead, wl_enqId)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+            Throw
         End Try
 
     End Sub

@@ -13,6 +13,7 @@ Public Class frmFollowupDetails
     Private wb_Reload_Type As Boolean = False
     Private ld_RemindTime As Date
     Private lb_RemoveRow As Boolean = False
+    Private wb_AddSaved As Boolean = False
     Private wl_EnquiryID As Long
     Private ws_Name As String
     Private ws_callingfrm As String
@@ -129,6 +130,7 @@ Public Class frmFollowupDetails
 
         Dim lo_Transaction As New QuotationTracker.clsDataStore.Access.Transaction
         Try
+            wb_AddSaved = False
             ld_FupTime = (FormatDateTime(CDate(dtpFupTime.Value.ToShortTimeString), DateFormat.ShortTime))
             ld_NextFupTime = (FormatDateTime(CDate(dtpNextFupTime.Value.ToShortTimeString), DateFormat.ShortTime))
 
@@ -136,11 +138,11 @@ Public Class frmFollowupDetails
             drNewRow.Item("fupTime") = FormatDateTime(CDate(dtpFupTime.Value.ToShortTimeString), DateFormat.ShortTime)
             drNewRow.Item("fupType_usrcID") = IIf(IsNothing(cboFupType.SelectedValue), 0, cboFupType.SelectedValue)
             drNewRow.Item("fupType_name") = cboFupType.Text
-            drNewRow.Item("fupRemarks") = Trim(txtFupRemarks.Text.Replace("'", "''"))
+            drNewRow.Item("fupRemarks") = Trim(txtFupRemarks.Text)
 
             drNewRow.Item("fupNextDate") = Format(dtpNextFupDate.Value.Date, "yyyy/MM/dd")
             drNewRow.Item("fupNextTime") = FormatDateTime(CDate(dtpNextFupTime.Value.ToShortTimeString), DateFormat.ShortTime)
-            drNewRow.Item("fupNextRemarks") = Trim(txtNextFupRemarks.Text.Replace("'", "''"))
+            drNewRow.Item("fupNextRemarks") = Trim(txtNextFupRemarks.Text)
             gs_nextfupdate = CDate(Format(dtpNextFupDate.Value.Date, "yyyy/MM/dd"))
 
             drNewRow.Item("enqIsReminderNeeded") = chkRemindme.Checked
@@ -164,9 +166,9 @@ Public Class frmFollowupDetails
                                  "VALUES(" & wl_EnquiryID & "," & gl_EmpID & ",'" & Format(drNewRow.Item("fupDate"), "yyyy/MM/dd") & "','" & _
                                  FormatDateTime(CDate(ld_FupTime.ToShortTimeString()), DateFormat.ShortTime) & "'," & _
                                  IIf(IsDBNull(drNewRow.Item("fupType_usrcID")), 0, drNewRow.Item("fupType_usrcID") & ",'" & _
-                                     drNewRow.Item("fupRemarks") & "','" & Format(drNewRow.Item("fupNextDate"), "yyyy/MM/dd") & "','" & _
+                                     CStr(drNewRow.Item("fupRemarks")).Replace("'", "''") & "','" & Format(drNewRow.Item("fupNextDate"), "yyyy/MM/dd") & "','" & _
                                      FormatDateTime(CDate(ld_NextFupTime.ToShortTimeString()), DateFormat.ShortTime) & "','" & _
-                                     drNewRow.Item("fupNextRemarks") & "')"))
+                                     CStr(drNewRow.Item("fupNextRemarks")).Replace("'", "''") & "')"))
 
             drNewRow.Item("fupID") = ll_NewID
             drNewRow.Item("enqID") = wl_EnquiryID
@@ -196,6 +198,9 @@ Public Class frmFollowupDetails
                 End If
             End If
 
+            lo_Transaction.CommitTransaction()
+            wb_AddSaved = True
+
             dt_followup.PrimaryKey = New DataColumn() {dt_followup.Columns("Lead No")}
             Dim dr As DataRow = dt_followup.Rows.Find(wl_EnquiryID)
             Dim index As Long = dt_followup.Rows.IndexOf(dr)
@@ -205,14 +210,16 @@ Public Class frmFollowupDetails
                     .Rows(index)("Lead No") = wl_EnquiryID
                     .Rows(index)("Followup Due Date") = dtpNextFupDate.Value.Date
                     .Rows(index)("Next Followup Time") = dtpNextFupTime.Value.ToShortTimeString
-                    .Rows(index)("Followup Details") = Trim(txtFupRemarks.Text.Replace("'", "''"))
+                    .Rows(index)("Followup Details") = Trim(txtFupRemarks.Text)
                 End With
             End If
             Me.Close()
-            lo_Transaction.CommitTransaction()
             MsgBox("Followup Saved", MsgBoxStyle.Information, "QuotationTracker")
         Catch ex As Exception
-            lo_Transaction.RollbackTransaction()
+            If Not wb_AddSaved Then
+                If drNewRow.RowState <> DataRowState.Detached Then dt_FollowUpDetail.Rows.Remove(drNewRow)
+                lo_Transaction.RollbackTransaction()
+            End If
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
     End Sub
@@ -277,11 +284,11 @@ Public Class frmFollowupDetails
                     dt_FollowUpDetail.Rows(ll_Row).Item("fupType_usrcID") = cboFupType.SelectedValue
                     dt_FollowUpDetail.Rows(ll_Row).Item("fuptype_name") = cboFupType.Text
                 End If
-                dt_FollowUpDetail.Rows(ll_Row).Item("fupRemarks") = Trim(txtFupRemarks.Text.Replace("'", "''"))
+                dt_FollowUpDetail.Rows(ll_Row).Item("fupRemarks") = Trim(txtFupRemarks.Text)
 
                 .Item("fupNextDate") = Format(dtpNextFupDate.Value.Date, "yyyy/MM/dd")
                 .Item("fupNextTime") = FormatDateTime(CDate(dtpNextFupTime.Value.ToShortTimeString), DateFormat.ShortTime)
-                dt_FollowUpDetail.Rows(ll_Row).Item("fupNextRemarks") = Trim(txtNextFupRemarks.Text.Replace("'", "''"))
+                dt_FollowUpDetail.Rows(ll_Row).Item("fupNextRemarks") = Trim(txtNextFupRemarks.Text)
                 gs_nextfupdate = CDate(Format(dtpNextFupDate.Value.Date, "yyyy/MM/dd"))
 
                 dt_FollowUpDetail.Rows(ll_Row).Item("enqIsReminderNeeded") = chkRemindme.Checked
@@ -309,10 +316,10 @@ Public Class frmFollowupDetails
                                   ",fuptime='" & FormatDateTime(CDate(ld_FupTime.ToShortTimeString()), DateFormat.ShortTime) & "'" & _
                                   ",fuptype_usrcid=" & _
                                     IIf(IsDBNull(drEditRow.Item("fupType_usrcID")), 0, drEditRow.Item("fupType_usrcID")) & _
-                                  ",fupRemarks='" & drEditRow.Item("fupRemarks") & "'" & _
+                                  ",fupRemarks='" & CStr(drEditRow.Item("fupRemarks")).Replace("'", "''") & "'" & _
                                   ",fupNextDate='" & Format(drEditRow.Item("fupNextDate"), "yyyy/MM/dd") & "'" & _
                                   ",fupNextTime='" & FormatDateTime(CDate(ld_NextFupTime.ToShortTimeString()), DateFormat.ShortTime) & "'" & _
-                                  ",fupNextRemarks='" & drEditRow.Item("fupNextRemarks") & "'" & _
+                                  ",fupNextRemarks='" & CStr(drEditRow.Item("fupNextRemarks")).Replace("'", "''") & "'" & _
                                   " WHERE fupid=" & drEditRow.Item("fupid"))
             ll_MaxID = lo_Transaction.GetSingleValue("SELECT MAX(fupID) From FollowUp WHERE enqID=" & drEditRow.Item("enqid"))
             If ll_MaxID = drEditRow.Item("fupID") Then
@@ -320,7 +327,7 @@ Public Class frmFollowupDetails
                             " SET enqNextFupDate='" & _
                             IIf(IsDBNull(drEditRow.Item("fupnextdate")), "", Format(drEditRow.Item("fupNextDate"), "yyyy/MM/dd")) & "'" & _
                             ",enqNextFupTime='" & FormatDateTime(CDate(ld_NextFupTime.ToShortTimeString()), DateFormat.ShortTime) & "'" & _
-                            ",enqNextFupRemarks='" & drEditRow.Item("fupRemarks") & "'" & _
+                            ",enqNextFupRemarks='" & CStr(drEditRow.Item("fupRemarks")).Replace("'", "''") & "'" & _
                             " WHERE enqID=" & drEditRow.Item("enqid"))
             End If
 
@@ -335,13 +342,13 @@ Public Class frmFollowupDetails
                         .Rows(index)("Lead No") = wl_EnquiryID
                         .Rows(index)("Followup Due Date") = dtpNextFupDate.Value.Date
                         .Rows(index)("Next Followup Time") = dtpNextFupTime.Value.ToShortTimeString
-                        .Rows(index)("Followup Details") = Trim(txtFupRemarks.Text.Replace("'", "''"))
+                        .Rows(index)("Followup Details") = Trim(txtFupRemarks.Text)
                     End With
                 End If
             End If
 
-            Me.Close()
             lo_Transaction.CommitTransaction()
+            Me.Close()
             MsgBox("Followup Saved", MsgBoxStyle.Information, "QuotationTracker")
         Catch ex As Exception
             lo_Transaction.RollbackTransaction()
@@ -866,6 +873,7 @@ Public Class frmFollowupDetails
             ll_RemainingSeconds = 0
             If wb_EditMode = False Then
                 wp_Add()
+                If Not wb_AddSaved Then Exit Sub
                 If ws_callingfrm = "My" Then
                     With frmMain.tmrReminder
                         .Enabled = False

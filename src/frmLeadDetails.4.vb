@@ -110,8 +110,8 @@ Partial Public Class frmLeadDetails
                     lblTentClosureDate.Visible = False
                     TxtTentClosureDate.Visible = False
                     btnTentClosureDate.Visible = False
-                    lblAssignedTo.Visible = False
-                    txtAssignedTo.Visible = False
+                    lblAssignedTo.Visible = True
+                    txtAssignedTo.Visible = True
 
                     utcFollowup.Tabs("FupContact").Visible = False
 

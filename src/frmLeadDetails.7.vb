@@ -367,8 +367,12 @@ Partial Public Class frmLeadDetails
                 If wb_IsFTP = False Then
                     If wb_EnableAttachment Then
                         Dim lcur_QuotaLimit As Double
-                        ' This branch has no zero-quota check. A quota of 0 gives a limit of 0, so
-                        ' any usage above 0 refuses the upload with the 90% message.
+                        ' A quota of zero is refused outright here, as in the stored-file branch.
+                        If wo_cpAttachment.pDiskQuota = 0 Then
+                            ls = "Cannot Attach File." & vbCrLf & "Disk quota limit is not set. " & vbCrLf & "For more details contact your system admin or Galbetia."
+                            MsgBox(ls, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "QuotationTracker")
+                            Exit Sub
+                        End If
                         lcur_QuotaLimit = wo_cpAttachment.pDiskQuota
                         lcur_QuotaLimit = lcur_QuotaLimit * 0.9
                         If wo_cpAttachment.pDiskUsed > lcur_QuotaLimit Then
@@ -460,7 +464,7 @@ Partial Public Class frmLeadDetails
     End Sub
 
     Private Sub wp_AddFollowupDetail()
-        Dim lo_fod As frmFollowupDetails
+        Dim lo_fod As frmFollowupDetails = Nothing
         Try
             lo_fod = New frmFollowupDetails
             ' The dialog gets the form's follow-up table, so entries it adds appear in
@@ -485,6 +489,8 @@ Partial Public Class frmLeadDetails
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "QuotationTracker")
+        Finally
+            If lo_fod IsNot Nothing Then lo_fod.Dispose()
         End Try
     End Sub
 
@@ -515,7 +521,7 @@ Partial Public Class frmLeadDetails
     End Sub
 
     Private Sub wp_EditFollowupDetail()
-        Dim lo_fod As frmFollowupDetails
+        Dim lo_fod As frmFollowupDetails = Nothing
         Try
             lo_fod = New frmFollowupDetails
             ' With no rows there is no CurrentRow to read fupID from. The user is told, the grid
@@ -542,6 +548,8 @@ Partial Public Class frmLeadDetails
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "QuotationTracker")
+        Finally
+            If lo_fod IsNot Nothing Then lo_fod.Dispose()
         End Try
     End Sub
 

@@ -210,7 +210,7 @@ Partial Public Class frmLeadDetails
             ' display.
             ld_Amt = CDbl(Me.txtAmount.Text)
             ' This update runs on its own, outside any transaction.
-            Dim ls_Update As String = "UPDATE Enquiry set enqAmount= " & ld_Amt & " WHERE enqID= " & wl_enqID
+            Dim ls_Update As String = "UPDATE Enquiry set enqAmount= " & ld_Amt.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE enqID= " & wl_enqID
             clsDataStore.Access.UpdateStatement(ls_Update)
 
             ' Tab counts are refreshed only when lg_Edition is 5.
@@ -223,6 +223,7 @@ Partial Public Class frmLeadDetails
             ld_TAmt = Nothing
 
             odr_Row = Nothing
+            of_addproduct.Dispose()
             of_addproduct = Nothing
         End Try
         Me.Cursor = Cursors.Arrow
@@ -233,10 +234,10 @@ Partial Public Class frmLeadDetails
 
         Dim odr_Row As DataRow
         Dim ld_TAmt As Double
+        Dim of_EditProd As New frmFollowUpProductDetail
 
         Try
 
-            Dim of_EditProd As New frmFollowUpProductDetail
             ' Only an empty grid is caught here. After this point CurrentRow is taken to be set.
             If Me.grdProductDetails.RowCount = 0 Then
                 MsgBox("Please Select A Product To Edit", MsgBoxStyle.Exclamation, "QuotationTracker")
@@ -270,6 +271,7 @@ Partial Public Class frmLeadDetails
         Finally
             ld_TAmt = Nothing
             odr_Row = Nothing
+            of_EditProd.Dispose()
         End Try
     End Sub
 
@@ -302,26 +304,29 @@ Partial Public Class frmLeadDetails
 
             otrans.BeginTransaction()
 
-            ' The database delete comes before the table row is removed, and both come before the
-            ' total is recomputed.
+            ' The database delete comes before the total is recomputed. The table row is removed
+            ' only after the commit.
             otrans.DeleteStatement("DELETE FROM EnquiryProduct WHERE epID = " & odr_Row("epID"))
-            wodt_ProductDetail.Rows.Remove(odr_Row)
 
             ld_TotalAmount = 0
-            ' odr_Row is reused as the loop variable. After the removal, the sum covers only the
-            ' remaining rows.
+            ' odr_Row is reused as the loop variable. The row being deleted is left out, so the
+            ' sum covers only the remaining rows.
             For Each odr_Row In wodt_ProductDetail.Rows
-                ld_TotalAmount = odr_Row("amount") + ld_TotalAmount
+                If CLng(odr_Row("epID")) <> ll_EpId Then
+                    ld_TotalAmount = odr_Row("amount") + ld_TotalAmount
+                End If
             Next
 
-            Me.txtAmount.Text = Math.Round(ld_TotalAmount, 2)
+            Dim ls_Amount As String = Math.Round(ld_TotalAmount, 2)
             ' The rounded text is written, so the stored enqAmount equals what is shown.
-            Dim ls_Update As String = "UPDATE Enquiry SET enqAmount= " & Me.txtAmount.Text & " WHERE enqID=" & wl_enqID
+            Dim ls_Update As String = "UPDATE Enquiry SET enqAmount= " & Math.Round(ld_TotalAmount, 2).ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE enqID=" & wl_enqID
             otrans.UpdateStatement(ls_Update)
 
             ' The commit comes after both statements, so the delete and the new amount are saved
             ' together.
             otrans.CommitTransaction()
+            wodt_ProductDetail.Rows.Remove(wodt_ProductDetail.Rows.Find(ll_EpId))
+            Me.txtAmount.Text = ls_Amount
 
             If lg_Edition = 5 Then
                 wp_TotalCount()
@@ -456,6 +461,7 @@ Partial Public Class frmLeadDetails
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         Finally
             odr_Row = Nothing
+            of_addContact.Dispose()
             of_addContact = Nothing
         End Try
         Me.Cursor = Cursors.Arrow
@@ -485,6 +491,7 @@ Partial Public Class frmLeadDetails
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         Finally
             odr_Row = Nothing
+            of_EditContact.Dispose()
             of_EditContact = Nothing
         End Try
         Me.Cursor = Cursors.Arrow

@@ -262,7 +262,7 @@ Public Class frmLeadStage
             ' update.
             llStageID = cboStage.SelectedValue
             clsDataStore.Access.UpdateStatement("UPDATE Enquiry SET enqStage_usrcID=" & llStageID & " WHERE Enqid =" & wl_EnqID)
-            ls_stageName = cboStage.SelectedText
+            ls_stageName = cboStage.GetItemText(cboStage.SelectedItem)
             ' Clears any earlier error icon once the update has gone through.
             Me.errProvider.SetError(Me.cboStage, "")
             Me.Close()

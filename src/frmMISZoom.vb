@@ -202,12 +202,12 @@ Public Class frmMISZoom
         Try
             sfd_MIS.Filter = "PNG (*.png)|*.png"
             If sfd_MIS.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                Dim bm As Bitmap
-                bm = ucMIS.Image.Clone
+                Using bm As Bitmap = ucMIS.Image.Clone
                 ' Every pure white pixel becomes transparent, including white areas inside the
                 ' chart and not only the background.
                 bm.MakeTransparent(Color.White)
                 bm.Save(sfd_MIS.FileName, System.Drawing.Imaging.ImageFormat.Png)
+                End Using
                 MsgBox("MIS Save Sucessfully! FileName : - " & sfd_MIS.FileName, MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "QuotationTracker")
                 ' The file opens only after the save and the message succeed; a failed save goes
                 ' straight to the catch.
@@ -244,7 +244,7 @@ Public Class frmMISZoom
             startifo.UseShellExecute = True
             startifo.WindowStyle = System.Diagnostics.ProcessWindowStyle.Maximized
             proc.StartInfo = startifo
-            Process.Start(startifo)
+            proc.Start()
             proc.Dispose()
             startifo = Nothing
             System.GC.Collect()

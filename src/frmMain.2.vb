@@ -146,7 +146,7 @@ Partial Public Class frmMain
 				lo_conditionBuilder.Add("Enquiry.enqIsReminderNeeded", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.BooleanType, True, Nothing, True)
 				lo_conditionBuilder.Add("Enquiry.empID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, ObjectForm.gl_EmpID, Nothing, True)
 				lo_conditionBuilder.Add("Enquiry.enqStatus_syscID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, 0, Nothing, True)
-				ls_SQL = lo_conditionBuilder.GetQuery
+				ls_SQL = lo_conditionBuilder.GetQuery & " ORDER BY Enquiry.enqRemindOn"
 
 				ldt_RemindON = clsDataStore.Access.GetSingleValue(ls_SQL)
 
@@ -314,6 +314,7 @@ Partial Public Class frmMain
 						clsDataStore.Access.UpdateStatement(ls_SQL)
 
 						wp_DMSBackup(ls_path)
+						Return True
 					Else
 						MsgBox("Please set the DMS Backup Path.", MsgBoxStyle.Exclamation, "QuotationTracker")
 						Return False
@@ -518,15 +519,22 @@ Partial Public Class frmMain
 			Dim lo_Zip As New ZipHelper
 			Dim ls_FileName As String = afd.FileName
 
+			Dim ls_TempDir As String = ws_AttachmentPath & "\QT_DMS_Restore"
+			If Directory.Exists(ls_TempDir) Then
+				Directory.Delete(ls_TempDir, True)
+			End If
+
+			'create directory
+			Directory.CreateDirectory(ls_TempDir)
+
+			lo_Zip.ExtractFilesFromZip(ls_FileName, ls_TempDir, "")
+
 			'delete existing directory
 			If Directory.Exists(ws_AttachmentPath & "\QT_DMS") Then
 				Directory.Delete(ws_AttachmentPath & "\QT_DMS", True)
 			End If
 
-			'create directory
-			Directory.CreateDirectory(ws_AttachmentPath & "\QT_DMS")
-
-			lo_Zip.ExtractFilesFromZip(ls_FileName, ws_AttachmentPath & "\QT_DMS", "")
+			Directory.Move(ls_TempDir, ws_AttachmentPath & "\QT_DMS")
 
 			MsgBox("File restoration successful. ", MsgBoxStyle.Information, "QuotationTracker")
 			Try

@@ -72,9 +72,9 @@ Partial Public Class frmMain
 			utmMenu.Tools("mnuCoordinator").SharedProps.Enabled = True
 			utmMenu.Tools("mnuCoordinatorReports").SharedProps.Enabled = True
 			
-			utmMenu.Tools("mnuUpgradeDatabaseVersion").SharedProps.Enabled = True
-			utmMenu.Tools("mnuSysadminRunScript").SharedProps.Enabled = True
-			utmMenu.Tools("mnuSysadminEncrypt").SharedProps.Enabled = True
+			utmMenu.Tools("mnuUpgradeDatabaseVersion").SharedProps.Enabled = False
+			utmMenu.Tools("mnuSysadminRunScript").SharedProps.Enabled = False
+			utmMenu.Tools("mnuSysadminEncrypt").SharedProps.Enabled = False
 			
 			
 			Dim ls_Sql As String = "SELECT modID, prCanView from ProfileRights WHERE profID = " & ObjectForm.gl_ProfileID
@@ -304,6 +304,8 @@ Partial Public Class frmMain
                     Case PR_Modules.CONTROL_PANEL
                         If lb_CanView = True Then
                             utmMenu.Tools("mnuUpgradeDatabaseVersion").SharedProps.Enabled = True
+                            utmMenu.Tools("mnuSysadminRunScript").SharedProps.Enabled = True
+                            utmMenu.Tools("mnuSysadminEncrypt").SharedProps.Enabled = True
                         End If
 
                         'Issue 5333

@@ -130,8 +130,11 @@ Partial Public Class frmMain
                 Case 1
 
                     Me.Cursor = Cursors.WaitCursor
-                    wp_StartMigration(2)
-                    Me.Cursor = Cursors.Arrow
+                    Try
+                        wp_StartMigration(2)
+                    Finally
+                        Me.Cursor = Cursors.Arrow
+                    End Try
 
                 Case 2
                     MsgBox("Data version 2 is already updated.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "QuotationTracker")

@@ -252,10 +252,11 @@ Partial Public Class frmMain
                         End If
                 End Select
             End If
-            ' The cursor is reset only when no exception occurs.
-            Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            ' The cursor is reset whether or not an exception occurs.
+            Me.Cursor = Cursors.Arrow
         End Try
     End Sub
 

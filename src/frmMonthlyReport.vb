@@ -54,6 +54,7 @@ Public Class frmMonthlyReport
         Dim lo_ConditionBulider As ClsConditionBuilder
         Dim ls_condn As String
         Dim ls_condnLost As String
+        Dim ls_condnStatus As String
         Dim ls_basequery As String = ""
         Dim ls_Fromdate As String
         Dim ls_Todate As String
@@ -119,11 +120,11 @@ Public Class frmMonthlyReport
                     End Select
             End Select
 
-            ' ls_condn holds the enquiry-date range plus the scope filter, and all four branches
-            ' use it. A Won, Lost or Cancelled row therefore needs both enqDate and enqStatusDate
-            ' inside the range. An enquiry created before the range but won within it is not
-            ' counted.
+            ' ls_condn holds the enquiry-date range plus the scope filter, and the New branch
+            ' uses it. ls_condnStatus holds the same scope filter with the range applied to
+            ' enqStatusDate, so a Won, Lost or Cancelled row is counted by its status date alone.
             ls_condn = lo_ConditionBulider.GetQuery
+            ls_condnStatus = ls_condn.Replace("enqDate", "enqStatusDate")
             lo_ConditionBulider = Nothing
 
             'lo_ConditionBulider For Enquiry StatusDate Field
@@ -131,7 +132,7 @@ Public Class frmMonthlyReport
             ls_basequery = ""
             lo_ConditionBulider.BaseQuery = ls_basequery
             ' This condition carries only the status-date range; the scope filter reaches the
-            ' status branches through ls_condn.
+            ' status branches through ls_condnStatus.
             lo_ConditionBulider.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, _
                                       ClsConditionBuilder.DataType.DateType, ls_Fromdate, ls_Todate, True)
             ls_condnLost = lo_ConditionBulider.GetQuery
@@ -139,8 +140,8 @@ Public Class frmMonthlyReport
 
             ' The four inner SELECTs each give one row per year and month, with zeros in the
             ' columns they do not own. UNION ALL plus the outer SUM merges them into one row per
-            ' month. A month with no activity in any branch has no row at all. Only the year is in
-            ' ORDER BY, so the order of months within a year is left to the database. The output
+            ' month. A month with no activity in any branch has no row at all. Rows are ordered by
+            ' year and then by month number. The output
             ' column names must match the designer band keys and the keys looked up in
             ' InitializeLayout and wp_SetGridInterface. ls_basequery is still empty while this
             ' expression is evaluated, so its appearances inside the string add nothing.
@@ -163,23 +164,23 @@ Public Class frmMonthlyReport
                               " 0 AS [New Count],0 AS [New Amount]," & _
                               " COUNT(enqID) AS [Won Count],SUM(enqBookedAmount) AS [Won Amount]," & _
                               " 0 AS [Lost Count],0 AS [Lost Amount],0 AS [Cancelled Count],0 AS [Cancelled Amount] " & _
-                              " FROM Enquiry WHERE enqStatus_syscID = 1 AND " & ls_condn & " AND " & ls_condnLost & ls_basequery & _
+                              " FROM Enquiry WHERE enqStatus_syscID = 1 AND " & ls_condnStatus & " AND " & ls_condnLost & ls_basequery & _
                               " GROUP BY Month(enqStatusDate),YEAR(enqStatusDate)" & _
                               " UNION ALL " & _
                               " SELECT 1 as date, Month(enqStatusDate) AS [Month], YEAR(enqStatusDate) as Yr, " & _
                               " 0 AS [New Count],0 AS [New Amount],0 AS [Won Count],0 AS [Won Amount]," & _
                               " COUNT(enqID) AS [Lost Count],SUM(enqAmount)AS [Lost Amount]," & _
                               " 0 AS [Cancelled Count],0 AS [Cancelled Amount] " & _
-                              " FROM Enquiry WHERE enqStatus_syscID = 2 AND " & ls_condn & " AND " & ls_condnLost & ls_basequery & _
+                              " FROM Enquiry WHERE enqStatus_syscID = 2 AND " & ls_condnStatus & " AND " & ls_condnLost & ls_basequery & _
                               " GROUP BY Month(enqStatusDate),YEAR(enqStatusDate)" & _
                               " UNION ALL " & _
                               " SELECT 1 as date, Month(enqStatusDate) AS [Month], YEAR(enqStatusDate) as Yr, " & _
                               " 0 AS [New Count],0 AS [New Amount],0 AS [Won Count],0 AS [Won Amount]," & _
                               " 0 AS [Lost Count],0 AS [Lost Amount]," & _
                               " COUNT(enqID) AS [Cancelled Count], SUM(enqAmount) AS [Cancelled Amount]" & _
-                              " FROM Enquiry WHERE enqStatus_syscID = 3 AND " & ls_condn & " AND " & ls_condnLost & ls_basequery & _
+                              " FROM Enquiry WHERE enqStatus_syscID = 3 AND " & ls_condnStatus & " AND " & ls_condnLost & ls_basequery & _
                               " GROUP BY Month(enqStatusDate),YEAR(enqStatusDate)" & _
-                              " )a GROUP BY yr,[Month],date ORDER BY yr"
+                              " )a GROUP BY yr,[Month],date ORDER BY yr, a.[Month]"
             ' FillStatement returns a table that replaces the grid's data. If the query fails, the
             ' message box is shown and the grid keeps its previous rows.
             ugMonthlyReport.DataSource = clsDataStore.Access.FillStatement(ls_basequery)
@@ -1050,6 +1051,7 @@ Public Class frmMonthlyReport
                             Me.wp_SetIcon()
                             Me.wp_Fill()
                         End If
+                        lo_frmMyTile.Dispose()
                         lo_frmMyTile = Nothing
                     Case "Team"
                         Dim lo_frmTeamTile As New frmSetTitleTeam
@@ -1064,6 +1066,7 @@ Public Class frmMonthlyReport
                             Me.wp_SetIcon()
                             Me.wp_Fill()
                         End If
+                        lo_frmTeamTile.Dispose()
                         lo_frmTeamTile = Nothing
 
                     Case "Organization"
@@ -1080,6 +1083,7 @@ Public Class frmMonthlyReport
                             Me.wp_SetIcon()
                             Me.wp_Fill()
                         End If
+                        lo_frmOrganizationTile.Dispose()
                         lo_frmOrganizationTile = Nothing
                 End Select
             End If

@@ -44,8 +44,9 @@ Partial Public Class frmMyMIS
         Catch ex As Exception
             ' Any failure is shown to the user as a message and is not rethrown.
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            Me.Cursor = Windows.Forms.Cursors.Arrow
         End Try
-        Me.Cursor = Windows.Forms.Cursors.Arrow
     End Sub
     ''' <summary>
     ''' Sets the filter to next year, then reruns the selected report.
@@ -79,8 +80,9 @@ Partial Public Class frmMyMIS
             Call wp_SetFilterTitle()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            Me.Cursor = Windows.Forms.Cursors.Arrow
         End Try
-        Me.Cursor = Windows.Forms.Cursors.Arrow
     End Sub
 
     ''' <summary>
@@ -120,8 +122,9 @@ Partial Public Class frmMyMIS
             Call wp_SetFilterTitle()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            Me.Cursor = Windows.Forms.Cursors.Arrow
         End Try
-        Me.Cursor = Windows.Forms.Cursors.Arrow
     End Sub
 
     ''' <summary>
@@ -160,8 +163,9 @@ Partial Public Class frmMyMIS
             Call wp_SetFilterTitle()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            Me.Cursor = Windows.Forms.Cursors.Arrow
         End Try
-        Me.Cursor = Windows.Forms.Cursors.Arrow
     End Sub
 
     ''' <summary>
@@ -200,8 +204,9 @@ Partial Public Class frmMyMIS
             Call wp_SetFilterTitle()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            Me.Cursor = Windows.Forms.Cursors.Arrow
         End Try
-        Me.Cursor = Windows.Forms.Cursors.Arrow
     End Sub
 
     ''' <summary>
@@ -236,8 +241,9 @@ Partial Public Class frmMyMIS
             Call wp_SetFilterTitle()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            Me.Cursor = Windows.Forms.Cursors.Arrow
         End Try
-        Me.Cursor = Windows.Forms.Cursors.Arrow
     End Sub
     ''' <summary>
     ''' Sets the filter to this year, then reruns the selected report.
@@ -271,8 +277,9 @@ Partial Public Class frmMyMIS
             Call wp_SetFilterTitle()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            Me.Cursor = Windows.Forms.Cursors.Arrow
         End Try
-        Me.Cursor = Windows.Forms.Cursors.Arrow
     End Sub
 
 
@@ -309,8 +316,9 @@ Partial Public Class frmMyMIS
             Call wp_SetFilterTitle()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            Me.Cursor = Windows.Forms.Cursors.Arrow
         End Try
-        Me.Cursor = Windows.Forms.Cursors.Arrow
     End Sub
 
 
@@ -348,8 +356,9 @@ Partial Public Class frmMyMIS
             Call wp_SetFilterTitle()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            Me.Cursor = Windows.Forms.Cursors.Arrow
         End Try
-        Me.Cursor = Windows.Forms.Cursors.Arrow
     End Sub
 
 End Class

@@ -147,11 +147,12 @@ Partial Public Class frmMyMIS
       sfd_MIS.Filter = "PNG (*.png)|*.png"
       If sfd_MIS.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
         ' Works on a copy, so the transparency change below does not touch the chart's own image.
-        Dim l_bitmap As Bitmap = ucMIS.Image.Clone
+        Using l_bitmap As Bitmap = ucMIS.Image.Clone
         ' Every white pixel becomes transparent in the saved file, including white inside the
         ' chart, not only the background.
         l_bitmap.MakeTransparent(Color.White)
         l_bitmap.Save(sfd_MIS.FileName, System.Drawing.Imaging.ImageFormat.Png)
+        End Using
         MsgBox("MIS Save Sucessfully! FileName : - " & sfd_MIS.FileName, MsgBoxStyle.Information, "QuotationTracker")
         ' Opening the file waits until the message above is closed.
         wp_openimage(sfd_MIS.FileName)
@@ -170,7 +171,7 @@ Partial Public Class frmMyMIS
       Proc.StartInfo = ProcInfo
       ' With UseShellExecute the file opens in whatever program is associated with .png, in a
       ' maximised window.
-      Process.Start(ProcInfo)
+      Proc.Start()
       Proc.Dispose()
       ProcInfo = Nothing
       GC.Collect()
@@ -243,6 +244,7 @@ Partial Public Class frmMyMIS
     Catch ex As Exception
       MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
     End Try
+    Me.Cursor = Cursors.Arrow
   End Sub
   Private Sub wp_set_My_FirstTeam()
     Dim ll_result As Long

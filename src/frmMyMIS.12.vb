@@ -100,6 +100,7 @@ Partial Public Class frmMyMIS
             ' WHERE part and SQL needs them before the grouping. Grouping is by name, so two
             ' brands that share a bndName are counted in one row.
             ls_query &= " GROUP BY Brand.bndName"
+            Cursor = Cursors.Arrow
             Return ls_query
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
@@ -182,6 +183,7 @@ Partial Public Class frmMyMIS
             ' Grouping is by usrcName, so two types that share a name are counted in one row. It
             ' is appended after GetQuery so the date conditions stay ahead of it.
             ls_query &= " GROUP BY  usrChild.usrcName"
+            Cursor = Cursors.Arrow
             Return ls_query
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")

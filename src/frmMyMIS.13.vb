@@ -100,14 +100,14 @@ Partial Public Class frmMyMIS
 
 
                 If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
-                    lcls_ConditionBuilder.Add("enqDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, Nothing, True)
+                    lcls_ConditionBuilder.Add("enqDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value.Date, Nothing, True)
                 End If
 
 
                 If dtpFromDate.Checked = True And dtpToDate.Checked = True Then
-                    ' Only this branch strips the time with .Date. The single-bound branches pass
-                    ' the picker value with its time of day, so a From of 14:30 compares against
-                    ' 14:30, not midnight.
+                    ' This branch and the From-only branch strip the time with .Date. The To-only
+                    ' branch passes the picker value with its time of day, so a To of 14:30
+                    ' compares against 14:30, not midnight.
                     lcls_ConditionBuilder.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value.Date, dtpToDate.Value.Date, True)
                 End If
 
@@ -215,7 +215,7 @@ Partial Public Class frmMyMIS
 
 
                 If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
-                    lcls_ConditionBuilder.Add("enqDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, Nothing, True)
+                    lcls_ConditionBuilder.Add("enqDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value.Date, Nothing, True)
                 End If
 
 
@@ -323,7 +323,7 @@ Partial Public Class frmMyMIS
 
 
                 If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
-                    lcls_ConditionBuilder.Add("enqDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, Nothing, True)
+                    lcls_ConditionBuilder.Add("enqDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value.Date, Nothing, True)
                 End If
 
 

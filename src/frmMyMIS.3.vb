@@ -404,6 +404,7 @@ Partial Public Class frmMyMIS
             ls_SQL = ls_SQL & " GROUP BY  usrChild.usrcName"
 
             ' If an exception occurs, the message is shown and the function returns Nothing.
+            Me.Cursor = Cursors.Arrow
             Return ls_SQL
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
@@ -498,6 +499,7 @@ Partial Public Class frmMyMIS
             ' row.
             ls_SQL = ls_SQL & " GROUP BY  empName"
 
+            Me.Cursor = Cursors.Arrow
             Return ls_SQL
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")

@@ -103,6 +103,7 @@ Partial Public Class frmMyMIS
             ' GROUP BY is appended only after GetQuery, so the date conditions the builder adds
             ' stay ahead of it.
             strQuery &= " GROUP BY  tName"
+            Me.Cursor = Cursors.Arrow
             Return strQuery
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
@@ -183,6 +184,7 @@ Partial Public Class frmMyMIS
             End If
             strQuery = cbQueryBuilder.GetQuery
             strQuery &= " GROUP BY  Product.prodName"
+            Me.Cursor = Cursors.Arrow
             Return strQuery
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
@@ -263,6 +265,7 @@ Partial Public Class frmMyMIS
             End If
             strQuery = cbQueryBuilder.GetQuery
             strQuery &= " GROUP BY  usrChild.usrcName"
+            Me.Cursor = Cursors.Arrow
             Return strQuery
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
@@ -343,6 +346,7 @@ Partial Public Class frmMyMIS
             End If
             strQuery = cbQueryBuilder.GetQuery
             strQuery &= " GROUP BY  Brand.bndName"
+            Me.Cursor = Cursors.Arrow
             Return strQuery
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
@@ -422,6 +426,7 @@ Partial Public Class frmMyMIS
             End If
             strQuery = cbQueryBuilder.GetQuery
             strQuery &= " GROUP BY  Customer.cusName"
+            Me.Cursor = Cursors.Arrow
             Return strQuery
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")

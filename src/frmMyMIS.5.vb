@@ -107,13 +107,13 @@ Partial Public Class frmMyMIS
             ' condition, and with neither checked there is no date limit.
             If dtpFromDate.Enabled And dtpToDate.Enabled Then
                 If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
-                    Condition.Add("qhDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, , True)
+                    Condition.Add("qhDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value.Date, , True)
                 End If
 
                 If dtpFromDate.Checked = True And dtpToDate.Checked = True Then
-                    ' The range compares whole dates, with time stripped. The one-sided cases
-                    ' below compare the full picker Value, time included. For example, To alone at
-                    ' 15:30 keeps only rows up to 15:30 that day.
+                    ' The range compares whole dates, with time stripped, as From alone above
+                    ' does. The To-only case below compares the full picker Value, time
+                    ' included; quotations are stored with a date only, so the To day is kept.
                     Condition.Add("qhDate", ClsConditionBuilder.ComparisionOperator.InBetween, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value.Date, dtpToDate.Value.Date, True)
                 End If
 
@@ -509,7 +509,7 @@ Partial Public Class frmMyMIS
 
             If dtpFromDate.Enabled And dtpToDate.Enabled Then
                 If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
-                    Condition.Add("enqDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, , True)
+                    Condition.Add("enqDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value.Date, , True)
                 End If
 
                 If dtpFromDate.Checked = True And dtpToDate.Checked = True Then

@@ -124,11 +124,11 @@ Partial Public Class frmMyMIS
             ' checked, no date condition is added.
             If dtpFromDate.Enabled And dtpToDate.Enabled Then
                 If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
-                    l_cbuild.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value(), Nothing, True)
+                    l_cbuild.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value().Date, Nothing, True)
                 End If
                 If dtpFromDate.Checked = True And dtpToDate.Checked = True Then
-                    ' Only the two-sided range passes .Date, which drops the time of day. The
-                    ' one-sided bounds pass the picker value with its time included.
+                    ' The two-sided range and the from bound pass .Date, which drops the time of
+                    ' day. The to-only bound passes the picker value with its time included.
                     l_cbuild.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value().Date, dtpToDate.Value().Date, True)
                 End If
                 If dtpFromDate.Checked = False And dtpToDate.Checked = True Then
@@ -149,8 +149,9 @@ Partial Public Class frmMyMIS
             ' After the message the function reaches End Function without a Return, so the caller
             ' receives Nothing instead of a query.
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            Me.Cursor = System.Windows.Forms.Cursors.Arrow
         End Try
-        Me.Cursor = System.Windows.Forms.Cursors.Arrow
     End Function
 
 #End Region
@@ -261,7 +262,7 @@ Partial Public Class frmMyMIS
             l_cbuild.BaseQuery = l_strQuery
             If dtpFromDate.Enabled And dtpToDate.Enabled Then
                 If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
-                    l_cbuild.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value(), Nothing, True)
+                    l_cbuild.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value().Date, Nothing, True)
                 End If
                 If dtpFromDate.Checked = True And dtpToDate.Checked = True Then
                     l_cbuild.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value().Date, dtpToDate.Value().Date, True)
@@ -278,8 +279,9 @@ Partial Public Class frmMyMIS
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
 
+        Finally
+            Me.Cursor = System.Windows.Forms.Cursors.Arrow
         End Try
-        Me.Cursor = System.Windows.Forms.Cursors.Arrow
     End Function
 
 #End Region
@@ -388,7 +390,7 @@ Partial Public Class frmMyMIS
             If dtpFromDate.Enabled And dtpToDate.Enabled Then
                 If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
                     ' Follow-ups are filtered on their own fupDate, not on the enquiry date.
-                    l_cbuild.Add("fupDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value(), Nothing, True)
+                    l_cbuild.Add("fupDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value().Date, Nothing, True)
                 End If
                 If dtpFromDate.Checked = True And dtpToDate.Checked = True Then
                     l_cbuild.Add("fupDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value().Date, dtpToDate.Value().Date, True)
@@ -405,8 +407,9 @@ Partial Public Class frmMyMIS
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
 
+        Finally
+            Me.Cursor = System.Windows.Forms.Cursors.Arrow
         End Try
-        Me.Cursor = System.Windows.Forms.Cursors.Arrow
     End Function
 
 #End Region
@@ -519,7 +522,7 @@ Partial Public Class frmMyMIS
                 If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
                     ' Status counts use enqStatusDate, so the range selects when the status was
                     ' set, not when the enquiry was made.
-                    l_cbuild.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value(), Nothing, True)
+                    l_cbuild.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value().Date, Nothing, True)
                 End If
                 If dtpFromDate.Checked = True And dtpToDate.Checked = True Then
                     l_cbuild.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value().Date, dtpToDate.Value().Date, True)
@@ -538,8 +541,9 @@ Partial Public Class frmMyMIS
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            Me.Cursor = System.Windows.Forms.Cursors.Arrow
         End Try
-        Me.Cursor = System.Windows.Forms.Cursors.Arrow
     End Function
 #End Region
 
@@ -649,7 +653,7 @@ Partial Public Class frmMyMIS
             If dtpFromDate.Enabled And dtpToDate.Enabled Then
                 If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
                     ' The reason counts use the same enqStatusDate range as the status counts.
-                    l_cbuild.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value(), Nothing, True)
+                    l_cbuild.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value().Date, Nothing, True)
                 End If
                 If dtpFromDate.Checked = True And dtpToDate.Checked = True Then
                     l_cbuild.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value().Date, dtpToDate.Value().Date, True)
@@ -668,8 +672,9 @@ Partial Public Class frmMyMIS
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            Me.Cursor = System.Windows.Forms.Cursors.Arrow
         End Try
-        Me.Cursor = System.Windows.Forms.Cursors.Arrow
     End Function
 #End Region
 

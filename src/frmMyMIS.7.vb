@@ -121,6 +121,7 @@ Partial Public Class frmMyMIS
             ' it.
             wf_Query_1203 = lc_ConditionBuilder.GetQuery
             wf_Query_1203 = wf_Query_1203 & " GROUP BY usrChild.usrcName"
+            Me.Cursor = Cursors.Arrow
             Exit Function
 
         Catch ex As Exception
@@ -219,6 +220,7 @@ Partial Public Class frmMyMIS
             End If
             wf_Query_1204 = lc_ConditionBuilder.GetQuery
             wf_Query_1204 = wf_Query_1204 & " GROUP BY usrChild.usrcName"
+            Me.Cursor = Cursors.Arrow
             Exit Function
 
         Catch ex As Exception
@@ -325,6 +327,7 @@ Partial Public Class frmMyMIS
             ' Enquiry values are NULL and fail the comparison, even though the join is LEFT.
             wf_Query_1301 = lc_ConditionBuilder.GetQuery
             wf_Query_1301 = wf_Query_1301 & " GROUP BY usrChild.usrcName"
+            Me.Cursor = Cursors.Arrow
             Exit Function
 
         Catch ex As Exception
@@ -422,6 +425,7 @@ Partial Public Class frmMyMIS
             End If
             wf_Query_1501 = lc_ConditionBuilder.GetQuery
             wf_Query_1501 = wf_Query_1501 & " GROUP BY usrChild.usrcName"
+            Me.Cursor = Cursors.Arrow
             Exit Function
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")

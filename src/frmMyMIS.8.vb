@@ -150,7 +150,7 @@ Partial Public Class frmMyMIS
                 For Each ldr_Icon As DataGridViewRow In grdMIS.Rows
                     ' Share is count / total * 100, rounded to 2 places. For example, a row count
                     ' of 3 with a total of 8 gives 37.5.
-                    ldr_Icon.Cells(2).Value = Math.Round(((ldr_Icon.Cells(1).Value / ll_Count) * 100), 2)
+                    ldr_Icon.Cells(2).Value = If(ll_Count = 0, 0, Math.Round(((ldr_Icon.Cells(1).Value / ll_Count) * 100), 2))
                 Next
             Else
                 ' With no rows, the chart is cleared and the total box is blanked, so nothing from

@@ -386,7 +386,8 @@ Partial Public Class frmMyMIS
             ' This is the shared Process.Start overload, which launches its own process.
             ' lo_Process is only given the start info and is never started, so disposing it does
             ' not affect the opened workbook.
-            Process.Start(ps)
+            Dim lo_Started As Process = Process.Start(ps)
+            If lo_Started IsNot Nothing Then lo_Started.Dispose()
             lo_Process.Dispose()
             ps = Nothing
             GC.Collect()

@@ -303,18 +303,6 @@ Partial Public Class frmNewEnquiry
             lo_Tran.DeleteStatement(ls_sql)
 
             If wb_EnableAttachment Then
-                'Delete attachment
-                For Each lodr_Row In odt_EnqAttachment.Rows
-                    ' Only files listed in odt_EnqAttachment are deleted, so this table must hold
-                    ' the current lead's attachments before this runs.
-                    wo_cpAttachment.DeleteFile(clsControlPanel.Attachment.eAttachmentModule.Lead, wl_enqID, lodr_Row("eaFileName"))
-                Next
-
-                ' Thumbs.db is a file Windows Explorer can create in a folder. Removing it too
-                ' leaves no unlisted file behind before the folder itself is deleted.
-                wo_cpAttachment.DeleteFile(clsControlPanel.Attachment.eAttachmentModule.Lead, wl_enqID, "Thumbs.db")
-                wo_cpAttachment.DeleteFolder(clsControlPanel.Attachment.eAttachmentModule.Lead, wl_enqID)
-
                 ls_sql = "DELETE FROM EnquiryAttachment" & _
                             " WHERE enqID=" & wl_enqID
 
@@ -322,16 +310,6 @@ Partial Public Class frmNewEnquiry
             End If
 
             If wb_EnableAttachment_S Then
-                'Delete attachment
-                For Each lodr_Row In odt_EnqFTP.Rows
-                    ' The FTP store's DeleteFile takes the file name first, unlike
-                    ' wo_cpAttachment, which takes it last.
-                    wo_cpAttachmentS.DeleteFile(lodr_Row("efFileName"), clsControlPanel.AttachmentS.eAttachmentModule.Lead, wl_enqID)
-                Next
-
-                wo_cpAttachmentS.DeleteFile("Thumbs.db", clsControlPanel.AttachmentS.eAttachmentModule.Lead, wl_enqID)
-                wo_cpAttachmentS.DeleteFolder(clsControlPanel.AttachmentS.eAttachmentModule.Lead, wl_enqID)
-
                 ls_sql = "DELETE FROM EnquiryFTP" & _
                             " WHERE enqID=" & wl_enqID
 
@@ -374,6 +352,36 @@ Partial Public Class frmNewEnquiry
             ' The commit comes after the grid update, so a failure while updating the grid still
             ' rolls back the database deletes.
             lo_Tran.CommitTransaction()
+
+            Try
+                If wb_EnableAttachment Then
+                    'Delete attachment
+                    For Each lodr_Row In odt_EnqAttachment.Rows
+                        ' Only files listed in odt_EnqAttachment are deleted, so this table must hold
+                        ' the current lead's attachments before this runs.
+                        wo_cpAttachment.DeleteFile(clsControlPanel.Attachment.eAttachmentModule.Lead, wl_enqID, lodr_Row("eaFileName"))
+                    Next
+
+                    ' Thumbs.db is a file Windows Explorer can create in a folder. Removing it too
+                    ' leaves no unlisted file behind before the folder itself is deleted.
+                    wo_cpAttachment.DeleteFile(clsControlPanel.Attachment.eAttachmentModule.Lead, wl_enqID, "Thumbs.db")
+                    wo_cpAttachment.DeleteFolder(clsControlPanel.Attachment.eAttachmentModule.Lead, wl_enqID)
+                End If
+
+                If wb_EnableAttachment_S Then
+                    'Delete attachment
+                    For Each lodr_Row In odt_EnqFTP.Rows
+                        ' The FTP store's DeleteFile takes the file name first, unlike
+                        ' wo_cpAttachment, which takes it last.
+                        wo_cpAttachmentS.DeleteFile(lodr_Row("efFileName"), clsControlPanel.AttachmentS.eAttachmentModule.Lead, wl_enqID)
+                    Next
+
+                    wo_cpAttachmentS.DeleteFile("Thumbs.db", clsControlPanel.AttachmentS.eAttachmentModule.Lead, wl_enqID)
+                    wo_cpAttachmentS.DeleteFolder(clsControlPanel.AttachmentS.eAttachmentModule.Lead, wl_enqID)
+                End If
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+            End Try
 
             MsgBox("Lead Deleted.", MsgBoxStyle.Information, "QuotationTracker")
 

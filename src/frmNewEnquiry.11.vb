@@ -20,6 +20,8 @@ Partial Public Class frmNewEnquiry
         Dim ls_deleteStmt As String
         Dim ls_conName As String, ls_conDesignation As String
         Dim ls_conMobile As String, ls_conTelephone As String, ls_conEmail As String, ls_conAddress As String
+        Dim lo_DelFiles As New System.Collections.Generic.List(Of String)
+        Dim lo_DelFilesS As New System.Collections.Generic.List(Of String)
         Try
             ls_EnqDate = Format(dtpEnqDate.Value.Date, "yyyy/MM/dd")
             ldt_EnqTime = dtpEnqTime.Value.ToShortTimeString
@@ -159,7 +161,7 @@ Partial Public Class frmNewEnquiry
                     If lr_Row("epID") = 0 Then
                         ll_updatereturn = lo_Trans.InsertStatement("INSERT INTO EnquiryProduct(enqID,ProdID,bndID,epModel,epQuantity,epRate,epAmount,epDescription) VALUES(" & wl_enqID & "," & lr_Row("ProdID") & "," & lr_Row("bndID") & ", " & " '" & Convert.ToString(lr_Row("epModel")).Replace("'", "''") & "'," & lr_Row("Qty") & "," & lr_Row("Rate") & "," & lr_Row("Amount") & ",'" & Convert.ToString(lr_Row("epDescription")).Replace("'", "''") & "')")
                     ElseIf lr_Row("epID") > 0 Then
-                        ls_Model = lr_Row("epModel")
+                        ls_Model = Convert.ToString(lr_Row("epModel"))
                         ls_Model = ls_Model.Replace("'", "''")
                         lo_Trans.UpdateStatement(" UPDATE EnquiryProduct SET enqID = " & wl_enqID & "," & " ProdID = " & lr_Row("ProdID") & ",bndID=" & lr_Row("bndID") & ", " & " epModel='" & ls_Model & "', epQuantity=" & lr_Row("Qty") & ", " & " epRate=" & lr_Row("Rate") & ",epAmount =" & lr_Row("Amount") & ",epDescription='" & Convert.ToString(lr_Row("epDescription")).Replace("'", "''") & "'" & " WHERE epID = " & lr_Row("epID") & " ")
                     End If
@@ -170,7 +172,7 @@ Partial Public Class frmNewEnquiry
                     If lr_Row("eaID") > 0 Then
                         ls_deleteStmt = "DELETE FROM EnquiryAttachment WHERE eaID = " & lr_Row("eaID")
                         lo_Trans.DeleteStatement(ls_deleteStmt)
-                        wo_cpAttachment.DeleteFile(Attachment.eAttachmentModule.Lead, wl_enqID, lr_Row("eaFileName"))
+                        lo_DelFiles.Add(Convert.ToString(lr_Row("eaFileName")))
                     End If
                 Else
                     If lr_Row("eaID") = 0 Then
@@ -199,17 +201,17 @@ Partial Public Class frmNewEnquiry
                 End If
             Next
             For Each lr_Row In wodt_LeadContactDetail.Rows
-                ls_conName = lr_Row("lConName")
+                ls_conName = Convert.ToString(lr_Row("lConName"))
                 ls_conName = Trim(ls_conName.Replace("'", "''"))
-                ls_conDesignation = lr_Row("lConDesignation")
+                ls_conDesignation = Convert.ToString(lr_Row("lConDesignation"))
                 ls_conDesignation = Trim(ls_conDesignation.Replace("'", "''"))
-                ls_conMobile = lr_Row("lConMobile")
+                ls_conMobile = Convert.ToString(lr_Row("lConMobile"))
                 ls_conMobile = Trim(ls_conMobile.Replace("'", "''"))
-                ls_conTelephone = lr_Row("lConTelephone")
+                ls_conTelephone = Convert.ToString(lr_Row("lConTelephone"))
                 ls_conTelephone = Trim(ls_conTelephone.Replace("'", "''"))
-                ls_conEmail = lr_Row("lConEmailID")
+                ls_conEmail = Convert.ToString(lr_Row("lConEmailID"))
                 ls_conEmail = Trim(ls_conEmail.Replace("'", "''"))
-                ls_conAddress = lr_Row("lConAddress")
+                ls_conAddress = Convert.ToString(lr_Row("lConAddress"))
                 ls_conAddress = Trim(ls_conAddress.Replace("'", "''"))
                 If lr_Row("IsDeleted") = True Then
                     If lr_Row("lConID") > 0 Then
@@ -231,7 +233,7 @@ Partial Public Class frmNewEnquiry
                 If lr_Row("IsDeleted") = True Then
                     ls_deleteStmt = "DELETE FROM EnquiryFTP WHERE efID = " & lr_Row("efID")
                     lo_Trans.DeleteStatement(ls_deleteStmt)
-                    wo_cpAttachmentS.DeleteFile(lr_Row("efFileName"), AttachmentS.eAttachmentModule.Lead, wl_enqID)
+                    lo_DelFilesS.Add(Convert.ToString(lr_Row("efFileName")))
                 Else
                     If lr_Row("efID") = 0 Then
                         ls_deleteStmt = "INSERT INTO EnquiryFTP(enqID,efFileName,efDate,efType_usrcID,efRemarks,efFilesize) VALUES(" & wl_enqID & ",'" & Convert.ToString(lr_Row("efFileName")).Replace("'", "''") & "'," & "'" & Format(lr_Row("efDate"), "yyyy-MM-dd") & "'," & lr_Row("efType_usrcID") & "," & "'" & Convert.ToString(lr_Row("efRemarks")).Replace("'", "''") & "'," & lr_Row("efFilesize") & ")"
@@ -267,6 +269,12 @@ Partial Public Class frmNewEnquiry
             odt_enquiry.DefaultView.Sort = "enqID Desc"
             grdNewEnquiry.DataSource = odt_enquiry
             lo_Trans.CommitTransaction()
+            For Each ls_File As String In lo_DelFiles
+                wo_cpAttachment.DeleteFile(Attachment.eAttachmentModule.Lead, wl_enqID, ls_File)
+            Next
+            For Each ls_File As String In lo_DelFilesS
+                wo_cpAttachmentS.DeleteFile(ls_File, AttachmentS.eAttachmentModule.Lead, wl_enqID)
+            Next
             MsgBox("Lead Saved.", vbInformation, "QuotationTracker")
         Catch ex As Exception
             lo_Trans.RollbackTransaction()

@@ -66,7 +66,7 @@ Partial Public Class frmNewEnquiry
                         cboEmpAssignedTo.SelectedValue = wl_Title_empID
                         cboEmpAssignedTo.Enabled = False
                         cboTeam.SelectedValue = wl_Title_TeamID
-                        cboTeam.Enabled = False
+                        cboTeam.Enabled = (wl_Title_TeamID = -1)
                     Case "Team"
                         Call wp_Fill_Combo_Team_By_Employee()
 

@@ -565,6 +565,8 @@ Partial Public Class frmNewEnquiry
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            lfrm_Child.Dispose()
         End Try
     End Sub
 

@@ -313,7 +313,7 @@ Partial Public Class frmNewEnquiry
                                 Case 4
                                     .Add("Enquiry.enqType_usrcID",
                                          ClsConditionBuilder.ComparisionOperator.Equals,
-                                         ClsConditionBuilder.DataType.StringType,
+                                         ClsConditionBuilder.DataType.NumericType,
                                          cboSearchValue.SelectedValue
                                     )
                                 Case 5

@@ -333,13 +333,14 @@ Last:
                     End If
                 Case "Organization"
                     If lg_Edition = enumEdition.Enterprise Then
-                        ' Order matters: team >= 0 with employee 0 is tested before both >= 0, so
-                        ' employee 0 means the whole team. Other combinations, such as team -1
-                        ' with an employee set, match no branch and leave the statement
-                        ' incomplete.
+                        ' Order matters: team >= 0 with employee 0 or -1 is tested before both >= 0,
+                        ' so employee 0 means the whole team. Team -1 with an employee set lists
+                        ' that employee's enquiries from every team.
                         If wl_Title_TeamID = -1 And wl_Title_empID = -1 Then
                             ls_Sql = ls_Sql + " Enquiry.enqID, Enquiry.enqDate," + ClsFieldParser.FormatTimeField("enqTime", ClsFieldParser.TimeFormat.hhmm, ":") + " ,Enquiry.cusID, Enquiry.enqName, Enquiry.enqContactPerson, Enquiry.enqAmount, Enquiry.enqAddress,  Enquiry.enqMoblie, Enquiry.enqEmail, Team.tName, Employee.empName FROM (Enquiry LEFT JOIN Employee ON Enquiry.empID = Employee.empID) LEFT JOIN Team ON Team.tID=Enquiry.tID ORDER BY Enquiry.enqID Desc"
-                        ElseIf wl_Title_TeamID >= 0 And wl_Title_empID = 0 Then
+                        ElseIf wl_Title_TeamID = -1 And wl_Title_empID >= 0 Then
+                            ls_Sql = ls_Sql + " Enquiry.enqID, Enquiry.enqDate," + ClsFieldParser.FormatTimeField("enqTime", ClsFieldParser.TimeFormat.hhmm, ":") + " ,Enquiry.cusID, Enquiry.enqName, Enquiry.enqContactPerson, Enquiry.enqAmount, Enquiry.enqAddress,  Enquiry.enqMoblie, Enquiry.enqEmail, Team.tName, Employee.empName FROM (Enquiry LEFT JOIN Employee ON Enquiry.empID = Employee.empID) LEFT JOIN Team ON Team.tID=Enquiry.tID WHERE Enquiry.empID =" & wl_Title_empID & " ORDER BY Enquiry.enqID Desc"
+                        ElseIf wl_Title_TeamID >= 0 And (wl_Title_empID = 0 Or wl_Title_empID = -1) Then
                             ls_Sql = ls_Sql + " Enquiry.enqID, Enquiry.enqDate," + ClsFieldParser.FormatTimeField("enqTime", ClsFieldParser.TimeFormat.hhmm, ":") + " ,Enquiry.cusID, Enquiry.enqName, Enquiry.enqContactPerson, Enquiry.enqAmount, Enquiry.enqAddress,  Enquiry.enqMoblie, Enquiry.enqEmail, Team.tName, Employee.empName FROM (Enquiry LEFT JOIN Employee ON Enquiry.empID = Employee.empID) LEFT JOIN Team ON Team.tID=Enquiry.tID WHERE Enquiry.tID =" & wl_Title_TeamID & " ORDER BY Enquiry.enqID Desc"
                         ElseIf wl_Title_empID >= 0 And wl_Title_TeamID >= 0 Then
                             ls_Sql = ls_Sql + " Enquiry.enqID, Enquiry.enqDate," + ClsFieldParser.FormatTimeField("enqTime", ClsFieldParser.TimeFormat.hhmm, ":") + " ,Enquiry.cusID, Enquiry.enqName, Enquiry.enqContactPerson, Enquiry.enqAmount, Enquiry.enqAddress,  Enquiry.enqMoblie, Enquiry.enqEmail, Team.tName, Employee.empName FROM (Enquiry LEFT JOIN Employee ON Enquiry.empID = Employee.empID) LEFT JOIN Team ON Team.tID=Enquiry.tID WHERE Enquiry.tID =" & wl_Title_TeamID & " AND Enquiry.empID =" & wl_Title_empID & " ORDER BY Enquiry.enqID Desc"

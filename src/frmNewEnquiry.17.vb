@@ -433,6 +433,7 @@ Partial Public Class frmNewEnquiry
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         Finally
 
+            ofrmLeadCon.Dispose()
             ofrmLeadCon = Nothing
 
         End Try
@@ -447,7 +448,7 @@ Partial Public Class frmNewEnquiry
 
         Dim wl_LeadStaticID As Long
         Dim odr_LeadCon As DataRow
-        Dim octFrmLeadCon As New frmContact
+        Dim octFrmLeadCon As frmContact = Nothing
         Try
 
             If grdLeadContact.RowCount = 0 Then
@@ -469,6 +470,9 @@ Partial Public Class frmNewEnquiry
         Finally
             odr_LeadCon = Nothing
 
+            If octFrmLeadCon IsNot Nothing Then
+                octFrmLeadCon.Dispose()
+            End If
             octFrmLeadCon = Nothing
         End Try
         Me.Cursor = Cursors.Arrow

@@ -387,6 +387,8 @@ Partial Public Class frmNewEnquiry
             lfrm_Report.ShowDialog()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            lfrm_Report.Dispose()
         End Try
         Me.Cursor = Cursors.Arrow
     End Sub
@@ -578,6 +580,8 @@ Partial Public Class frmNewEnquiry
             lfrm_Report.ShowDialog()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            lfrm_Report.Dispose()
         End Try
         Me.Cursor = Cursors.Arrow
     End Sub

@@ -26,8 +26,9 @@ Partial Public Class frmNewEnquiry
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
 
+        Finally
+            Me.Cursor = System.Windows.Forms.Cursors.Arrow
         End Try
-        Me.Cursor = System.Windows.Forms.Cursors.Arrow
     End Function
 
 #Region "Transaction Period SubMenu"
@@ -361,12 +362,11 @@ Partial Public Class frmNewEnquiry
                         int_ProdMissing += 1
                     Else
 
-                        int_AddCount += 1
                         objrow = dt_EnqProdDetail.NewRow
 
                         ' Fields 1 to 5 are read inside this Try. A line with fewer than six
                         ' fields raises here, the error is shown, and the row is not added.
-                        ' int_AddCount has already been increased above.
+                        ' int_AddCount is increased only once the row has been added.
                         Try
                             objrow.Item("ProdID") = cboSysProductUpload.SelectedValue
                             objrow.Item("ProdName") = str_Aryline(0)
@@ -456,6 +456,7 @@ Partial Public Class frmNewEnquiry
                             ' The row is added only after every field is set. A failure on any
                             ' field leaves the table unchanged for this line.
                             dt_EnqProdDetail.Rows.Add(objrow)
+                            int_AddCount += 1
                             objrow = Nothing
 
                         Catch ex As Exception

@@ -90,8 +90,13 @@ Partial Public Class frmNewEnquiry
             ' The LEFT JOINs still return the lead when it has no source or priority, with Source
             ' and Priority as DBNull. The column aliases Source and Priority are the names read
             ' below.
-            ls_sql = "SELECT Enquiry.enqID, Enquiry.enqDate, Enquiry.enqTime, Source.usrcName AS Source, Priority.usrcName AS Priority, Enquiry.enqRefferredBy, Enquiry.enqRemarks, Enquiry.enqName, Enquiry.enqContactPerson, Enquiry.enqAddress, Enquiry.enqTelephone, Enquiry.enqMoblie, Enquiry.enqEmail, Enquiry.enqWebsite, Enquiry.enqAmount, Enquiry.CusID,Enquiry.enqCustType_usrcID,Enquiry.enqRegion_usrcID FROM (Enquiry LEFT JOIN usrChild AS Source ON  Enquiry.enqSource_usrcID = Source.usrcID) LEFT JOIN usrChild AS Priority ON Enquiry.enqPriority_usrcID = Priority.usrcID  WHERE (((Enquiry.enqID)=" & wl_enqNumber & "))"
+            ls_sql = "SELECT Enquiry.enqID, Enquiry.enqDate, Enquiry.enqTime, Source.usrcName AS Source, Priority.usrcName AS Priority, Enquiry.enqRefferredBy, Enquiry.enqRemarks, Enquiry.enqName, Enquiry.enqContactPerson, Enquiry.enqAddress, Enquiry.enqTelephone, Enquiry.enqMoblie, Enquiry.enqEmail, Enquiry.enqWebsite, Enquiry.enqAmount, Enquiry.CusID,Enquiry.enqCustType_usrcID,Enquiry.enqRegion_usrcID, CustType.usrcName AS CustType FROM ((Enquiry LEFT JOIN usrChild AS Source ON  Enquiry.enqSource_usrcID = Source.usrcID) LEFT JOIN usrChild AS Priority ON Enquiry.enqPriority_usrcID = Priority.usrcID) LEFT JOIN usrChild AS CustType ON Enquiry.enqCustType_usrcID = CustType.usrcID  WHERE (((Enquiry.enqID)=" & wl_enqNumber & "))"
             lodt_RetrieveFromEnquiryNo = clsDataStore.Access.FillStatement(ls_sql)
+            'If no lead is found show short descriptive msg
+            If lodt_RetrieveFromEnquiryNo.Rows.Count = 0 Then
+                MsgBox("Lead No. does not exits !", MsgBoxStyle.Exclamation, "QuotationTracker")
+                Exit Sub
+            End If
             'Set textbox with corresponding values in table
             If IsDBNull(lodt_RetrieveFromEnquiryNo.Rows(0)("enqId")) Then
                 txtEnquiryNo.Text = "auto"
@@ -132,12 +137,11 @@ Partial Public Class frmNewEnquiry
             Else
                 txtWebsite.Text = lodt_RetrieveFromEnquiryNo.Rows(0)("enqWebsite")
             End If
-            If IsDBNull(lodt_RetrieveFromEnquiryNo.Rows(0)("enqCustType_usrcID")) Then
+            If IsDBNull(lodt_RetrieveFromEnquiryNo.Rows(0)("CustType")) Then
                 cboCustType.Text = ""
             Else
-                ' The customer type combo gets the stored ID, not a joined name as for Source and
-                ' Priority.
-                cboCustType.Text = lodt_RetrieveFromEnquiryNo.Rows(0)("enqCustType_usrcID")
+                ' The customer type combo gets the joined name, as for Source and Priority.
+                cboCustType.Text = lodt_RetrieveFromEnquiryNo.Rows(0)("CustType")
             End If
             If IsDBNull(lodt_RetrieveFromEnquiryNo.Rows(0)("Source")) Then
                 cboSource.Text = ""
@@ -160,10 +164,6 @@ Partial Public Class frmNewEnquiry
                 txtRemarks.Text = lodt_RetrieveFromEnquiryNo.Rows(0)("enqRemarks")
             End If
 
-            'If Enquiry ID is zero show short descriptive msg
-            If wl_enqID = 0 Then
-                MsgBox("Lead No. does not exits !", MsgBoxStyle.Exclamation, "QuotationTracker")
-            End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try

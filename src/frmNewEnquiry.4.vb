@@ -138,7 +138,7 @@ Partial Public Class frmNewEnquiry
 
             odt_EnqLink.Columns.Add().ColumnName = "elFilePath"
             odt_EnqLink.Columns.Item("elFilePath").DataType = GetType(System.String)
-            odt_EnqLink.Columns.Item("elFilePath").DefaultValue = 0
+            odt_EnqLink.Columns.Item("elFilePath").DefaultValue = ""
 
             odt_EnqLink.Columns.Add().ColumnName = "elFileName"
             odt_EnqLink.Columns.Item("elFileName").DataType = GetType(System.String)

@@ -85,7 +85,7 @@ Partial Public Class frmNewEnquiry
             End If
         End If
         Try
-            Dim objAttachment As New frmEnqAttachment
+            Using objAttachment As New frmEnqAttachment
             objAttachment.StaticID = 0
             objAttachment.IsFTP = wb_IsFTP
             Dim ls_Msg As String
@@ -125,6 +125,13 @@ Partial Public Class frmNewEnquiry
             Else 'LAttachment
                 If wb_IsFTP = False Then
                     If wb_EnableAttachment = True Then
+                        If wo_cpAttachment.pDiskQuota = 0 Then
+                            ls_Msg = "Cannot Attach File." & ControlChars.NewLine _
+                                       & "Disk quota limit is not set. " & ControlChars.NewLine _
+                                       & "For more details contact your system admin or Galbetia."
+                            MsgBox(ls_Msg, MsgBoxStyle.Critical, "QuotationTracker")
+                            Exit Sub
+                        End If
                         ll_DSpaceQuota = (wo_cpAttachment.pDiskQuota)
                         ' This applies the same 90% rule to the local quota, e.g. a quota of 500
                         ' blocks once more than 450 is used.
@@ -149,6 +156,7 @@ Partial Public Class frmNewEnquiry
             If lg_Edition = products.Proffesional Then
                 wp_TotalCount()
             End If
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try

@@ -357,6 +357,7 @@ Partial Public Class frmNewEnquiry
                     lblEnqDate.Location = New Point(275, 35)
                     dtpEnqDate.Location = New Point(333, 32)
                     tsmiPrevious.Visible = False
+                    tsmiCurrent.Visible = False
                     tsmiNext.Visible = False
                     tsmiFinancialYear.Visible = False
                     lblDate.Visible = False
@@ -575,7 +576,7 @@ Partial Public Class frmNewEnquiry
                             utcNewEnquiry.VisibleTabs("EHAttachments").Visible = False
                         End If
                         utcNewEnquiry.VisibleTabs("EHAttachment").Visible = False
-                        utcNewEnquiry.VisibleTabs("EHLink").Visible = False
+                        utcNewEnquiry.Tabs("EHLink").Visible = False
                 End Select
             End If
 

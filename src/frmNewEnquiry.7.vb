@@ -541,7 +541,7 @@ GoExit:
             Else
                 Sql = "SELECT t.tID,t.tName from Employee emp LEFT JOIN Team t on emp.empDefaultTeam_tid = t.tID " _
                     & "  LEFT JOIN TeamEmployee temp ON temp.tID=t.tID " _
-                    & " WHERE temp.empID = " & ObjectForm.gl_EmpID & " And t.tIsActive = " & ClsValueParser.BooleanValue(True)
+                    & " WHERE emp.empID = " & ObjectForm.gl_EmpID & " And temp.empID = " & ObjectForm.gl_EmpID & " And t.tIsActive = " & ClsValueParser.BooleanValue(True)
 
                 dtb_TeamEmployee = clsDataStore.Access.FillStatement(Sql)
                 ' If the default-team query finds nothing, this falls back to the same "all"

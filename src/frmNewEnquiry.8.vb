@@ -93,7 +93,7 @@ Partial Public Class frmNewEnquiry
             Dim ls_SQL As String
             ' Covers teams the employee belongs to and active teams the employee owns, with owned
             ' ones marked " (Owner)". The alphabetically first row becomes the default team.
-            ls_SQL = "SELECT Top 1 t.tID, t.tName " & _
+            ls_SQL = "SELECT t.tID, t.tName " & _
                      "FROM (Team AS t LEFT JOIN TeamEmployee AS te ON te.tID = t.tID) LEFT JOIN Employee AS emp ON Te.empID= emp.empID  " & _
                      "WHERE te.empID = " & CStr(wl_Title_empID)
 

@@ -193,6 +193,7 @@ Public Class frmParameter
                             " WHERE usrParent.usrpID NOT IN(2,3,4,5,6,7,13,14,15,16) ORDER BY usrpName"
             End Select
             grdParameter.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
+            wp_AddTableStyles()
 
             'TO fill up the Combo box
             Select Case lg_Edition
@@ -273,7 +274,7 @@ Public Class frmParameter
     Private Function wf_DuplicateName() As Long
         Dim ls_SQL As String = ""
         Try
-            ls_SQL = "SELECT COUNT(1) FROM usrChild WHERE " & " usrcName ='" & TxtParameterName.Text.Replace("'", "''") & "'" & _
+            ls_SQL = "SELECT COUNT(1) FROM usrChild WHERE " & " usrcName ='" & Trim(TxtParameterName.Text).Replace("'", "''") & "'" & _
                      "And usrcID <> " & wl_ParaID & _
                      " AND usrpID=" & cboParaType.SelectedValue
             wf_DuplicateName = clsDataStore.Access.GetSingleValue(ls_SQL)
@@ -335,6 +336,7 @@ Public Class frmParameter
         Try
             clsDataStore.Access.FillStatement(SQL, dt_ParaInfo)
             grdParameter.DataSource = dt_ParaInfo
+            wp_AddTableStyles()
             grdParameter.ClearSelection()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
@@ -878,6 +880,7 @@ Public Class frmParameter
             End Select
 
             grdParameter.DataSource = clsDataStore.Access.FillStatement(ls_SQL)
+            wp_AddTableStyles()
 
 
             grdParameter.ClearSelection()

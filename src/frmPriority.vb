@@ -213,7 +213,7 @@ Public Class frmPriority
             ll_PriorityID = CLng(cboPriority.SelectedValue)
             ls_Sql = "UPDATE Enquiry SET enqPriority_usrcID=" & ll_PriorityID & " WHERE Enqid =" & wl_EnqID & ""
             clsDataStore.Access.UpdateStatement(ls_Sql)
-            ls_PriorityName = cboPriority.SelectedText
+            ls_PriorityName = cboPriority.GetItemText(cboPriority.SelectedItem)
             ' The error is cleared only after the update succeeds, so a failed save keeps the
             ' previous message.
             errPriority.SetError(cboPriority, "")

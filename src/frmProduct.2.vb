@@ -60,7 +60,7 @@ Partial Public Class frmProduct
             End If
             ' The duplicate check runs only when the name box has text. Its result replaces
             ' whatever error text the name check above left on txtProName.
-            If Me.txtProName.Text <> "" Then
+            If Trim(Me.txtProName.Text) <> "" Then
                 If wf_DuplicateName() <> 0 Then
                     wf_Isvalid = False
                     Me.errProvider.SetError(Me.txtProName, "Duplicate Product")
@@ -76,6 +76,7 @@ Partial Public Class frmProduct
             End If
             wf_Isvalid = True
         Catch ex As Exception
+            wf_Isvalid = False
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
     End Function
@@ -488,6 +489,7 @@ Partial Public Class frmProduct
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
+        Me.Cursor = Cursors.Arrow
     End Sub
     ''' <summary>
     ''' Procedure to delete Data of grdProduct 

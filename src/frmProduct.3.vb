@@ -170,6 +170,8 @@ Partial Public Class frmProduct
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            Me.Cursor = Cursors.Arrow
         End Try
     End Sub
 

@@ -146,6 +146,7 @@ Public Class frmProfileRights : Implements ITransaction
                 ls_SQL = "DELETE FROM Profile WHERE profID  = " & lw_profID
                 oSQLTrans.DeleteStatement(ls_SQL)
                 oSQLTrans.CommitTransaction()
+                lw_profID = 0
 
                 wp_FillGridProfileName()
                 wp_FillGridProfileDetails()
@@ -162,7 +163,7 @@ Public Class frmProfileRights : Implements ITransaction
     End Sub
     Sub wp_Edit() Implements ITransaction.wp_Edit
         Try
-            If txtProfile.Text = "" Then
+            If Trim(txtProfile.Text) = "" Then
                 MsgBox("Please enter a Profile Name", MsgBoxStyle.Critical, "QuotationTracker")
                 errProfile.SetError(grdProfileName, "Please enter a Profile Name")
             Else
@@ -184,6 +185,7 @@ Public Class frmProfileRights : Implements ITransaction
                 ' for a new profile.
                 wp_Clear()
                 wp_FillGridProfileDetails()
+                wp_AddDataTableStyles()
                 MsgBox("Profile Saved !", MsgBoxStyle.Information, "QuotationTracker")
             End If
         Catch ex As Exception
@@ -413,9 +415,11 @@ Public Class frmProfileRights : Implements ITransaction
             Me.txtProfile.Text = grdProfileName.Item(1, grdProfileName.CurrentRow.Index).Value
             wp_FillGridProfileDetails()
             wp_DataTable()
-            Me.Cursor = Cursors.Arrow
+            wp_AddDataTableStyles()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            Me.Cursor = Cursors.Arrow
         End Try
     End Sub
 
@@ -837,10 +841,12 @@ Public Class frmProfileRights : Implements ITransaction
                 Exit Sub
             End If
             wp_Delete()
-            wp_Clear()
-            wp_FillGridProfileDetails()
-            wp_DataTable()
-            wp_AddDataTableStyles()
+            If lw_profID = 0 Then
+                wp_Clear()
+                wp_FillGridProfileDetails()
+                wp_DataTable()
+                wp_AddDataTableStyles()
+            End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try

@@ -64,6 +64,7 @@ Partial Public Class frmQuotation
         Finally
             ldbl_ProductAmount = 0
             wo_ProductRow = Nothing
+            frmProd.Dispose()
             frmProd = Nothing
         End Try
     End Sub
@@ -106,6 +107,7 @@ Partial Public Class frmQuotation
         Finally
             ldbl_ProductAmount = 0
             wo_ProductRow = Nothing
+            frmProd.Dispose()
             frmProd = Nothing
         End Try
     End Sub

@@ -37,6 +37,7 @@ Partial Public Class frmQuotation
             frmShowLead.pTitle_EmpID = wl_Title_empID
             frmShowLead.pTitle_TeamID = wl_Title_TeamID
             frmShowLead.ShowDialog()
+            frmShowLead.Dispose()
             ' Premium edition refreshes its totals after the lead dialog, as it does after tax add
             ' and delete.
             If lg_Edition = eFileName.Premium Then
@@ -106,6 +107,8 @@ Partial Public Class frmQuotation
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            wl_frmCustomer.Dispose()
         End Try
 
     End Sub
@@ -240,6 +243,7 @@ Partial Public Class frmQuotation
 
             errProvider.SetError(grdProducts, "")
             errProvider.SetError(txtGrossTotal, "")
+            errProvider.SetError(grdTax, "")
 
             If lg_Edition = eFileName.Premium Then
                 Call wp_TotalCount()
@@ -247,6 +251,8 @@ Partial Public Class frmQuotation
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            wl_frmQuotationTax.Dispose()
         End Try
 
     End Sub
@@ -315,9 +321,12 @@ Partial Public Class frmQuotation
 
             errProvider.SetError(grdProducts, "")
             errProvider.SetError(txtGrossTotal, "")
+            errProvider.SetError(grdTax, "")
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            wl_frmQuotationTax.Dispose()
         End Try
 
     End Sub

@@ -297,7 +297,8 @@ Partial Public Class frmQuotation
                     " FROM (Team AS t LEFT JOIN TeamEmployee AS te ON te.tID = t.tID)" + _
                     " LEFT JOIN Employee AS emp" + _
                     " ON Te.empID= emp.empID" + _
-                    " WHERE te.empID = " & wl_Title_empID
+                    " WHERE te.empID = " & wl_Title_empID & _
+                    " AND t.tIsActive= " & ClsValueParser.BooleanValue(True)
 
             ls_sql = ls_sql + " UNION "
 
@@ -483,7 +484,7 @@ Partial Public Class frmQuotation
                         cboCreatedBy.SelectedValue = wl_Title_empID
                         cboCreatedBy.Enabled = False
                         cboTeam.SelectedValue = wl_Title_TeamID
-                        cboTeam.Enabled = False
+                        cboTeam.Enabled = (wl_Title_TeamID = -1)
 
                     Case CallingMenuList.Team
                         wp_Fill_Combo_Team_By_Employee()

@@ -1,6 +1,7 @@
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinGrid
 Imports System.IO.Path
+Imports System.Globalization
 
 Partial Public Class frmQuotation
     Inherits System.Windows.Forms.Form
@@ -132,7 +133,7 @@ Partial Public Class frmQuotation
             wtr_newTrans.BeginTransaction()
             wp_Get_QuotationNo()
             'generate new quotation sql
-            wl_qhID = wtr_newTrans.InsertStatement("INSERT INTO QuotationHeader(qhNo,qhDate,cusID,qhGrossAmount,qhTaxAmount, qhNetAmount, qhName, qhAddress, qhType_usrcID, qhTaxNo,qhContactPerson, qhDescription, qhDescriptionThankyou, tcID,enqID,qhRounding,empID,tID) VALUES( " & wl_QuotationNumber & "," & wst_quotDate & "," & wl_cusID & "," & wde_GrossTotamount & "," & wde_TaxAmount & "," & wde_Billedamount & ",'" & wst_cusName & "','" & ws_address & "'," & wl_typeID & ",'" & ws_taxableItem & "','" & wst_conperson & "','" & wst_header & "','" & wst_thankyou & "'," & wl_TermtID & "," & wl_leadType & "," & wde_Rounding & "," & wl_CreatedBy & "," & wl_TeamID & ")")
+            wl_qhID = wtr_newTrans.InsertStatement("INSERT INTO QuotationHeader(qhNo,qhDate,cusID,qhGrossAmount,qhTaxAmount, qhNetAmount, qhName, qhAddress, qhType_usrcID, qhTaxNo,qhContactPerson, qhDescription, qhDescriptionThankyou, tcID,enqID,qhRounding,empID,tID) VALUES( " & wl_QuotationNumber & "," & wst_quotDate & "," & wl_cusID & "," & wde_GrossTotamount.ToString(CultureInfo.InvariantCulture) & "," & wde_TaxAmount.ToString(CultureInfo.InvariantCulture) & "," & wde_Billedamount.ToString(CultureInfo.InvariantCulture) & ",'" & wst_cusName & "','" & ws_address & "'," & wl_typeID & ",'" & ws_taxableItem & "','" & wst_conperson & "','" & wst_header & "','" & wst_thankyou & "'," & wl_TermtID & "," & wl_leadType & "," & wde_Rounding.ToString(CultureInfo.InvariantCulture) & "," & wl_CreatedBy & "," & wl_TeamID & ")")
             wp_Update_QuotationNo()
             For Each wdr_eachRow In wodt_Qproducts.Rows
                 If wdr_eachRow("IsDirty") = True Then
@@ -148,7 +149,7 @@ Partial Public Class frmQuotation
                         If IsNumeric(wdr_eachRow("qdDiscountAmount")) Then
                             wds_def_DiscAmount = wdr_eachRow("qdDiscountAmount")
                         End If
-                        wstr_sql = "INSERT INTO QuotationDetails(qhID,prodID,bndID,qdModel,qdQty, qdUnit, qdRate,qdAmount,qdDiscountPercentage,qdDiscountAmount,qdDescription) " & " VALUES" & "(" & wl_qhID & "," & wdr_eachRow("prodID") & "," & wdr_eachRow("bndID") & ", '" & Convert.ToString(wdr_eachRow("qdModel")).Replace("'", "''") & "'," & "" & wdr_eachRow("qdQty") & ", '" & Convert.ToString(wdr_eachRow("qdUnit")).Replace("'", "''") & "' ," & wdr_eachRow("qdRate") & " ," & wdr_eachRow("qdAmount") & "," & " " & wds_def_DiscPercentage & "," & wds_def_DiscAmount & ",'" & wso_def_Discdescp & "')"
+                        wstr_sql = "INSERT INTO QuotationDetails(qhID,prodID,bndID,qdModel,qdQty, qdUnit, qdRate,qdAmount,qdDiscountPercentage,qdDiscountAmount,qdDescription) " & " VALUES" & "(" & wl_qhID & "," & wdr_eachRow("prodID") & "," & wdr_eachRow("bndID") & ", '" & Convert.ToString(wdr_eachRow("qdModel")).Replace("'", "''") & "'," & "" & Convert.ToString(wdr_eachRow("qdQty"), CultureInfo.InvariantCulture) & ", '" & Convert.ToString(wdr_eachRow("qdUnit")).Replace("'", "''") & "' ," & Convert.ToString(wdr_eachRow("qdRate"), CultureInfo.InvariantCulture) & " ," & Convert.ToString(wdr_eachRow("qdAmount"), CultureInfo.InvariantCulture) & "," & " " & wds_def_DiscPercentage.ToString(CultureInfo.InvariantCulture) & "," & wds_def_DiscAmount.ToString(CultureInfo.InvariantCulture) & ",'" & wso_def_Discdescp & "')"
                         wl_qdID = wtr_newTrans.InsertStatement(wstr_sql)
                     End If
                 End If
@@ -167,7 +168,7 @@ Partial Public Class frmQuotation
                 If wrow_tax("IsDirty") = True Then
 
                     If wrow_tax("IsDeleted") = False Then
-                        wl_taxID = wtr_newTrans.InsertStatement("INSERT INTO QuotationTax (qhID,taxID,qtaxTaxableItem,qtaxTaxableAmount,qtaxPercentage,qtaxAmount) VALUES (" & wl_qhID & "," & wrow_tax("taxID") & ",'" & Convert.ToString(wrow_tax("qtaxTaxableItem")).Replace("'", "''") & "'," & wrow_tax("qtaxTaxableAmount") & "," & wrow_tax("qtaxPercentage") & "," & wrow_tax("qtaxAmount") & ")")
+                        wl_taxID = wtr_newTrans.InsertStatement("INSERT INTO QuotationTax (qhID,taxID,qtaxTaxableItem,qtaxTaxableAmount,qtaxPercentage,qtaxAmount) VALUES (" & wl_qhID & "," & wrow_tax("taxID") & ",'" & Convert.ToString(wrow_tax("qtaxTaxableItem")).Replace("'", "''") & "'," & Convert.ToString(wrow_tax("qtaxTaxableAmount"), CultureInfo.InvariantCulture) & "," & Convert.ToString(wrow_tax("qtaxPercentage"), CultureInfo.InvariantCulture) & "," & Convert.ToString(wrow_tax("qtaxAmount"), CultureInfo.InvariantCulture) & ")")
                     End If
                 End If
             Next
@@ -195,7 +196,8 @@ Partial Public Class frmQuotation
 
             clsDataStore.Access.UpdateStatement(wstr_sql)
         Catch ae As Exception
-            MsgBox(ae.Message, MsgBoxStyle.Critical, "QuotationTracker")
+            Me.Cursor = Cursors.Arrow
+            Throw
         Finally
             wstr_sql = Nothing
         End Try
@@ -231,6 +233,9 @@ Partial Public Class frmQuotation
             errProvider.SetError(txtCusName, "")
             errProvider.SetError(grdTax, "")
             errProvider.SetError(txtGrossTotal, "")
+            errProvider.SetError(cboTeam, "")
+            errProvider.SetError(cboCreatedBy, "")
+            errProvider.SetError(txtBilledAmount, "")
             txtTaxNumber.Text = ""
             txtContactPerson.Text = ""
             txtDescription.Text = ""

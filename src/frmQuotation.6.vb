@@ -459,9 +459,9 @@ Partial Public Class frmQuotation
                         Case CallingMenuList.Team
                             MsgBox("Quotation. " & wl_Ref & vbNewLine & "Does not Exist!" & vbNewLine & "      Or " & vbNewLine & "You are not authorised to view this quotation.", MsgBoxStyle.Information, "QuotationTracker")
                         Case CallingMenuList.Org
-                            ' With no team and no employee selected, the message gives no number
+                            ' With the whole organisation in scope (-1/-1), the message gives no number
                             ' and makes no mention of authorisation.
-                            If wl_Title_empID = 0 And wl_Title_TeamID = 0 Then
+                            If wl_Title_empID = -1 And wl_Title_TeamID = -1 Then
                                 MsgBox("Quotation. " & "Does not Exist!", MsgBoxStyle.Information, "QuotationTracker")
                             Else
                                 MsgBox("Quotation. " & wl_Ref & vbNewLine & "Does not Exist!" & vbNewLine & "       Or " & vbNewLine & "You are not authorised to view this quotation.", MsgBoxStyle.Information, "QuotationTracker")

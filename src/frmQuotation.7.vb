@@ -298,6 +298,8 @@ Partial Public Class frmQuotation
             errProvider.SetError(txtGrossTotal, "")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            ofrm.Dispose()
         End Try
     End Sub
 

@@ -290,6 +290,9 @@ Partial Public Class frmQuotation
             grdTax.DataSource = wodt_Qtax
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            lFrm.grdtax.DataSource = Nothing
+            lFrm.Dispose()
         End Try
 
     End Sub

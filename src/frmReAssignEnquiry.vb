@@ -99,6 +99,7 @@ Public Class frmReAssignEnquiry
                 ' The grid is reloaded so the reassigned leads show their new owner.
                 ' wp_CheckRightsOnLoad then re-applies the button states.
                 wp_FillGrdEnquiry()
+                wp_AddTableStyles()
                 wp_CheckRightsOnLoad()
                 chkbxSelectAll.Checked = False
             End If
@@ -349,7 +350,7 @@ Public Class frmReAssignEnquiry
                         ls_SQL &= " AND Enquiry.tID =" & wl_Title_TeamID
                     End If
                 ElseIf CallingFrm = "Organization" Then
-                    If (wl_Title_empID = 0) And (wl_Title_TeamID = 0) Then
+                    If (wl_Title_empID = -1) And (wl_Title_TeamID = -1) Then
                         ls_SQL &= ""
                     ElseIf (wl_Title_empID = 0) Then
                         ls_SQL &= " AND Enquiry.tID =" & wl_Title_TeamID
@@ -1242,7 +1243,9 @@ Public Class frmReAssignEnquiry
                             ws_Title_TeamName = frmsetTitle.pTeamName
                             wp_SetIcon()
                             wp_FillGrdEnquiry()
+                            wp_AddTableStyles()
                         End If
+                        frmsetTitle.Dispose()
                         frmsetTitle = Nothing
 
                     Case "Team"
@@ -1257,7 +1260,9 @@ Public Class frmReAssignEnquiry
                             ws_Title_empName = frmsetTitle.pEmpName
                             wp_SetIcon()
                             wp_FillGrdEnquiry()
+                            wp_AddTableStyles()
                         End If
+                        frmsetTitle.Dispose()
                         frmsetTitle = Nothing
                     Case "Organization"
                         Dim frmsetTitle As New frmSetTitleOrganization
@@ -1272,7 +1277,9 @@ Public Class frmReAssignEnquiry
                             ws_Title_TeamName = frmsetTitle.pTeamName
                             wp_SetIcon()
                             wp_FillGrdEnquiry()
+                            wp_AddTableStyles()
                         End If
+                        frmsetTitle.Dispose()
                         frmsetTitle = Nothing
                 End Select
                 wp_Clear()
@@ -1287,7 +1294,9 @@ Public Class frmReAssignEnquiry
                         ws_Title_empName = frmsetTitle.pEmpName
                         wp_SetIcon()
                         wp_FillGrdEnquiry()
+                        wp_AddTableStyles()
                     End If
+                    frmsetTitle.Dispose()
                     frmsetTitle = Nothing
 
                 End If

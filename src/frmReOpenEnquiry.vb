@@ -1131,7 +1131,7 @@ Public Class frmReOpenEnquiry
     Private Sub grdEnquiry_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdEnquiry.CellClick
         Try
             wp_CheckRightsOnGridClick()
-            If Me.grdEnquiry.RowCount > 0 Then
+            If Me.grdEnquiry.RowCount > 0 AndAlso e.RowIndex >= 0 Then
                 wl_EnqID = Me.grdEnquiry.CurrentRow.Cells(0).Value
             End If
 
@@ -1584,6 +1584,7 @@ Public Class frmReOpenEnquiry
                             wp_SetIcon()
                             wp_Fill()
                         End If
+                        go_frmSetTitle.Dispose()
                         go_frmSetTitle = Nothing
                     Case "Team"
                         Dim go_frmSetTitle As New frmSetTitleTeam
@@ -1598,6 +1599,7 @@ Public Class frmReOpenEnquiry
                             wp_SetIcon()
                             wp_Fill()
                         End If
+                        go_frmSetTitle.Dispose()
                         go_frmSetTitle = Nothing
                     Case "Organization"
                         Dim go_frmSetTitle As New frmSetTitleOrganization
@@ -1613,6 +1615,7 @@ Public Class frmReOpenEnquiry
                             wp_SetIcon()
                             wp_Fill()
                         End If
+                        go_frmSetTitle.Dispose()
                         go_frmSetTitle = Nothing
                 End Select
             Else
@@ -1627,6 +1630,7 @@ Public Class frmReOpenEnquiry
 
                         wp_Fill()
                     End If
+                    go_frmSetTitle.Dispose()
                     go_frmSetTitle = Nothing
                 End If
             End If

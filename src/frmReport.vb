@@ -16,6 +16,7 @@ Public Class frmReport
     Private ws_rtTaxNo As String
     Private sl_SelectionFormula As String
     Private sl_Title As String
+    Private wo_Report As ReportDocument
 
     Public Property ReportName() As String
         Get
@@ -153,6 +154,7 @@ Public Class frmReport
         Dim ls_path As String = ""
         Dim i As Integer, j As Integer
         Try
+            wo_Report = loReport
             If j = 1 Then
                 If InStr(loReport.DataDefinition.ParameterFields(0).ParameterFieldName, ".", CompareMethod.Text) > 0 Then
                     j = 0
@@ -230,7 +232,17 @@ Public Class frmReport
             ' The report path is added to the message so the failing file can be identified.
             MsgBox(ex.Message & vbCrLf & ls_path, vbApplicationModal + vbCritical, "QuotationTracker")
         End Try
+        loRpt.Dispose()
         Me.Cursor = Cursors.Arrow
+    End Sub
+
+    Private Sub frmReport_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If wo_Report IsNot Nothing Then
+            Me.crvReport.ReportSource = Nothing
+            wo_Report.Close()
+            wo_Report.Dispose()
+            wo_Report = Nothing
+        End If
     End Sub
 
 End Class

@@ -37,6 +37,7 @@ End Namespace
 Namespace CrystalDecisions.CrystalReports.Engine
 
     Public Class ReportDocument
+        Inherits System.ComponentModel.Component
         Private ls_FileName As String = ""
         Private ReadOnly lo_DataDefinition As New DataDefinition()
         Private ReadOnly lo_Database As New Database()
@@ -44,6 +45,11 @@ Namespace CrystalDecisions.CrystalReports.Engine
         ''' <summary>Keeps the report path; the report file itself is not read.</summary>
         Public Sub Load(ByVal filename As String)
             ls_FileName = filename
+        End Sub
+
+        ''' <summary>Lets go of the loaded report.</summary>
+        Public Sub Close()
+            ls_FileName = ""
         End Sub
 
         Public ReadOnly Property FileName() As String

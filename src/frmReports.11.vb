@@ -185,6 +185,9 @@ Partial Public Class frmReports
         Dim dtpTo As Date = New Date
         Try
             ' Last week
+            clsApp.DatePeriod.Current.Week(dtpFrom, dtpTo)
+            dtpFrom = dtpFrom.AddDays(-7)
+            dtpTo = dtpTo.AddDays(-7)
             dtpFromDate.Checked = True
             dtpToDate.Checked = True
 
@@ -205,6 +208,8 @@ Partial Public Class frmReports
         Dim dtpTo As Date = New Date
         Try
             'This month
+            dtpFrom = New Date(Date.Today.Year, Date.Today.Month, 1)
+            dtpTo = dtpFrom.AddMonths(1).AddDays(-1)
             dtpFromDate.Checked = True
             dtpToDate.Checked = True
             dtpFromDate.Value = dtpFrom
@@ -225,6 +230,8 @@ Partial Public Class frmReports
         Dim dtpFrom As Date = New Date
         Dim dtpTo As Date = New Date
         Try
+            dtpFrom = New Date(Date.Today.Year, Date.Today.Month, 1).AddMonths(-1)
+            dtpTo = dtpFrom.AddMonths(1).AddDays(-1)
             dtpFromDate.Checked = True
             dtpToDate.Checked = True
             dtpFromDate.Value = dtpFrom
@@ -244,6 +251,8 @@ Partial Public Class frmReports
         Dim dtpFrom As Date = New Date
         Dim dtpTo As Date = New Date
         Try
+            dtpFrom = New Date(Date.Today.Year, 1, 1)
+            dtpTo = New Date(Date.Today.Year, 12, 31)
             dtpFromDate.Checked = True
             dtpToDate.Checked = True
             dtpFromDate.Value = dtpFrom
@@ -263,6 +272,8 @@ Partial Public Class frmReports
         Dim dtpFrom As Date = New Date
         Dim dtpTo As Date = New Date
         Try
+            dtpFrom = New Date(Date.Today.Year - 1, 1, 1)
+            dtpTo = New Date(Date.Today.Year - 1, 12, 31)
             dtpFromDate.Checked = True
             dtpToDate.Checked = True
             dtpFromDate.Value = dtpFrom
@@ -303,7 +314,7 @@ Partial Public Class frmReports
             ' the grid unchanged. With no node selected, SelectedNode is Nothing, so the exception
             ' lands in the Catch below.
             Select Case tvReports.SelectedNode.Tag
-                Case 0, 10, 1006, 1007, 11, 12, 13, 14, 15, 1503, 16
+                Case 0, 10, 1006, 1007, 11, 12, 13, 14, 15, 1503, 16, 17
 
                 Case Else
                     dtSource = New DataTable

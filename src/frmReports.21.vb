@@ -63,6 +63,7 @@ Partial Public Class frmReports
 
                         End If
 
+                        frmmy.Dispose()
                         frmmy = Nothing
 
                         'team leader
@@ -87,6 +88,7 @@ Partial Public Class frmReports
 
                         End If
 
+                        frmteam.Dispose()
                         frmteam = Nothing
 
                         'coordinator
@@ -116,6 +118,7 @@ Partial Public Class frmReports
 
                         End If
 
+                        frmCor.Dispose()
                         frmCor = Nothing
 
                         'co-coordinator / adhoc
@@ -139,6 +142,7 @@ Partial Public Class frmReports
 
                         End If
 
+                        frmadhoc.Dispose()
                         frmadhoc = Nothing
 
                         'manager
@@ -166,6 +170,7 @@ Partial Public Class frmReports
 
                         End If
 
+                        frmorg.Dispose()
                         frmorg = Nothing
 
                 End Select
@@ -198,6 +203,7 @@ Partial Public Class frmReports
 
                         End If
 
+                        frmorg.Dispose()
                         frmorg = Nothing
 
                 End Select

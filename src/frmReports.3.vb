@@ -171,7 +171,7 @@ Partial Public Class frmReports
             si.UseShellExecute = True
             si.WindowStyle = ProcessWindowStyle.Maximized
             proc.StartInfo = si
-            Process.Start(si)
+            proc.Start()
             proc.Dispose()
             si = Nothing
             GC.Collect()
@@ -235,6 +235,7 @@ Partial Public Class frmReports
                 ultragrdReports.DisplayLayout.Override.HeaderClickAction = HeaderClickAction.SortSingle
             End If
         Catch ex As Exception
+            ultragrdReports.DisplayLayout.Override.HeaderClickAction = HeaderClickAction.SortSingle
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
         Me.Cursor = Cursors.Arrow

@@ -29,6 +29,10 @@ Partial Public Class frmReports
                     lblHeading.Text = "Team List"
                 Case 100602
                     lblHeading.Text = "Team Employee"
+                Case 100701
+                    lblHeading.Text = "Terms List"
+                Case 100702
+                    lblHeading.Text = "Terms Details"
                 Case 1008
                     lblHeading.Text = "Brand"
                 Case 1101

@@ -24,11 +24,9 @@ Partial Public Class frmReports
             ' catch rather than silently matching no case.
             Select Case ReportID
                 ' Resetting band 0 clears the hidden flags left by the previously shown report, so
-                ' each of these reports starts from the full column set. Reports 1102, 1104 and
-                ' 1502 are not in this list, so their hides are applied on top of whatever layout
-                ' the band already has. A report added to the second Select that should start
-                ' clean must also be added here.
-                Case 1001, 1003, 1101, 1103, 1201, 1202, 1501, 150301, 150302
+                ' each of these reports starts from the full column set. A report added to the
+                ' second Select that should start clean must also be added here.
+                Case 1001, 1003, 1101, 1102, 1103, 1104, 1201, 1202, 1501, 1502, 150301, 150302
                     ultragrdReports.DisplayLayout.Bands(0).Reset()
             End Select
             ' Each report lists the columns to hide, and every other column stays visible. Keys
@@ -76,8 +74,7 @@ Partial Public Class frmReports
                     ultragrdReports.DisplayLayout.Bands(0).Columns("Source").Hidden = True
                     ultragrdReports.DisplayLayout.Bands(0).Columns("Customer").Hidden = True
                     ultragrdReports.DisplayLayout.Bands(0).Columns("Team").Hidden = True
-                ' No reset runs for this report, so columns hidden by an earlier report stay
-                ' hidden here.
+                ' The band is reset first, so only these columns are hidden here.
                 Case 1102
                     ultragrdReports.DisplayLayout.Bands(0).Columns("Customer").Hidden = True
                     ultragrdReports.DisplayLayout.Bands(0).Columns("Team").Hidden = True
@@ -99,8 +96,7 @@ Partial Public Class frmReports
                     ultragrdReports.DisplayLayout.Bands(0).Columns("Lead Stage").Hidden = True
                     ultragrdReports.DisplayLayout.Bands(0).Columns("Customer Type").Hidden = True
 
-                ' Only "Customer" is hidden, and without a reset the rest of the layout is
-                ' inherited from the previous report.
+                ' Only "Customer" is hidden, after the band is reset.
                 Case 1104
                     ultragrdReports.DisplayLayout.Bands(0).Columns("Customer").Hidden = True
                 Case 1201
@@ -168,8 +164,7 @@ Partial Public Class frmReports
                     ultragrdReports.DisplayLayout.Bands(0).Columns("Lead Type").Hidden = True
                     ultragrdReports.DisplayLayout.Bands(0).Columns("Lead Stage").Hidden = True
                     ultragrdReports.DisplayLayout.Bands(0).Columns("Priority").Hidden = True
-                ' No reset runs for this report, so only these two columns are added to whatever
-                ' is already hidden.
+                ' The band is reset first, so only these two columns are hidden.
                 Case 1502
                     ultragrdReports.DisplayLayout.Bands(0).Columns("Team").Hidden = True
                     ultragrdReports.DisplayLayout.Bands(0).Columns("Lead Type").Hidden = True

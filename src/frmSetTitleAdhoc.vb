@@ -100,8 +100,10 @@ Public Class frmSetTitleAdhoc
                 cboByTeam.SelectedValue = pTeamID
                 ' SelectionChangeCommitted fires only on user changes, not on the SelectedValue
                 ' set above, so the member list is loaded here by hand.
-                Call wp_Fillcbo_Employee_byTeamID()
-                cboByTeamEmployee.SelectedValue = pEmpID
+                If cboByTeam.SelectedIndex <> -1 Then
+                    Call wp_Fillcbo_Employee_byTeamID()
+                    cboByTeamEmployee.SelectedValue = pEmpID
+                End If
             Else
                 ' Switching the radio buttons fires the CheckedChanged handlers, which fill
                 ' cboByEmployee before its value is set below.
@@ -267,7 +269,7 @@ Public Class frmSetTitleAdhoc
                 pEmpName = cboByTeamEmployee.Text
                 pIsByTeam = True
 
-                If pTeamID = -1 And pEmpID > 0 Then
+                If cboByTeam.SelectedIndex = -1 And pEmpID > 0 Then
                     MsgBox("Please select the Team and then Employee.", MsgBoxStyle.Critical, "QuotationTracker")
                     cboByTeamEmployee.DataSource = Nothing
                     ' Exit Try skips setting pIsOkAction and closing, so the dialog stays open.

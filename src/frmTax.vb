@@ -263,19 +263,19 @@ Public Class frmTax : Implements ITransaction
             If txtPercentage.Text = "" Then
                 ld_taxPercentage = 0
             Else
-                ld_taxPercentage = Val(txtPercentage.Text)
+                ld_taxPercentage = CDbl(txtPercentage.Text)
                 ld_taxPercentage = Math.Round(ld_taxPercentage, 2)
             End If
 
             If txtAmount.Text = "" Then
                 ld_taxAmount = 0
             Else
-                ld_taxAmount = Val(txtAmount.Text)
+                ld_taxAmount = CDbl(txtAmount.Text)
                 ld_taxAmount = Math.Round(ld_taxAmount, 2)
             End If
 
             wl_TaxID = clsDataStore.Access.InsertStatement(" INSERT INTO Tax (TaxName,TaxPercentage,TaxAmount,TaxAddDeduct,TaxIsActive) VALUES " & _
-                "('" & lc_taxName & "'," & ld_taxPercentage & "," & ld_taxAmount & ",'" & chkAddTax.CheckState & "','" & chkIsActive.CheckState & "')")
+                "('" & lc_taxName & "'," & ld_taxPercentage.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & ld_taxAmount.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & chkAddTax.CheckState & "','" & chkIsActive.CheckState & "')")
 
             MsgBox("Tax Saved.", MsgBoxStyle.Information, "QuotationTracker")
 
@@ -338,18 +338,18 @@ Public Class frmTax : Implements ITransaction
             If txtPercentage.Text = "" Then
                 ld_taxPercentage = 0
             Else
-                ld_taxPercentage = Val(txtPercentage.Text)
+                ld_taxPercentage = CDbl(txtPercentage.Text)
                 ld_taxPercentage = Math.Round(ld_taxPercentage, 2)
             End If
             If txtAmount.Text = "" Then
                 ld_taxAmount = 0
             Else
-                ld_taxAmount = Val(txtAmount.Text)
+                ld_taxAmount = CDbl(txtAmount.Text)
                 ld_taxAmount = Math.Round(ld_taxAmount, 2)
             End If
 
             ld_Update = clsDataStore.Access.UpdateStatement("UPDATE Tax SET TaxName='" & lc_taxName & "',TaxPercentage=" & _
-                        ld_taxPercentage & ",TaxAmount=" & ld_taxAmount & ",TaxAddDeduct='" & chkAddTax.CheckState & "',TaxIsActive='" & chkIsActive.CheckState & "' WHERE TaxID=" & wl_TaxID)
+                        ld_taxPercentage.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",TaxAmount=" & ld_taxAmount.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",TaxAddDeduct='" & chkAddTax.CheckState & "',TaxIsActive='" & chkIsActive.CheckState & "' WHERE TaxID=" & wl_TaxID)
 
             MsgBox("Tax Saved.", MsgBoxStyle.Information, "QuotationTracker")
 

@@ -305,6 +305,10 @@ Partial Public Class frmTeam
 
             li_affected = TM.DeleteStatement(" DELETE FROM TeamEmployee WHERE tID=" & wl_TeamID)
 
+            li_affected = TM.DeleteStatement(" DELETE FROM TeamProducts WHERE tID=" & wl_TeamID)
+
+            li_affected = TM.DeleteStatement(" DELETE FROM TeamBrands WHERE tID=" & wl_TeamID)
+
             li_affected = TM.DeleteStatement("DELETE FROM Team WHERE tID=" & wl_TeamID)
 
             TM.CommitTransaction()

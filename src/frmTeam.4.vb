@@ -112,6 +112,7 @@ Partial Public Class frmTeam
 
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
+            Me.Cursor = Cursors.Arrow
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
     End Sub
@@ -208,8 +209,8 @@ Partial Public Class frmTeam
                 .Columns("empID").DefaultValue = 0
 
                 .Columns.Add.ColumnName = "empName"
-                .Columns("empID").DataType = GetType(String)
-                .Columns("empID").DefaultValue = ""
+                .Columns("empName").DataType = GetType(String)
+                .Columns("empName").DefaultValue = ""
 
                 .Columns.Add.ColumnName = "IsDeleted"
                 .Columns("IsDeleted").DataType = GetType(Boolean)

@@ -27,7 +27,7 @@ Partial Public Class frmTeam
                         ' Each shortcut checks the matching toolbar button first, so whatever
                         ' disables or hides a button also blocks its shortcut.
                         If btnNew.Enabled And btnNew.Visible Then
-                            wp_Clear()
+                            wp_New()
                         End If
                     Case Keys.Control Or Keys.S
                         If btnSave.Enabled And btnSave.Visible Then
@@ -194,6 +194,8 @@ Partial Public Class frmTeam
             Objfrm_TeamMember.ShowDialog()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            Objfrm_TeamMember.Dispose()
         End Try
     End Sub
 
@@ -451,6 +453,8 @@ Partial Public Class frmTeam
             Me.Cursor = Cursors.Arrow
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
+        Finally
+            Me.Cursor = Cursors.Arrow
         End Try
     End Sub
 

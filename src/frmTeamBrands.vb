@@ -200,7 +200,7 @@ Exit_Procedure:
         Catch ex As Exception
             MsgBox(ex.Message, 16, "QuotationTracker")
         End Try
-        Me.Cursor = Cursors.WaitCursor
+        Me.Cursor = Cursors.Arrow
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click

@@ -37,6 +37,7 @@ Public Class frmTerms
     Private bw_Add As Boolean
     Private bw_Modify As Boolean
     Private bw_Delete As Boolean
+    Private wb_SaveFailed As Boolean
 
 #End Region
 
@@ -185,8 +186,7 @@ Public Class frmTerms
 
                     ' Handles both the numeric-pad plus and the main-keyboard plus/equals key.
                     Case Keys.Add Or Keys.Control, Keys.Oemplus Or Keys.Control
-                        btnMnuTerms.Enabled = lb_CtlKey And btnMnuTerms.Visible
-                        cmsTerms.Show(btnMnuTerms, 10, 15)
+                        If btnMnuTerms.Enabled And btnMnuTerms.Visible Then cmsTerms.Show(btnMnuTerms, 10, 15)
                 End Select
 
             End If
@@ -457,6 +457,7 @@ Public Class frmTerms
                 ludt_Description = Trim(txtName.Text.Replace("'", "''"))
             End If
 
+            wb_SaveFailed = False
             ' The new header id is kept in wl_tcID so the clause inserts below point to it.
             ' tcIsActive receives the numeric CheckState: 1 when checked, 0 when unchecked.
             wl_tcID = clsDataStore.Access.InsertStatement(" INSERT INTO Terms(tcName,tcIsActive) " & _
@@ -472,6 +473,7 @@ Public Class frmTerms
                         ls_SQL = "INSERT INTO TermsDetails(tcID,tdTerm)" & _
                             " VALUES(" & wl_tcID & "," & "'" & strTerms & "')"
                         Dim lsTDID As Long = OAccessTransaction.InsertStatement(ls_SQL)
+                        Row("tdID") = lsTDID
                     End If
                 End If
             Next
@@ -479,6 +481,7 @@ Public Class frmTerms
 
         Catch ex As Exception
 
+            wb_SaveFailed = True
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
 
         End Try
@@ -643,6 +646,7 @@ Public Class frmTerms
 
             End If
 
+            wb_SaveFailed = False
             ls_SQL = " UPDATE Terms SET  tcName ='" & ludt_Description & "'" & _
             ", tcIsActive = '" & chkIsActive.CheckState & "'" & _
             " WHERE tcID = " & wl_tcID
@@ -664,6 +668,7 @@ Public Class frmTerms
                             ls_SQL = "INSERT INTO TermsDetails(tcID,tdTerm)" & _
                             " VALUES(" & wl_tcID & "," & "'" & strTerms & "')"
                             Dim lsTDID As Long = OAccessTransaction.InsertStatement(ls_SQL)
+                            Row("tdID") = lsTDID
                         ElseIf Row("tdID") > 0 Then
                             ls_SQL = "UPDATE TermsDetails" & _
                             " SET tcID = " & wl_tcID & "," & _
@@ -678,6 +683,7 @@ Public Class frmTerms
 
         Catch ex As Exception
 
+            wb_SaveFailed = True
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
 
         End Try
@@ -1064,7 +1070,7 @@ Public Class frmTerms
     End Sub
 
     ''' <summary>
-    ''' After either path the id is reset, the list is reloaded and the form is cleared, so a saved
+    ''' After either path, unless the save fails, the id is reset, the list is reloaded and the form is cleared, so a saved
     ''' set must be selected again to be edited.
     ''' </summary>
     Private Sub wp_Save()
@@ -1082,6 +1088,7 @@ Public Class frmTerms
                     wp_Edit()
 
                 End If
+                If wb_SaveFailed Then Exit Sub
 
                 wl_tcID = 0
                 wp_Fill()

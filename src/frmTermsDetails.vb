@@ -62,7 +62,7 @@ Public Class frmTermsDetails
                 Exit Sub
             End If
         Catch ex As Exception
-            MsgBox(ex, MsgBoxStyle.Critical, "QuotationTracker")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
     End Sub
     Function wf_Isvalid() As Boolean Implements ITransaction.wf_Isvalid

@@ -121,11 +121,12 @@ Public Class frmUpdateLastNo
                 Dim strSQL As String
                 oTrx.BeginTransaction()
                 strSQL = "UPDATE LastNo " & _
-                        "SET lnoLastNumber=" & Val(strLastNo) & " " & _
+                        "SET lnoLastNumber=" & CDec(strLastNo).ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & _
                         "WHERE lnoID=  " & lngLastNoId
                 oTrx.UpdateStatement(strSQL)
                 oTrx.CommitTransaction()
                 Call wp_Fill_LastNoGrid()
+                Call wp_AddTableStyle_LastNo()
             End If
         Catch ex As Exception
             ' wp_Fill_LastNoGrid catches its own errors, so a failed reload after the commit never

@@ -357,6 +357,8 @@ Public Class frmUploadBrand
       xlsWorkBook = Nothing
       If xlsApplication IsNot Nothing Then xlsApplication.Quit()
       xlsApplication = Nothing
+      GC.Collect()
+      GC.WaitForPendingFinalizers()
     End Try
   End Function
 
@@ -582,6 +584,9 @@ Public Class frmUploadBrand
       End If
     Catch ex As Exception
       Transcation.RollbackTransaction()
+      If dsData IsNot Nothing Then dsData.RejectChanges()
+      btnNew.Enabled = True
+      btnSave.Enabled = True
       MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
     Finally
       row = Nothing

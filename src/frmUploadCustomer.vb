@@ -161,6 +161,8 @@ Public Class frmUploadCustomer
             xlWb = Nothing
             If xlApp IsNot Nothing Then xlApp.Quit()
             xlApp = Nothing
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
             File = Nothing
         End Try
 
@@ -350,6 +352,7 @@ Public Class frmUploadCustomer
             btnImport.Focus()
             btnSave.Enabled = False
             wp_SetIcon()
+            wp_CheckRightsOnLoad()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         Finally
@@ -711,6 +714,9 @@ Public Class frmUploadCustomer
             End With
         Catch ex As Exception
             TransCustomer.RollbackTransaction()
+            If ds_CustomerDetails IsNot Nothing Then ds_CustomerDetails.RejectChanges()
+            btnNew.Enabled = True
+            btnSave.Enabled = True
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         Finally
             Stbuilder = Nothing

@@ -142,6 +142,8 @@ Public Class frmUploadEnquiry
             End If
             AppXL = Nothing
             ls_FileName = Nothing
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
 
         End Try
     End Function
@@ -721,6 +723,7 @@ Public Class frmUploadEnquiry
             btnImport.Focus()
             rdbtnAuto.Checked = True
             wp_SetIcon()
+            wp_CheckRightsOnLoad()
             btnSave.Enabled = False
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
@@ -1262,6 +1265,11 @@ Public Class frmUploadEnquiry
 
         Catch ex As Exception
             Call TxnMgr.RollbackTransaction()
+            If ldst_Set IsNot Nothing Then
+                ldst_Set.RejectChanges()
+            End If
+            btnNew.Enabled = True
+            btnSave.Enabled = True
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         Finally
             Li_count = Nothing

@@ -54,6 +54,7 @@ Public Class frmUploadParameter
             lblWarning.Text = "Warning!!! Upload supports predefined format as prescribed by Galbetia. For more details visit www.galbetia.com OR contact support@galbetia.com"
             txtSelectFileName.Text = ""
             btnImport.Focus()
+            wp_CheckRightsOnLoad()
             btnSave.Enabled = False
             wp_SetIcon()
         Catch ex As Exception
@@ -178,6 +179,12 @@ Public Class frmUploadParameter
             End If
         Catch ex As Exception
             oTrans.RollbackTransaction()
+            If ds_Param IsNot Nothing Then
+                ds_Param.RejectChanges()
+            End If
+            btnNew.Enabled = True
+            btnSave.Enabled = True
+            btnUpload.Enabled = True
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
     End Sub
@@ -265,15 +272,22 @@ Public Class frmUploadParameter
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "QuotationTracker")
         Finally
             Ws_FileName = Nothing
+            If oSheet IsNot Nothing AndAlso System.Runtime.InteropServices.Marshal.IsComObject(oSheet) Then
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(oSheet)
+            End If
             oSheet = Nothing
             If oBook IsNot Nothing Then
                 oBook.Close()
+                If System.Runtime.InteropServices.Marshal.IsComObject(oBook) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(oBook)
             End If
             oBook = Nothing
             If oApp IsNot Nothing Then
                 oApp.Quit()
+                If System.Runtime.InteropServices.Marshal.IsComObject(oApp) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(oApp)
             End If
             oApp = Nothing
+            GC.Collect()
+            GC.WaitForPendingFinalizers()
         End Try
     End Function
     Private Function wf_DataValidation() As Boolean

@@ -79,9 +79,9 @@ Partial Public Class frmWizard
                 End If
             Next lvl_Loop
 
-            ' This matches on the exact combo text, so the leader is found only if that text
-            ' equals a stored empName, which holds at most 50 characters.
-            lvs_command = "SELECT empID FROM Employee WHERE empName = '" & cboTM.Text.Replace("'", "''") & "'"
+            ' This matches on the combo text cut to 50 characters, the same cut applied to each
+            ' stored empName.
+            lvs_command = "SELECT empID FROM Employee WHERE empName = '" & Mid(cboTM.Text, 1, 50).Replace("'", "''") & "'"
             lvl_getEmplID = OTrans.GetSingleValue(lvs_command)
 
             'NEW 11-23-07
@@ -91,8 +91,8 @@ Partial Public Class frmWizard
                 OTrans.UpdateStatement(lvs_command)
 
                 'INSERT INTO TEAM, TEAMEMPLOYEE
-                lvs_mytext = Trim(txtTeam.Text.Replace("'", "''"))
-                lvs_mytext = Mid(lvs_mytext, 1, 50)
+                lvs_mytext = Trim(txtTeam.Text)
+                lvs_mytext = Mid(lvs_mytext, 1, 50).Replace("'", "''")
 
                 ' The created date is written as a yyyy-MM-dd string literal.
                 lvs_command = "INSERT INTO Team(tName,empID,tCreatedDate,tIsActive)VALUES('" & lvs_mytext & "'," & lvl_getEmplID & ",'" & Format(Today(), "yyyy-MM-dd") & "'," & ClsValueParser.BooleanValue(True) & ")"
@@ -152,10 +152,10 @@ Partial Public Class frmWizard
             lvs_array = txtBrand.Lines
             For lvi_counter = 0 To lvs_array.Length - 1
                 lvs_short = lvs_array(lvi_counter).ToString
-                lvs_short = lvs_short.Replace("'", "''")
                 If lvs_short <> "" Then
                     ' Brand names keep up to 100 characters. The other lists keep 50.
                     lvs_short = Mid(lvs_short, 1, 100)
+                    lvs_short = lvs_short.Replace("'", "''")
                     lvs_command = "INSERT INTO Brand(bndName,bndIsActive) VALUES('" & lvs_short & "'," & ClsValueParser.BooleanValue(True) & ")"
                     OTrans.InsertStatement(lvs_command)
                 End If
@@ -256,6 +256,7 @@ Partial Public Class frmWizard
             ' The rollback undoes all rows from this run, so the wizard can be completed again
             ' without duplicates.
             OTrans.RollbackTransaction()
+            Cursor = Cursors.Default
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
     End Sub

@@ -33,7 +33,7 @@ Partial Public Class frmWizard
         Finally
         End Try
     End Sub
-    Private Sub btnNxtStatus_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnNxtStatus.MouseMove
+    Private Sub btnNxtStatus_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNxtStatus.MouseLeave
         Try
             btnNxtStatus.BackgroundImage = My.Resources.next_gray
         Catch ex As Exception

@@ -219,7 +219,8 @@ Public Class frmZoomDetails
             objProcess.StartInfo = objProcessStartInfo
             ' With UseShellExecute the file opens in whatever application the shell associates
             ' with .xls.
-            System.Diagnostics.Process.Start(objProcessStartInfo)
+            Using objStartedProcess As Process = System.Diagnostics.Process.Start(objProcessStartInfo)
+            End Using
             objProcess.Dispose()
             objProcessStartInfo = Nothing
             GC.Collect()

@@ -44,6 +44,24 @@ Public Class PeopleTests
     End Sub
 
     <Fact>
+    Public Sub Customer_List_ShowsTheCustomerTypeAndTheRegion()
+        Session.Login()
+        Dim ls_Type = NewName("Type")
+        Dim ls_Region = NewName("Region")
+        Dim ll_Type = DbInsert("INSERT INTO usrChild (usrpID, usrcName, usrcIsActive) VALUES (1, @p0, 1)", ls_Type)
+        Dim ll_Region = DbInsert("INSERT INTO usrChild (usrpID, usrcName, usrcIsActive) VALUES (8, @p0, 1)", ls_Region)
+        Dim ll_ID = DbInsert("INSERT INTO Customer (cusName, cusIsActive, cusType_usrcID, cusRegion_usrcID) VALUES (@p0, 1, @p1, @p2)", NewName("Customer"), ll_Type, ll_Region)
+        Dim lo_Form = OpenChild(New frmCustomer)
+        Try
+            Dim lo_Row = DirectCast(Member(lo_Form, "grdCustomer"), DataGridView).Rows.Cast(Of DataGridViewRow)().First(Function(r) CLng(r.Cells("cusID").Value) = ll_ID)
+            Assert.Equal(ls_Type, CStr(lo_Row.Cells("Customer Type").Value))
+            Assert.Equal(ls_Region, CStr(lo_Row.Cells("Region").Value))
+        Finally
+            lo_Form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Employee_New_IsRefusedByTheLicence()
         Dim lo_Form = OpenChild(New frmEmployee)
         Dim ls_Name = NewName("Employee")
@@ -131,6 +149,26 @@ Public Class PeopleTests
             Assert.Equal(ll_Member, CLng(DbValue("SELECT empID FROM TeamEmployee WHERE tID = @p0", ll_Team)))
             Assert.Equal(ll_Brand, CLng(DbValue("SELECT bndID FROM TeamBrands WHERE tID = @p0", ll_Team)))
             Assert.Equal(ll_Prod, CLng(DbValue("SELECT prodID FROM TeamProducts WHERE tID = @p0", ll_Team)))
+        Finally
+            lo_Form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Team_Deleted_TakesItsBrandsAndProductsAlong()
+        Dim lo_Form = OpenChild(New frmTeam, 5)
+        Dim ll_Team = DbInsert("INSERT INTO Team (tName, empID, tIsActive) VALUES (@p0, 1, 1)", NewName("Team"))
+        Dim ll_Brand = DbInsert("INSERT INTO Brand (bndName, bndIsActive) VALUES (@p0, 1)", NewName("Brand"))
+        Dim ll_Prod = DbInsert("INSERT INTO Product (prodName, prodPrice, prodIsActive) VALUES (@p0, 1, 1)", NewName("Product"))
+        DbInsert("INSERT INTO TeamBrands (bndID, tID) VALUES (@p0, @p1)", ll_Brand, ll_Team)
+        DbInsert("INSERT INTO TeamProducts (prodID, tID) VALUES (@p0, @p1)", ll_Prod, ll_Team)
+        Try
+            Ui.Run(Sub() Click(lo_Form, "btnShowSearch"), DialogResult.OK)
+            Ui.Run(Sub() Click(lo_Form, "btnSearchAll"), DialogResult.OK)
+            Assert.True(ClickRow(lo_Form, "grdTeam", "tID", ll_Team))
+            Assert.Contains(Ui.Run(Sub() Click(lo_Form, "btnDelete"), DialogResult.Yes), Function(m) m.EndsWith("|Team Deleted."))
+            Assert.Equal(0, CInt(DbValue("SELECT COUNT(*) FROM TeamBrands WHERE tID = @p0", ll_Team)))
+            Assert.Equal(0, CInt(DbValue("SELECT COUNT(*) FROM TeamProducts WHERE tID = @p0", ll_Team)))
         Finally
             lo_Form.Close()
         End Try

@@ -155,7 +155,7 @@ Partial Public Class frmProduct
             lo_Transaction.BeginTransaction()
             ' CheckState is stored as its integer, quoted: 1 for Checked and 0 for Unchecked. The
             ' new key returned here is reset to 0 by wp_Clear right after.
-            wl_ProdID = lo_Transaction.InsertStatement("INSERT INTO Product (prodname,prodcode,proddescription,prodprice,prodIsActive,prodType_usrcID,prodHSNCode,prodNotes,prodUnit) VALUES ('" & ls_Proname & "','" & ls_ProdCode & "','" & ls_Proddescription & "'," & ld_ProdPrice & ",'" & CInt(Me.chkIsActive.CheckState) & "'," & ll_ProductType_UsrcID & ",'" & ls_HSNCode & "','" & ls_ProdNotes & "','" & ls_Unit & "')")
+            wl_ProdID = lo_Transaction.InsertStatement("INSERT INTO Product (prodname,prodcode,proddescription,prodprice,prodIsActive,prodType_usrcID,prodHSNCode,prodNotes,prodUnit) VALUES ('" & ls_Proname & "','" & ls_ProdCode & "','" & ls_Proddescription & "'," & ld_ProdPrice.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & CInt(Me.chkIsActive.CheckState) & "'," & ll_ProductType_UsrcID & ",'" & ls_HSNCode & "','" & ls_ProdNotes & "','" & ls_Unit & "')")
             lo_Transaction.CommitTransaction()
             MsgBox("Product Saved.", MsgBoxStyle.Information, "QuotationTracker")
             ' Clear runs only after the commit, so a failed insert keeps the user's input on
@@ -290,7 +290,7 @@ Partial Public Class frmProduct
             End If
             lo_Transaction.BeginTransaction()
             ' The update targets wl_ProdID, which is the record last loaded by wp_Retrieve.
-            ll_Count = lo_Transaction.UpdateStatement("UPDATE Product SET ProdName='" & ls_ProductName & "',ProdCode='" & ls_ProdCode & "',ProdDescription='" & ls_Proddescription & "',ProdPrice=" & ld_ProductPrice & ",ProdIsActive = '" & CInt(Me.chkIsActive.CheckState) & "', prodType_usrcID=" & ll_ProductType_UsrcID & ",prodHSNCode='" & ls_HSNCode & "', prodNotes='" & ls_Notes & "' , prodUnit='" & ls_Unit & "' WHERE ProdID=" & wl_ProdID)
+            ll_Count = lo_Transaction.UpdateStatement("UPDATE Product SET ProdName='" & ls_ProductName & "',ProdCode='" & ls_ProdCode & "',ProdDescription='" & ls_Proddescription & "',ProdPrice=" & ld_ProductPrice.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",ProdIsActive = '" & CInt(Me.chkIsActive.CheckState) & "', prodType_usrcID=" & ll_ProductType_UsrcID & ",prodHSNCode='" & ls_HSNCode & "', prodNotes='" & ls_Notes & "' , prodUnit='" & ls_Unit & "' WHERE ProdID=" & wl_ProdID)
             lo_Transaction.CommitTransaction()
             MsgBox("Product Saved.", MsgBoxStyle.Information, "QuotationTracker")
             wp_Clear()

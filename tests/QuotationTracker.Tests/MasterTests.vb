@@ -132,6 +132,20 @@ Public Class MasterTests
     End Sub
 
     <Fact>
+    Public Sub Tax_AnAmountWithAThousandsSeparatorIsSavedWhole()
+        Dim lo_Form = OpenChild(New frmTax)
+        Dim ls_Name = NewName("Tax")
+        Try
+            SetText(lo_Form, "txtTaxname", ls_Name)
+            SetText(lo_Form, "txtAmount", Format(1250.5, "#,##0.00"))
+            Assert.Contains("QuotationTracker|Tax Saved.", Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK))
+            Assert.Equal(1250.5, CDbl(DbValue("SELECT TaxAmount FROM Tax WHERE taxName = @p0", ls_Name)))
+        Finally
+            lo_Form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Terms_SavedWithALine_AndDeleted()
         Dim lo_Form = OpenChild(New frmTerms, 5)
         Dim ls_Name = NewName("Terms")
@@ -207,6 +221,25 @@ Public Class MasterTests
                    Sub(dlg)
                        Dim lo_Box = AllControls(dlg).OfType(Of TextBox)().First()
                        lo_Box.Text = CStr(ll_New)
+                       dlg.DialogResult = DialogResult.OK
+                   End Sub)
+            Assert.Equal(ll_New, CLng(DbValue("SELECT lnoLastNumber FROM LastNo WHERE lnoID = @p0", ll_ID)))
+        Finally
+            lo_Form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UpdateLastNo_TakesANumberWithAThousandsSeparator()
+        Dim lo_Form = OpenChild(New frmUpdateLastNo)
+        Try
+            Dim ll_ID = CLng(DbValue("SELECT MIN(lnoID) FROM LastNo"))
+            Dim ll_New = CLng(DbValue("SELECT lnoLastNumber FROM LastNo WHERE lnoID = @p0", ll_ID)) + 1000
+            Assert.True(ClickRow(lo_Form, "grdLastNo", "lnoID", ll_ID))
+            Ui.Run(Sub() Click(lo_Form, "btnOk"), DialogResult.OK,
+                   Sub(dlg)
+                       Dim lo_Box = AllControls(dlg).OfType(Of TextBox)().First()
+                       lo_Box.Text = ll_New.ToString("#,##0")
                        dlg.DialogResult = DialogResult.OK
                    End Sub)
             Assert.Equal(ll_New, CLng(DbValue("SELECT lnoLastNumber FROM LastNo WHERE lnoID = @p0", ll_ID)))

@@ -140,6 +140,30 @@ Public Class FollowUpTests
     End Sub
 
     <Fact>
+    Public Sub FollowUp_EditedTwice_KeepsTheApostropheInItsNotes()
+        Dim ll_ID = NewLead(Unique("FupQuote"))
+        clsDataStore.Access.InsertStatement("INSERT INTO Followup (enqID, empID, fupDate, fupTime, fupRemarks, fupNextDate, fupNextTime) VALUES (@id, 1, @date, '10:30 AM', 'it''s called', @date, '11:00 AM')",
+            {New SqlParameter("@id", ll_ID), New SqlParameter("@date", Today.AddDays(-2))})
+        Dim lo_Form = Open(New frmFollowUp With {.CallingFrm = "My"}, 2)
+        Dim lo_Grid = Grid(lo_Form, "grdEnquiry")
+        Try
+            Ui.Run(Sub() Invoke(lo_Form, "grdEnquiry_CellClick", lo_Grid, New DataGridViewCellEventArgs(0, SelectRow(lo_Grid, "Lead No", ll_ID).Index)), DialogResult.OK)
+            Dim lo_Shown As New List(Of String)
+            For li_Edit = 1 To 2
+                Ui.Run(Sub() Click(lo_Form, "btnFollowUpEdit"), DialogResult.OK,
+                       Sub(dlg)
+                           lo_Shown.Add(DirectCast(Member(dlg, "txtFupRemarks"), TextBox).Text)
+                           Later(dlg, "btnSave")
+                       End Sub)
+            Next
+            Assert.Equal({"it's called", "it's called"}, lo_Shown)
+            Assert.Equal("it's called", CStr(Value("SELECT fupRemarks FROM Followup WHERE enqID = @id", ll_ID)))
+        Finally
+            lo_Form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub FollowUp_WithoutALead_IsRefused()
         Dim lo_Form = Open(New frmFollowUp With {.CallingFrm = "My"})
         Try
@@ -302,6 +326,22 @@ Public Class FollowUpTests
             Invoke(lo_Form, "grdEnquiry_CellClick", lo_Grid, New DataGridViewCellEventArgs(0, lo_Grid.CurrentRow.Index))
             Assert.Contains("QuotationTracker|Lead re-opened.", Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK))
             Assert.Equal(0L, CLng(Value("SELECT enqStatus_syscID FROM Enquiry WHERE enqID = @id", ll_ID)))
+        Finally
+            lo_Form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ReOpen_AfterAHeaderClick_ReOpensNoLead()
+        Dim ll_ID = NewLead(Unique("ReOHdr"), 1, 2)
+        Dim lo_Form = Open(New frmReOpenEnquiry With {.CallingFrm = "Organization"})
+        Try
+            Dim lo_Grid = Grid(lo_Form, "grdEnquiry")
+            SelectRow(lo_Grid, 0, ll_ID)
+            ' A click on the column header (row -1), as when sorting, picks no lead.
+            Invoke(lo_Form, "grdEnquiry_CellClick", lo_Grid, New DataGridViewCellEventArgs(1, -1))
+            Assert.Contains(Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK), Function(m) m.EndsWith("|Please select lead to be re-open."))
+            Assert.Equal(2L, CLng(Value("SELECT enqStatus_syscID FROM Enquiry WHERE enqID = @id", ll_ID)))
         Finally
             lo_Form.Close()
         End Try

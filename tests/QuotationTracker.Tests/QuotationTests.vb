@@ -93,6 +93,34 @@ Public Class QuotationTests
     End Sub
 
     <Fact>
+    Public Sub NewQuotation_WithFractionalAmounts_IsSavedUnderACommaDecimalCulture()
+        Dim lo_Culture = Threading.Thread.CurrentThread.CurrentCulture
+        Dim lo_Form = OpenQuotation("mnuMyQuotation", 4)
+        Dim ls_Cus = Unique("QCus"), ls_Prod = Unique("QProd")
+        clsDataStore.Access.InsertStatement("INSERT INTO Product (prodName, prodUnit, prodPrice, ProdIsActive) VALUES (@n, 'Nos', 101, 1)", {New SqlParameter("@n", ls_Prod)})
+        Try
+            ' A German desktop: amounts are shown and read with a decimal comma (2.5 x 101 = "252,5").
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+            Ctl(Of TextBox)(lo_Form, "txtCusName").Text = ls_Cus
+            Ui.Run(Sub() Invoke(lo_Form, "wp_Add_QuotProduct"), DialogResult.OK,
+                   Sub(dlg)
+                       Dim lo_Combo = Ctl(Of ComboBox)(dlg, "cboProduct")
+                       lo_Combo.SelectedIndex = lo_Combo.FindStringExact(ls_Prod)
+                       Invoke(dlg, "cboProduct_SelectionChangeCommitted", lo_Combo, EventArgs.Empty)
+                       Ctl(Of TextBox)(dlg, "txtQty").Text = "2.5"
+                       Click(dlg, "btnOk")
+                   End Sub)
+            Assert.Contains(Ui.Run(Sub() Click(lo_Form, "btnSave"), DialogResult.OK), Function(m) m.StartsWith("QuotationTracker|New Quotation no. "))
+            Dim ll_qhID = HeaderID(ls_Cus)
+            Assert.Equal(252.5D, CDec(clsDataStore.Access.GetSingleValue("SELECT qhGrossAmount FROM QuotationHeader WHERE qhID = @id", {New SqlParameter("@id", ll_qhID)})))
+            Assert.Equal(2.5D, CDec(clsDataStore.Access.GetSingleValue("SELECT qdQty FROM QuotationDetails WHERE qhID = @id", {New SqlParameter("@id", ll_qhID)})))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = lo_Culture
+            lo_Form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SavedQuotation_IsEditedCopiedAndDeleted()
         Dim lo_Form = OpenQuotation("mnuMyQuotation", 4)
         Dim ls_Cus = Unique("QCus"), ls_Prod = Unique("QProd"), ls_Tax = Unique("QTax")

@@ -127,6 +127,7 @@ Partial Public Class frmMyMIS
 
             ls_SQL = ls_SQL + " GROUP BY  usrChild.usrcName"
 
+            Me.Cursor = Cursors.Arrow
             Return ls_SQL
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "QuotationTracker")
@@ -347,61 +348,74 @@ Partial Public Class frmMyMIS
             End Select
 
             dtDataSource = clsDataStore.Access.FillStatement(ls_SQL)
-            ' Only row 0 is checked for a null label. A null group elsewhere in the result keeps
-            ' its empty label in the grid and chart.
+            ' Every row is checked for a null label, so a null group gets it in any position.
             If tvMIS.SelectedNode.Name = "1001" Then
                 If dtDataSource.Rows.Count > 0 Then
-                    If dtDataSource.Rows(0).IsNull("Quotation Type") Then
-                        dtDataSource.Rows(0).Item("Quotation Type") = "-NONE-"
-                    End If
+                    For Each ldr_Row As DataRow In dtDataSource.Rows
+                        If ldr_Row.IsNull("Quotation Type") Then
+                            ldr_Row.Item("Quotation Type") = "-NONE-"
+                        End If
+                    Next
                 End If
             End If
 
             If tvMIS.SelectedNode.Name = "1002" Then
                 If dtDataSource.Rows.Count > 0 Then
-                    If dtDataSource.Rows(0).IsNull("Employee") Then
-                        dtDataSource.Rows(0).Item("Employee") = "-NONE-"
-                    End If
+                    For Each ldr_Row As DataRow In dtDataSource.Rows
+                        If ldr_Row.IsNull("Employee") Then
+                            ldr_Row.Item("Employee") = "-NONE-"
+                        End If
+                    Next
                 End If
             End If
 
             If tvMIS.SelectedNode.Name = "1003" Then
                 If dtDataSource.Rows.Count > 0 Then
-                    If dtDataSource.Rows(0).IsNull("Team") Then
-                        dtDataSource.Rows(0).Item("Team") = "-NONE-"
-                    End If
+                    For Each ldr_Row As DataRow In dtDataSource.Rows
+                        If ldr_Row.IsNull("Team") Then
+                            ldr_Row.Item("Team") = "-NONE-"
+                        End If
+                    Next
                 End If
             End If
 
             If tvMIS.SelectedNode.Name = "1004" Then
                 If dtDataSource.Rows.Count > 0 Then
-                    If dtDataSource.Rows(0).IsNull("Product") Then
-                        dtDataSource.Rows(0).Item("Product") = "-NONE-"
-                    End If
+                    For Each ldr_Row As DataRow In dtDataSource.Rows
+                        If ldr_Row.IsNull("Product") Then
+                            ldr_Row.Item("Product") = "-NONE-"
+                        End If
+                    Next
                 End If
             End If
 
             If tvMIS.SelectedNode.Name = "100401" Then
                 If dtDataSource.Rows.Count > 0 Then
-                    If dtDataSource.Rows(0).IsNull("Product") Then
-                        dtDataSource.Rows(0).Item("Product") = "-NONE-"
-                    End If
+                    For Each ldr_Row As DataRow In dtDataSource.Rows
+                        If ldr_Row.IsNull("Product") Then
+                            ldr_Row.Item("Product") = "-NONE-"
+                        End If
+                    Next
                 End If
             End If
 
             If tvMIS.SelectedNode.Name = "100402" Then
                 If dtDataSource.Rows.Count > 0 Then
-                    If dtDataSource.Rows(0).IsNull("Product Type") Then
-                        dtDataSource.Rows(0).Item("Product Type") = "-NONE-"
-                    End If
+                    For Each ldr_Row As DataRow In dtDataSource.Rows
+                        If ldr_Row.IsNull("Product Type") Then
+                            ldr_Row.Item("Product Type") = "-NONE-"
+                        End If
+                    Next
                 End If
             End If
 
             If tvMIS.SelectedNode.Name = "1005" Then
                 If dtDataSource.Rows.Count > 0 Then
-                    If dtDataSource.Rows(0).IsNull("Brand") Then
-                        dtDataSource.Rows(0).Item("Brand") = "-NONE-"
-                    End If
+                    For Each ldr_Row As DataRow In dtDataSource.Rows
+                        If ldr_Row.IsNull("Brand") Then
+                            ldr_Row.Item("Brand") = "-NONE-"
+                        End If
+                    Next
                 End If
             End If
 
@@ -409,26 +423,32 @@ Partial Public Class frmMyMIS
             If lg_Edition = 4 Or lg_Edition = 7 Then
                 If tvMIS.SelectedNode.Name = "1006" Then
                     If dtDataSource.Rows.Count > 0 Then
-                        If dtDataSource.Rows(0).IsNull("Customer") Then
-                            dtDataSource.Rows(0).Item("Customer") = "-NONE-"
-                        End If
+                        For Each ldr_Row As DataRow In dtDataSource.Rows
+                            If ldr_Row.IsNull("Customer") Then
+                                ldr_Row.Item("Customer") = "-NONE-"
+                            End If
+                        Next
                     End If
                 End If
             End If
 
             If tvMIS.SelectedNode.Name = "100601" Then
                 If dtDataSource.Rows.Count > 0 Then
-                    If dtDataSource.Rows(0).IsNull("Customer") Then
-                        dtDataSource.Rows(0).Item("Customer") = "-NONE-"
-                    End If
+                    For Each ldr_Row As DataRow In dtDataSource.Rows
+                        If ldr_Row.IsNull("Customer") Then
+                            ldr_Row.Item("Customer") = "-NONE-"
+                        End If
+                    Next
                 End If
             End If
 
             If tvMIS.SelectedNode.Name = "100602" Then
                 If dtDataSource.Rows.Count > 0 Then
-                    If dtDataSource.Rows(0).IsNull("Customer Type") Then
-                        dtDataSource.Rows(0).Item("Customer Type") = "-NONE-"
-                    End If
+                    For Each ldr_Row As DataRow In dtDataSource.Rows
+                        If ldr_Row.IsNull("Customer Type") Then
+                            ldr_Row.Item("Customer Type") = "-NONE-"
+                        End If
+                    Next
                 End If
             End If
 
@@ -525,6 +545,7 @@ Partial Public Class frmMyMIS
             ' Grouping follows GetQuery so the date condition stays inside the WHERE part.
             ls_SQL = ls_SQL + " GROUP BY usrChild.usrcName"
 
+            Me.Cursor = Cursors.Arrow
             Return ls_SQL
 
         Catch ex As Exception

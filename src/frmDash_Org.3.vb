@@ -432,12 +432,14 @@ Partial Public Class frmDash_Org
             strQuery = strQuery & " GROUP BY usrChild.usrcName"
             Dim dtb As DataTable = clsDataStore.Access.FillStatement(strQuery)
 
-            ' A LEFT JOIN without a match produces a group with a NULL name. Only the first row is
+            ' A LEFT JOIN without a match produces a group with a NULL name. Every row is
             ' checked and relabelled "-NONE-", and the change is made in the in-memory table only.
             If dtb.Rows.Count > 0 Then
-                If dtb.Rows(0).IsNull("Quotation Type") Then
-                    dtb.Rows(0)("Quotation Type") = "-NONE-"
-                End If
+                For Each ldr_Row As DataRow In dtb.Rows
+                    If ldr_Row.IsNull("Quotation Type") Then
+                        ldr_Row("Quotation Type") = "-NONE-"
+                    End If
+                Next
             End If
             ucPieChartQuotation.DataSource = dtb
 
@@ -475,9 +477,11 @@ Partial Public Class frmDash_Org
             Dim dtb As DataTable = clsDataStore.Access.FillStatement(strQuery)
 
             If dtb.Rows.Count > 0 Then
-                If dtb.Rows(0).IsNull("Product") Then
-                    dtb.Rows(0)("Product") = "-NONE-"
-                End If
+                For Each ldr_Row As DataRow In dtb.Rows
+                    If ldr_Row.IsNull("Product") Then
+                        ldr_Row("Product") = "-NONE-"
+                    End If
+                Next
             End If
             ucPieChartProducts.DataSource = dtb
 
@@ -513,9 +517,11 @@ Partial Public Class frmDash_Org
             Dim dtb As DataTable = clsDataStore.Access.FillStatement(strQuery)
 
             If dtb.Rows.Count > 0 Then
-                If dtb.Rows(0).IsNull("Brand") Then
-                    dtb.Rows(0)("Brand") = "-NONE-"
-                End If
+                For Each ldr_Row As DataRow In dtb.Rows
+                    If ldr_Row.IsNull("Brand") Then
+                        ldr_Row("Brand") = "-NONE-"
+                    End If
+                Next
             End If
             ucPieChartQuotation.DataSource = dtb
 
@@ -551,9 +557,11 @@ Partial Public Class frmDash_Org
             Dim dtb As DataTable = clsDataStore.Access.FillStatement(strQuery)
 
             If dtb.Rows.Count > 0 Then
-                If dtb.Rows(0).IsNull("Customer") Then
-                    dtb.Rows(0)("Customer") = "-NONE-"
-                End If
+                For Each ldr_Row As DataRow In dtb.Rows
+                    If ldr_Row.IsNull("Customer") Then
+                        ldr_Row("Customer") = "-NONE-"
+                    End If
+                Next
             End If
             ucPieChartQuotation.DataSource = dtb
 
@@ -632,9 +640,11 @@ Partial Public Class frmDash_Org
             Dim dtb As DataTable = clsDataStore.Access.FillStatement(strQuery)
 
             If dtb.Rows.Count > 0 Then
-                If dtb.Rows(0).IsNull("Employee") Then
-                    dtb.Rows(0)("Employee") = "-NONE-"
-                End If
+                For Each ldr_Row As DataRow In dtb.Rows
+                    If ldr_Row.IsNull("Employee") Then
+                        ldr_Row("Employee") = "-NONE-"
+                    End If
+                Next
             End If
             ucPieChartEmployee.DataSource = dtb
 

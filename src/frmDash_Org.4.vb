@@ -93,9 +93,10 @@ Partial Public Class frmDash_Org
             'Get dataTable
             strSQL = strSQL & " GROUP BY Team.tName"
             dt = clsDataStore.Access.FillStatement(strSQL)
-            ' Only row 0 is checked, and the row count guard keeps Rows(0) from failing on an
-            ' empty result. A null Team in any later row stays null.
-            If dt.Rows.Count > 0 Then If dt.Rows(0).IsNull("Team") Then dt.Rows(0).Item("Team") = "-NONE-"
+            ' Every row is checked, so a null Team gets the label in any position.
+            For Each ldr_Row As DataRow In dt.Rows
+                If ldr_Row.IsNull("Team") Then ldr_Row.Item("Team") = "-NONE-"
+            Next
 
             ucPieChartTeams.DataSource = dt
             ' This only drops the local reference; the chart stays bound to the table.
@@ -339,6 +340,7 @@ Partial Public Class frmDash_Org
             dtBuild = ucPieChartTeams.DataSource
             frmZoomChart.pDataTable = dtBuild
             frmZoomChart.ShowDialog()
+            frmZoomChart.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try

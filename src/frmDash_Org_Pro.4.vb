@@ -83,11 +83,12 @@ Partial Public Class frmDash_Org_Pro
 
             dtReport = clsDataStore.Access.FillStatement(lcsql)
             If dtReport.Rows.Count > 0 Then
-                ' Only the first row is relabelled "-NONE-". A null name in any later row is left
-                ' as it is.
-                If dtReport.Rows(0).IsNull("Quotation Type") Then
-                    dtReport.Rows(0).Item("Quotation Type") = "-NONE-"
-                End If
+                ' Every row with a null name is relabelled "-NONE-".
+                For Each ldr_Row As DataRow In dtReport.Rows
+                    If ldr_Row.IsNull("Quotation Type") Then
+                        ldr_Row.Item("Quotation Type") = "-NONE-"
+                    End If
+                Next
             End If
 
             ucPieChartQuotationType.DataSource = dtReport
@@ -150,7 +151,7 @@ Partial Public Class frmDash_Org_Pro
             lblPchartEmployees.Text = "Employees"
             clsApp.DatePeriod.Current.Month(ldblFDate, ldblTDate)
             ' The LEFT JOIN groups quotations without a matching employee under a null name. That
-            ' name is relabelled below, but only when it lands in the first row.
+            ' name is relabelled below, in whatever row it lands.
             lcsql = "select Employee.empName as [Employee], Count(QuotationHeader.qhID) as [Count],0.01 AS [%] from QuotationHeader Left Join Employee on QuotationHeader.empID=Employee.empID "
             lobjConditionBuilder.BaseQuery = lcsql
             lobjConditionBuilder.Add("qhDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, ldblFDate, ldblTDate, True)
@@ -160,9 +161,11 @@ Partial Public Class frmDash_Org_Pro
 
             dtReport = clsDataStore.Access.FillStatement(lcsql)
             If dtReport.Rows.Count > 0 Then
-                If dtReport.Rows(0).IsNull("Employee") Then
-                    dtReport.Rows(0).Item("Employee") = "-NONE-"
-                End If
+                For Each ldr_Row As DataRow In dtReport.Rows
+                    If ldr_Row.IsNull("Employee") Then
+                        ldr_Row.Item("Employee") = "-NONE-"
+                    End If
+                Next
             End If
             ucPieChartEmployees.DataSource = dtReport
             dtReport = Nothing
@@ -198,9 +201,11 @@ Partial Public Class frmDash_Org_Pro
 
             dtReport = clsDataStore.Access.FillStatement(lcsql)
             If dtReport.Rows.Count > 0 Then
-                If dtReport.Rows(0).IsNull("Product") Then
-                    dtReport.Rows(0).Item("Product") = "-NONE-"
-                End If
+                For Each ldr_Row As DataRow In dtReport.Rows
+                    If ldr_Row.IsNull("Product") Then
+                        ldr_Row.Item("Product") = "-NONE-"
+                    End If
+                Next
             End If
             ucPieChartProducts.DataSource = dtReport
             dtReport = Nothing
@@ -235,9 +240,11 @@ Partial Public Class frmDash_Org_Pro
 
             dtReport = clsDataStore.Access.FillStatement(lcsql)
             If dtReport.Rows.Count > 0 Then
-                If dtReport.Rows(0).IsNull("Customer") Then
-                    dtReport.Rows(0).Item("Customer") = "-NONE-"
-                End If
+                For Each ldr_Row As DataRow In dtReport.Rows
+                    If ldr_Row.IsNull("Customer") Then
+                        ldr_Row.Item("Customer") = "-NONE-"
+                    End If
+                Next
             End If
             ucPcCustomers.DataSource = dtReport
             dtReport = Nothing
@@ -503,6 +510,7 @@ Partial Public Class frmDash_Org_Pro
             ldtData = ucPieChartProducts.DataSource
             lfrmMISZoom.pDataTable = ldtData
             lfrmMISZoom.ShowDialog()
+            lfrmMISZoom.Dispose()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
@@ -525,6 +533,7 @@ Partial Public Class frmDash_Org_Pro
             ldtData = ucPieChartQuotationType.DataSource
             lfrmMISZoom.pDataTable = ldtData
             lfrmMISZoom.ShowDialog()
+            lfrmMISZoom.Dispose()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")

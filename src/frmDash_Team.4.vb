@@ -161,12 +161,13 @@ Partial Public Class frmDash_Team
             ' the grouping. The same order holds in every pie fill.
             ls_Sql = ls_Sql & " GROUP BY usrChild.usrcName"
             lo_Table = clsDataStore.Access.FillStatement(ls_Sql)
-            ' Only the first row is checked. An empty result skips the check, and a null group in
-            ' any later row keeps its null label.
+            ' Every row is checked, so a null group gets the label in any position.
             If lo_Table.Rows.Count > 0 Then
-                If lo_Table.Rows(0).IsNull("Quotation Type") Then
-                    lo_Table.Rows(0).Item("Quotation Type") = "-NONE-"
-                End If
+                For Each ldr_Row As DataRow In lo_Table.Rows
+                    If ldr_Row.IsNull("Quotation Type") Then
+                        ldr_Row.Item("Quotation Type") = "-NONE-"
+                    End If
+                Next
             End If
             Me.ucPieChartQuotation.DataSource = lo_Table
             ' This only clears the local reference. The chart keeps the table as its DataSource,
@@ -209,9 +210,11 @@ Partial Public Class frmDash_Team
             ls_Sql = ls_Sql & " GROUP BY Product.prodName"
             lo_Table = clsDataStore.Access.FillStatement(ls_Sql)
             If lo_Table.Rows.Count > 0 Then
-                If lo_Table.Rows(0).IsNull("Product") Then
-                    lo_Table.Rows(0).Item("Product") = "-NONE-"
-                End If
+                For Each ldr_Row As DataRow In lo_Table.Rows
+                    If ldr_Row.IsNull("Product") Then
+                        ldr_Row.Item("Product") = "-NONE-"
+                    End If
+                Next
             End If
             Me.ucPieChartProducts.DataSource = lo_Table
             lo_Table = Nothing
@@ -252,9 +255,11 @@ Partial Public Class frmDash_Team
             Dim lo_Table As DataTable
             lo_Table = clsDataStore.Access.FillStatement(ls_Sql)
             If lo_Table.Rows.Count > 0 Then
-                If lo_Table.Rows(0).IsNull("Brand") Then
-                    lo_Table.Rows(0).Item("Brand") = "-NONE-"
-                End If
+                For Each ldr_Row As DataRow In lo_Table.Rows
+                    If ldr_Row.IsNull("Brand") Then
+                        ldr_Row.Item("Brand") = "-NONE-"
+                    End If
+                Next
             End If
             ' Brand shares ucPieChartQuotation with the quotation type and customer fills, so
             ' whichever fill runs last replaces the chart's data.
@@ -294,9 +299,11 @@ Partial Public Class frmDash_Team
             Dim lo_Table As DataTable
             lo_Table = clsDataStore.Access.FillStatement(ls_Sql)
             If lo_Table.Rows.Count > 0 Then
-                If lo_Table.Rows(0).IsNull("Customer") Then
-                    lo_Table.Rows(0).Item("Customer") = "-NONE-"
-                End If
+                For Each ldr_Row As DataRow In lo_Table.Rows
+                    If ldr_Row.IsNull("Customer") Then
+                        ldr_Row.Item("Customer") = "-NONE-"
+                    End If
+                Next
             End If
             Me.ucPieChartQuotation.DataSource = lo_Table
             lo_Table = Nothing
@@ -439,6 +446,7 @@ Partial Public Class frmDash_Team
             ' ShowDialog blocks until the zoom form closes, so the cursor stays as a wait cursor
             ' until then.
             lo_MainForm.ShowDialog()
+            lo_MainForm.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
@@ -458,6 +466,7 @@ Partial Public Class frmDash_Team
             lo_Table = ucPieChartQuotation.DataSource
             lo_MainForm.pDataTable = lo_Table
             lo_MainForm.ShowDialog()
+            lo_MainForm.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try

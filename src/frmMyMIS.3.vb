@@ -385,7 +385,7 @@ Partial Public Class frmMyMIS
             If dtpFromDate.Enabled = True And dtpToDate.Enabled = True Then
 
                 If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
-                    objCB.Add("qhDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, Nothing, True)
+                    objCB.Add("qhDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value.Date, Nothing, True)
                 End If
                 If dtpFromDate.Checked = True And dtpToDate.Checked = True Then
                     ' Between passes only the date parts. The one-sided cases below pass the full
@@ -483,7 +483,7 @@ Partial Public Class frmMyMIS
             If dtpFromDate.Enabled = True And dtpToDate.Enabled = True Then
 
                 If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
-                    objCB.Add("qhDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, Nothing, True)
+                    objCB.Add("qhDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value.Date, Nothing, True)
                 End If
                 If dtpFromDate.Checked = True And dtpToDate.Checked = True Then
                     objCB.Add("qhDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value.Date, dtpToDate.Value.Date, True)

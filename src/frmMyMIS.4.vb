@@ -85,13 +85,13 @@ Partial Public Class frmMyMIS
             ' condition is added.
             If dtpFromDate.Enabled And dtpToDate.Enabled Then
                 If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
-                    cbQueryBuilder.Add("qhDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, Nothing, True)
+                    cbQueryBuilder.Add("qhDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value.Date, Nothing, True)
                 End If
 
                 If dtpFromDate.Checked = True And dtpToDate.Checked = True Then
-                    ' The range passes .Date values, which are midnight of each chosen day. The
-                    ' one-sided bounds above and below pass the picker Value unchanged, time of
-                    ' day included.
+                    ' The range passes .Date values, which are midnight of each chosen day, as
+                    ' does the From bound above. The To bound below passes the picker Value
+                    ' unchanged, time of day included.
                     cbQueryBuilder.Add("qhDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value.Date, dtpToDate.Value.Date, True)
                 End If
 
@@ -171,7 +171,7 @@ Partial Public Class frmMyMIS
             cbQueryBuilder.BaseQuery = strQuery
             If dtpFromDate.Enabled And dtpToDate.Enabled Then
                 If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
-                    cbQueryBuilder.Add("qhDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, Nothing, True)
+                    cbQueryBuilder.Add("qhDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value.Date, Nothing, True)
                 End If
 
                 If dtpFromDate.Checked = True And dtpToDate.Checked = True Then
@@ -252,7 +252,7 @@ Partial Public Class frmMyMIS
             cbQueryBuilder.BaseQuery = strQuery
             If dtpFromDate.Enabled And dtpToDate.Enabled Then
                 If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
-                    cbQueryBuilder.Add("qhDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, Nothing, True)
+                    cbQueryBuilder.Add("qhDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value.Date, Nothing, True)
                 End If
 
                 If dtpFromDate.Checked = True And dtpToDate.Checked = True Then
@@ -333,7 +333,7 @@ Partial Public Class frmMyMIS
             cbQueryBuilder.BaseQuery = strQuery
             If dtpFromDate.Enabled And dtpToDate.Enabled Then
                 If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
-                    cbQueryBuilder.Add("qhDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, Nothing, True)
+                    cbQueryBuilder.Add("qhDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value.Date, Nothing, True)
                 End If
 
                 If dtpFromDate.Checked = True And dtpToDate.Checked = True Then
@@ -413,7 +413,7 @@ Partial Public Class frmMyMIS
             cbQueryBuilder.BaseQuery = strQuery
             If dtpFromDate.Enabled And dtpToDate.Enabled Then
                 If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
-                    cbQueryBuilder.Add("qhDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, Nothing, True)
+                    cbQueryBuilder.Add("qhDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value.Date, Nothing, True)
                 End If
 
                 If dtpFromDate.Checked = True And dtpToDate.Checked = True Then

@@ -103,10 +103,10 @@ Partial Public Class frmMyMIS
             If dtpFromDate.Enabled = True And dtpToDate.Enabled = True Then
 
                 If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
-                    ' A single bound passes Value with its time of day, while the Between case
-                    ' below passes .Date. For example, a From value of 10:30 is sent as 10:30 here
-                    ' but as midnight when To is also checked.
-                    lc_ConditionBuilder.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, Nothing, True)
+                    ' The From bound passes .Date, as the Between case below does, so a From
+                    ' value of 10:30 is sent as midnight. The To-only bound passes Value with its
+                    ' time of day.
+                    lc_ConditionBuilder.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value.Date, Nothing, True)
                 End If
 
                 If dtpFromDate.Checked = True And dtpToDate.Checked = True Then
@@ -207,7 +207,7 @@ Partial Public Class frmMyMIS
             If dtpFromDate.Enabled = True And dtpToDate.Enabled = True Then
 
                 If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
-                    lc_ConditionBuilder.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, Nothing, True)
+                    lc_ConditionBuilder.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value.Date, Nothing, True)
                 End If
 
                 If dtpFromDate.Checked = True And dtpToDate.Checked = True Then
@@ -310,7 +310,7 @@ Partial Public Class frmMyMIS
 
                 If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
 
-                    lc_ConditionBuilder.Add("eaDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, Nothing, True)
+                    lc_ConditionBuilder.Add("eaDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value.Date, Nothing, True)
                 End If
                 If dtpFromDate.Checked = True And dtpToDate.Checked = True Then
 
@@ -412,7 +412,7 @@ Partial Public Class frmMyMIS
 
             If dtpFromDate.Enabled = True And dtpToDate.Enabled = True Then
                 If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
-                    lc_ConditionBuilder.Add("efDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, Nothing, True)
+                    lc_ConditionBuilder.Add("efDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value.Date, Nothing, True)
                 End If
 
                 If dtpFromDate.Checked = True And dtpToDate.Checked = True Then

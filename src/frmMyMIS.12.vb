@@ -84,11 +84,11 @@ Partial Public Class frmMyMIS
             ' condition is added and every date is counted.
             If (dtpFromDate.Enabled = True) And (dtpToDate.Enabled = True) Then
                 If (dtpFromDate.Checked = True) And (dtpToDate.Checked = False) Then
-                    objclscondbuilder.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, Nothing, True)
+                    objclscondbuilder.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value.Date, Nothing, True)
                 End If
                 If (dtpFromDate.Checked = True) And (dtpToDate.Checked = True) Then
-                    ' BETWEEN is the only date branch that strips the time with .Date. The
-                    ' single-ended branches pass Value with its time of day.
+                    ' BETWEEN and the From-only branch strip the time with .Date. The To-only
+                    ' branch passes Value with its time of day.
                     objclscondbuilder.Add("Enquiry.enqDate", ClsConditionBuilder.ComparisionOperator.BETWEEN, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value.Date, dtpToDate.Value.Date, True)
                 End If
                 If (dtpFromDate.Checked = False) And (dtpToDate.Checked = True) Then
@@ -170,7 +170,7 @@ Partial Public Class frmMyMIS
             If (dtpFromDate.Enabled = True) And (dtpToDate.Enabled = True) Then
                 If (dtpFromDate.Checked = True) And (dtpToDate.Checked = False) Then
                     ' qhDate is not qualified. Only QuotationHeader is meant to supply it.
-                    objclscondbuilder.Add("qhDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value, Nothing, True)
+                    objclscondbuilder.Add("qhDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value.Date, Nothing, True)
                 End If
                 If (dtpFromDate.Checked = True) And (dtpToDate.Checked = True) Then
                     objclscondbuilder.Add("qhDate", ClsConditionBuilder.ComparisionOperator.BETWEEN, ClsConditionBuilder.DataType.DateType, dtpFromDate.Value.Date, dtpToDate.Value.Date, True)

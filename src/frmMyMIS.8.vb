@@ -211,6 +211,7 @@ Partial Public Class frmMyMIS
                 lo_Form.pDataTable = Me.odt_Table
                 lo_Form.LoadByTag = ls_ZoomTag
                 lo_Form.ShowDialog()
+                lo_Form.Dispose()
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")

@@ -69,6 +69,7 @@ Partial Public Class frmMyMIS
       l_frmMISZoom.pDataTable = ldt_Datasource
       l_frmMISZoom.LoadByTag = ls_LoadByTag
       l_frmMISZoom.ShowDialog()
+      l_frmMISZoom.Dispose()
     Catch ex As Exception
       MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
     End Try
@@ -363,6 +364,7 @@ Partial Public Class frmMyMIS
               wp_SetFilterTitle()
 
             End If
+            l_frmSetTitleMy.Dispose()
             l_frmSetTitleMy = Nothing
           Case "Team"
             Dim l_frmSetTitleTeam As New frmSetTitleTeam
@@ -382,6 +384,7 @@ Partial Public Class frmMyMIS
               wp_SetTitle()
               wp_SetFilterTitle()
             End If
+            l_frmSetTitleTeam.Dispose()
             l_frmSetTitleTeam = Nothing
           Case "Coordinator"
             Dim l_frmSetTitleCoordinator As New frmSetTitleCoordinator
@@ -402,6 +405,7 @@ Partial Public Class frmMyMIS
               wp_SetTitle()
               wp_SetFilterTitle()
             End If
+            l_frmSetTitleCoordinator.Dispose()
             l_frmSetTitleCoordinator = Nothing
           Case "Adhoc"
             Dim l_frmSetTitleAdhoc As New frmSetTitleAdhoc
@@ -421,6 +425,7 @@ Partial Public Class frmMyMIS
               wp_SetTitle()
               wp_SetFilterTitle()
             End If
+            l_frmSetTitleAdhoc.Dispose()
             l_frmSetTitleAdhoc = Nothing
           Case "Organization"
             Dim l_frmSetTitleOrganization As New frmSetTitleOrganization
@@ -441,6 +446,7 @@ Partial Public Class frmMyMIS
               wp_SetTitle()
               wp_SetFilterTitle()
             End If
+            l_frmSetTitleOrganization.Dispose()
             l_frmSetTitleOrganization = Nothing
         End Select
       Else
@@ -462,6 +468,7 @@ Partial Public Class frmMyMIS
               wp_SetTitle()
               wp_SetFilterTitle()
             End If
+            l_frmSetTitleOrganization_others.Dispose()
             l_frmSetTitleOrganization_others = Nothing
         End Select
       End If

@@ -291,6 +291,27 @@ Public Class DashboardTests
     End Sub
 
     <Fact>
+    Public Sub MIS_FromDateAlone_CountsTheQuotationsOfTheFromDay()
+        AddQuotation(Tag())
+        Dim lo_Form = ReportsHelpers.OpenByMenu("mnuOrgMIS", "objfrmMyMIS_Org")
+        Try
+            ' From checked at noon today, To unchecked: today's quotations (dated without a time) are counted
+            Dim lo_From = RpCtl(Of DateTimePicker)(lo_Form, "dtpFromDate"), lo_To = RpCtl(Of DateTimePicker)(lo_Form, "dtpToDate")
+            Ui.Run(Sub()
+                       lo_From.Checked = True
+                       lo_From.Value = Today.AddHours(12)
+                       lo_To.Checked = False
+                   End Sub)
+            Dim lo_Tree = RpCtl(Of TreeView)(lo_Form, "tvMIS")
+            Assert.Empty(Ui.Run(Sub() lo_Tree.SelectedNode = lo_Tree.Nodes.Find("1001", True).First(), DialogResult.OK))
+            Dim ll_Quotes = CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(*) FROM QuotationHeader WHERE qhDate >= @f", {P("@f", Today)}))
+            Assert.Equal(CStr(ll_Quotes), RpCtl(Of TextBox)(lo_Form, "txtCount").Text)
+        Finally
+            Ui.Run(Sub() lo_Form.Close())
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DrillDownGrid_ExportsToAnExcelFile()
         Session.Login()
         NoTempFolder()

@@ -113,4 +113,34 @@ Public Class ReportsTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub SmartReport_MoreFolder_ShowsNoError()
+        Dim lo_Form = OpenByMenu("mnuOrgReport", "ObjFrmReports")
+        Try
+            Assert.Empty(SelectNode(lo_Form, "tvReports", "17"))
+        Finally
+            Ui.Run(Sub() lo_Form.Close())
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MonthlyReport_CountsALeadWonThisMonth_MadeInAnEarlierMonth()
+        clsDataStore.Access.InsertStatement("INSERT INTO Enquiry (enqName, empID, enqDate, enqAmount, enqStatus_syscID, enqStatusDate, enqBookedAmount) VALUES (@n, 1, @d, 10, 1, @s, 10)",
+            {New SqlClient.SqlParameter("@n", NewName("Won")), New SqlClient.SqlParameter("@d", Today.AddYears(-1)), New SqlClient.SqlParameter("@s", Today)})
+        Dim lo_Form = OpenByMenu("mnuOrgMonthlyReport", "objfrmMonthlyReport_Org")
+        Try
+            Ui.Run(Sub()
+                       RpCtl(Of DateTimePicker)(lo_Form, "dtpFromMonth").Value = Today
+                       RpCtl(Of DateTimePicker)(lo_Form, "dtpToMonth").Value = Today
+                   End Sub, DialogResult.OK)
+            Assert.Empty(Ui.Run(Sub() Click(lo_Form, "btnShow"), DialogResult.OK))
+            Dim ll_Won = CLng(clsDataStore.Access.GetSingleValue("SELECT COUNT(*) FROM Enquiry WHERE enqStatus_syscID = 1 AND enqStatusDate BETWEEN @f AND @t",
+                {New SqlClient.SqlParameter("@f", New Date(Today.Year, Today.Month, 1)), New SqlClient.SqlParameter("@t", New Date(Today.Year, Today.Month, Date.DaysInMonth(Today.Year, Today.Month)))}))
+            Dim lo_Row = RpCtl(Of DataGridView)(lo_Form, "ugMonthlyReport").Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("Month").Value) = Format(Today, "MMM yy"))
+            Assert.Equal(ll_Won, CLng(lo_Row.Cells("Won Count").Value))
+        Finally
+            Ui.Run(Sub() lo_Form.Close())
+        End Try
+    End Sub
+
 End Class

@@ -29,6 +29,25 @@ Public Class WizardTests
     End Sub
 
     <Fact>
+    Public Sub Wizard_Finish_ALeaderNamedOverFiftyCharacters_OwnsTheTeam()
+        Session.Login()
+        Dim ls_Tag = Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim ls_Long = "Ann" & ls_Tag & " " & New String("x"c, 60)
+        Dim lo_Wizard As New frmWizard
+        lo_Wizard.Show()
+        Ctl(Of TextBox)(lo_Wizard, "txtLoginName").Text = "admin"
+        Ctl(Of TextBox)(lo_Wizard, "txtPassword").Text = "admin"
+        Ctl(Of TextBox)(lo_Wizard, "txtReEnterPassword").Text = "admin"
+        Ctl(Of TextBox)(lo_Wizard, "txtEmployee").Text = ls_Long & vbNewLine & "Bob" & ls_Tag
+        Ctl(Of RadioButton)(lo_Wizard, "rbTeam").Checked = True
+        Ctl(Of ComboBox)(lo_Wizard, "cboTM").SelectedIndex = 0
+        Ctl(Of TextBox)(lo_Wizard, "txtTeam").Text = "Team " & ls_Tag
+        Assert.Empty(Ui.Run(Sub() Press(lo_Wizard, "btnFinish"), DialogResult.OK))
+        ' The stored name keeps 50 characters; the team is still made, with the long-named leader as its owner.
+        Assert.Equal(ls_Long.Substring(0, 50), CStr(clsDataStore.Access.GetSingleValue("SELECT empName FROM Employee WHERE empID = (SELECT empID FROM Team WHERE tName = 'Team " & ls_Tag & "')")))
+    End Sub
+
+    <Fact>
     Public Sub Wizard_LoginPage_RefusesABlankNameAndAMismatch()
         Session.Login()
         Dim lo_Wizard As New frmWizard

@@ -444,12 +444,12 @@ Partial Public Class frmCustomer
                 ' Edition 5 joins Team for the team name. Both queries must return the same 14
                 ' columns in the same order, because wp_AddTableStyles styles them by index.
                 ls_SQL = " SELECT cusID,cusName,cusContactPerson,cusAddress,cusEmail,cusWebsite,cusTelNo, " & _
-                    "cusMobileNo,usrcName AS [Customer Type],usrcName AS [Region],cusFaxNo,cusRemarks,cusIsActive, Team.tName " & _
-                          " FROM (Customer LEFT JOIN usrChild AS usr ON Customer.cusRegion_usrcID = usr.usrcID) LEFT JOIN Team ON Team.tID=Customer.tID"
+                    "cusMobileNo,typ.usrcName AS [Customer Type],usr.usrcName AS [Region],cusFaxNo,cusRemarks,cusIsActive, Team.tName " & _
+                          " FROM ((Customer LEFT JOIN usrChild AS usr ON Customer.cusRegion_usrcID = usr.usrcID) LEFT JOIN usrChild AS typ ON Customer.cusType_usrcID = typ.usrcID) LEFT JOIN Team ON Team.tID=Customer.tID"
             Else
                 ls_SQL = " SELECT cusID,cusName,cusContactPerson,cusAddress,cusEmail,cusWebsite,cusTelNo, " & _
-                    "cusMobileNo,usrcName AS [Customer Type],usrcName AS [Region],cusFaxNo,cusRemarks,cusIsActive, '' AS Team " & _
-                " FROM Customer LEFT JOIN usrChild AS usr ON Customer.cusRegion_usrcID = usr.usrcID"
+                    "cusMobileNo,typ.usrcName AS [Customer Type],usr.usrcName AS [Region],cusFaxNo,cusRemarks,cusIsActive, '' AS Team " & _
+                " FROM (Customer LEFT JOIN usrChild AS usr ON Customer.cusRegion_usrcID = usr.usrcID) LEFT JOIN usrChild AS typ ON Customer.cusType_usrcID = typ.usrcID"
             End If
             lo_WhereBuilder.BaseQuery = ls_SQL
 

@@ -210,7 +210,7 @@ Partial Public Class frmEnquiryHistory
                     ElseIf idVal = 4 Then
                         ' Lead type (code 4) is compared as text. The other categories are
                         ' compared as numbers.
-                        conditionBuilder.Add("Enquiry.enqType_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.StringType, cboSearchValue.SelectedValue, Nothing, True)
+                        conditionBuilder.Add("Enquiry.enqType_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, cboSearchValue.SelectedValue, Nothing, True)
                     ElseIf idVal = 5 Then
                         conditionBuilder.Add("Enquiry.enqSource_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, cboSearchValue.SelectedValue, Nothing, True)
                     ElseIf idVal = 6 Then

@@ -382,7 +382,7 @@ Partial Public Class frmFollowUp
                         Case 4
                             ' The lead type is compared as a string, while the other combo filters
                             ' compare numerically.
-                            objConditionBuilder.Add("Enquiry.enqType_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.StringType, cboSearchValue.SelectedValue, Nothing, True)
+                            objConditionBuilder.Add("Enquiry.enqType_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, cboSearchValue.SelectedValue, Nothing, True)
                         Case 5
                             objConditionBuilder.Add("Enquiry.enqSource_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, cboSearchValue.SelectedValue, Nothing, True)
 

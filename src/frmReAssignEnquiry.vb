@@ -1888,7 +1888,7 @@ Public Class frmReAssignEnquiry
                             Case 6
                                 CB.Add("Enquiry.enqStage_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, cboSearchValue.SelectedValue, Nothing, True)
                             Case 7
-                                CB.Add("Enquiry.enqType_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.StringType, cboSearchValue.SelectedValue, Nothing, True)
+                                CB.Add("Enquiry.enqType_usrcID", ClsConditionBuilder.ComparisionOperator.Equals, ClsConditionBuilder.DataType.NumericType, cboSearchValue.SelectedValue, Nothing, True)
                         End Select
 
                     End If

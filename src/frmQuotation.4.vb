@@ -6,6 +6,7 @@ Imports Infragistics.Documents.Excel
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinToolbars
 Imports Microsoft.Office.Interop
+Imports System.Globalization
 Imports System.Data.SqlClient
 
 Partial Public Class frmQuotation
@@ -133,11 +134,11 @@ Partial Public Class frmQuotation
             Ao_Trans.BeginTransaction()
             Ao_Trans.UpdateStatement(" UPDATE QuotationHeader SET " & _
                                     "qhNo=" & wl_Quot_No & ",qhDate=" & wdt_Value & "," & _
-                                    "cusID =" & wl_cusID & " ,qhGrossAmount=" & wd_GrossTotal & "," & _
-                                    "qhTaxAmount=" & wd_TaxAmount & ",qhNetAmount=" & wd_BilledAmount & " ," & _
+                                    "cusID =" & wl_cusID & " ,qhGrossAmount=" & wd_GrossTotal.ToString(CultureInfo.InvariantCulture) & "," & _
+                                    "qhTaxAmount=" & wd_TaxAmount.ToString(CultureInfo.InvariantCulture) & ",qhNetAmount=" & wd_BilledAmount.ToString(CultureInfo.InvariantCulture) & " ," & _
                                     "qhName='" & ws_CusName & "',qhAddress='" & ws_Address & "', qhType_usrcID=" & wl_qhType & "," & _
                                      " qhContactPerson='" & ws_Cont & "',qhDescription='" & ws_qhRemark & "',qhDescriptionThankyou='" & ws_ThankYou & "'," & _
-                                     " enqID=" & wl_LeadID & ",qhRounding=" & wd_Rounding & ", tcID=" & wl_tcID & ", qhTaxNo= '" & ws_TaxNo & "'," & _
+                                     " enqID=" & wl_LeadID & ",qhRounding=" & wd_Rounding.ToString(CultureInfo.InvariantCulture) & ", tcID=" & wl_tcID & ", qhTaxNo= '" & ws_TaxNo & "'," & _
                                      " tID=" & wl_Team & " " & _
                                   " WHERE qhID = " & wl_qhID)
 
@@ -155,18 +156,18 @@ Partial Public Class frmQuotation
                         If wo_Rst.Item("qdID") = 0 Then
                             wl_qdID = Ao_Trans.InsertStatement(" INSERT INTO QuotationDetails(qhID,prodID,bndID,qdModel,qdQty, qdUnit, qdRate,qdAmount,qdDiscountPercentage,qdDiscountAmount,qdDescription) " & _
                                                                 "VALUES(" & wl_qhID & "," & wo_Rst.Item("prodID") & "," & wo_Rst.Item("bndID") & "," & _
-                                                                " '" & wo_Rst.Item("qdModel").ToString().Replace("'", "''") & "'," & wo_Rst.Item("qdQty") & ", '" & wo_Rst.Item("qdUnit").ToString().Replace("'", "''") & "'," & wo_Rst.Item("qdRate") & "," & wo_Rst.Item("qdAmount") & "," & _
-                                                                " " & wo_Rst.Item("qdDiscountPercentage") & "," & wo_Rst.Item("qdDiscountAmount") & ",'" & ws_qdDescription & "')")
+                                                                " '" & wo_Rst.Item("qdModel").ToString().Replace("'", "''") & "'," & Convert.ToString(wo_Rst.Item("qdQty"), CultureInfo.InvariantCulture) & ", '" & wo_Rst.Item("qdUnit").ToString().Replace("'", "''") & "'," & Convert.ToString(wo_Rst.Item("qdRate"), CultureInfo.InvariantCulture) & "," & Convert.ToString(wo_Rst.Item("qdAmount"), CultureInfo.InvariantCulture) & "," & _
+                                                                " " & Convert.ToString(wo_Rst.Item("qdDiscountPercentage"), CultureInfo.InvariantCulture) & "," & Convert.ToString(wo_Rst.Item("qdDiscountAmount"), CultureInfo.InvariantCulture) & ",'" & ws_qdDescription & "')")
                         ElseIf wo_Rst.Item("qdID") > 0 Then
                             Ao_Trans.UpdateStatement(" UPDATE QuotationDetails SET" & _
                                                      " qhID = " & wl_qhID & "," & _
                                                      " prodID = " & wo_Rst.Item("prodID") & "," & _
                                                      " bndID = " & wo_Rst.Item("bndID") & "," & _
                                                      " qdModel = '" & wo_Rst.Item("qdModel").ToString().Replace("'", "''") & "'," & _
-                                                     " qdQty=" & wo_Rst.Item("qdQty") & ", qdUnit='" & wo_Rst.Item("qdUnit").ToString().Replace("'", "''") & "',qdRate=" & wo_Rst.Item("qdRate") & "," & _
-                                                     " qdAmount =" & wo_Rst.Item("qdAmount") & "," & _
-                                                     " qdDiscountPercentage =" & wo_Rst.Item("qdDiscountPercentage") & "," & _
-                                                     " qdDiscountAmount =" & wo_Rst.Item("qdDiscountAmount") & "," & _
+                                                     " qdQty=" & Convert.ToString(wo_Rst.Item("qdQty"), CultureInfo.InvariantCulture) & ", qdUnit='" & wo_Rst.Item("qdUnit").ToString().Replace("'", "''") & "',qdRate=" & Convert.ToString(wo_Rst.Item("qdRate"), CultureInfo.InvariantCulture) & "," & _
+                                                     " qdAmount =" & Convert.ToString(wo_Rst.Item("qdAmount"), CultureInfo.InvariantCulture) & "," & _
+                                                     " qdDiscountPercentage =" & Convert.ToString(wo_Rst.Item("qdDiscountPercentage"), CultureInfo.InvariantCulture) & "," & _
+                                                     " qdDiscountAmount =" & Convert.ToString(wo_Rst.Item("qdDiscountAmount"), CultureInfo.InvariantCulture) & "," & _
                                                      " qdDescription ='" & ws_qdDescription & "'" & _
                                                      " WHERE qdID = " & wo_Rst.Item("qdID") & " ")
                         End If
@@ -205,12 +206,12 @@ Partial Public Class frmQuotation
                         If wr_Row.Item("qtaxID") = 0 Then
                             wl_qtaxID = Ao_Trans.InsertStatement("INSERT INTO QuotationTax (qhID,taxID,qtaxTaxableItem,qtaxTaxableAmount,qtaxPercentage,qtaxAmount)" & _
                                 " VALUES (" & wl_qhID & "," & wr_Row("taxID") & ",'" & wr_Row("qtaxTaxableItem").ToString().Replace("'", "''") & "'," & " " &
-                                                wr_Row("qtaxTaxableAmount") & "," & wr_Row("qtaxPercentage") & "," &
-                                                wr_Row("qtaxAmount") & ")")
+                                                Convert.ToString(wr_Row("qtaxTaxableAmount"), CultureInfo.InvariantCulture) & "," & Convert.ToString(wr_Row("qtaxPercentage"), CultureInfo.InvariantCulture) & "," &
+                                                Convert.ToString(wr_Row("qtaxAmount"), CultureInfo.InvariantCulture) & ")")
                         ElseIf wr_Row.Item("qtaxID") > 0 Then
                             Ao_Trans.UpdateStatement("UPDATE QuotationTax SET qhID = " & wl_qhID & ",taxid=" & wr_Row("taxid") & _
-                                       ",qtaxTaxableItem='" & wr_Row("qtaxTaxableItem").ToString().Replace("'", "''") & "',qtaxPercentage=" & wr_Row("qtaxPercentage") &
-                                       ",qtaxAmount=" & wr_Row("qtaxAmount") & ",qtaxTaxableAmount=" & wr_Row("qtaxTaxableAmount") & " WHERE qtaxID=" & wr_Row("qtaxID"))
+                                       ",qtaxTaxableItem='" & wr_Row("qtaxTaxableItem").ToString().Replace("'", "''") & "',qtaxPercentage=" & Convert.ToString(wr_Row("qtaxPercentage"), CultureInfo.InvariantCulture) &
+                                       ",qtaxAmount=" & Convert.ToString(wr_Row("qtaxAmount"), CultureInfo.InvariantCulture) & ",qtaxTaxableAmount=" & Convert.ToString(wr_Row("qtaxTaxableAmount"), CultureInfo.InvariantCulture) & " WHERE qtaxID=" & wr_Row("qtaxID"))
                         End If
                     End If
                 End If

@@ -50,6 +50,7 @@ Partial Public Class frmTeam
             FrmTeamMember.OwnerID = cboOwner.SelectedValue
             FrmTeamMember.odt_TeamMembers = odt_TeamMembers
             FrmTeamMember.ShowDialog()
+            FrmTeamMember.Dispose()
             ' The total is recounted only when lg_Edition is 5. Any other value leaves it
             ' untouched.
             If lg_Edition = 5 Then
@@ -205,6 +206,7 @@ Partial Public Class frmTeam
             frmTeamProducts.pTeamProductStaticID = 0   'send 0 for Add Mode
             frmTeamProducts.pTeamProduct = wo_TeamProducts
             frmTeamProducts.ShowDialog()
+            frmTeamProducts.Dispose()
             frmTeamProducts = Nothing
 
         Catch ex As Exception
@@ -231,6 +233,7 @@ Partial Public Class frmTeam
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         Finally
             pProduct = Nothing
+            frmTeamProducts.Dispose()
             frmTeamProducts = Nothing
         End Try
         Cursor = Cursors.Arrow
@@ -347,6 +350,7 @@ Partial Public Class frmTeam
             frmTeamBrands.pTeamBrandStaticID = 0   'send 0 for Add Mode
             frmTeamBrands.pTeamBrand = wo_TeamBrands
             frmTeamBrands.ShowDialog()
+            frmTeamBrands.Dispose()
             frmTeamBrands = Nothing
 
         Catch ex As Exception
@@ -370,6 +374,7 @@ Partial Public Class frmTeam
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         Finally
+            frmTeamBrands.Dispose()
             frmTeamBrands = Nothing
         End Try
         Cursor = Cursors.Arrow

@@ -194,6 +194,7 @@ Partial Public Class frmEmployee
             lf_AdhocTeam.StaticID = 0
             lf_AdhocTeam.odt_TeamName = odt_Team
             lf_AdhocTeam.ShowDialog()
+            lf_AdhocTeam.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
@@ -230,6 +231,7 @@ Partial Public Class frmEmployee
             lf_AdhocEmployee.StaticID = 0
             lf_AdhocEmployee.odt_EmployeeName = odt_Employee
             lf_AdhocEmployee.ShowDialog()
+            lf_AdhocEmployee.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try

@@ -171,6 +171,7 @@ Partial Public Class frmCustomer
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         Finally
             lnew_Row = Nothing
+            go_frmCusContact.Dispose()
             go_frmCusContact = Nothing
         End Try
         Me.Cursor = Cursors.Arrow
@@ -189,6 +190,7 @@ Partial Public Class frmCustomer
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         Finally
+            go_frmCusContact.Dispose()
             go_frmCusContact = Nothing
         End Try
         Me.Cursor = Cursors.Arrow

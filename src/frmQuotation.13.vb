@@ -70,6 +70,7 @@ Partial Public Class frmQuotation
         Try
             Dim lfrm As New frmReverseCalculation
             lfrm.ShowDialog()
+            lfrm.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
@@ -145,6 +146,7 @@ Partial Public Class frmQuotation
                             lfrm = New frmQuotationShowLead
                             lfrm.CallingMenu = CallingMenu
                             lfrm.ShowDialog()
+                            lfrm.Dispose()
                         End If
                 End Select
             End If
@@ -382,6 +384,7 @@ Partial Public Class frmQuotation
                             End If
 
                         End If
+                        lfrm_Myself.Dispose()
                         lfrm_Myself = Nothing
 
                     Case CallingMenuList.Coordinator
@@ -401,6 +404,7 @@ Partial Public Class frmQuotation
                             wp_SetIcon()
                             wp_Fill_QuotationGrid()
                         End If
+                        lfrm_Coordinator.Dispose()
                         lfrm_Coordinator = Nothing
 
                     Case CallingMenuList.Team
@@ -417,6 +421,7 @@ Partial Public Class frmQuotation
                             wp_SetIcon()
                             wp_Fill_QuotationGrid()
                         End If
+                        lfrm_Team.Dispose()
                         lfrm_Team = Nothing
 
                     Case CallingMenuList.Organization
@@ -434,6 +439,7 @@ Partial Public Class frmQuotation
                             wp_SetIcon()
                             wp_Fill_QuotationGrid()
                         End If
+                        lfrm_Organization.Dispose()
                         lfrm_Organization = Nothing
                 End Select
             Else
@@ -451,6 +457,7 @@ Partial Public Class frmQuotation
                         wp_SetIcon()
                         wp_Fill_QuotationGrid()
                     End If
+                    lfrm_Organization.Dispose()
                     lfrm_Organization = Nothing
                 End If
             End If

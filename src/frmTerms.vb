@@ -1186,6 +1186,7 @@ Public Class frmTerms
 
         Finally
 
+            frm_TermsDetails.Dispose()
             frm_TermsDetails = Nothing
 
         End Try
@@ -1282,6 +1283,7 @@ errExit:
         Finally
 
             ldr_TermsDetail = Nothing
+            frmTermsDetails.Dispose()
             frmTermsDetails = Nothing
 
         End Try

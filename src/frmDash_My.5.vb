@@ -463,6 +463,7 @@ Partial Public Class frmDash_My
             ltbl_dt = ucPieChartLead.DataSource
             lfrm_MisZoom.pDataTable = ltbl_dt
             lfrm_MisZoom.ShowDialog()
+            lfrm_MisZoom.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
@@ -485,6 +486,7 @@ Partial Public Class frmDash_My
             ltbl_dt = ucPieChartQuotations.DataSource
             lfrm_MisZoom.pDataTable = ltbl_dt
             lfrm_MisZoom.ShowDialog()
+            lfrm_MisZoom.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try

@@ -236,6 +236,7 @@ Partial Public Class frmDash_My_Pro
             lfrmZoom.pDataTable = ldtSource
 
             lfrmZoom.ShowDialog()
+            lfrmZoom.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "QuotationTracker")
         End Try
@@ -257,6 +258,7 @@ Partial Public Class frmDash_My_Pro
             lfrmZoom.pDataTable = ldtSource
 
             lfrmZoom.ShowDialog()
+            lfrmZoom.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "QuotationTracker")
         End Try

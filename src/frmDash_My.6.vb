@@ -435,6 +435,7 @@ Partial Public Class frmDash_My
             lo_Datatable = ucPcClosure.DataSource
             lo_form.pDataTable = lo_Datatable
             lo_form.ShowDialog()
+            lo_form.Dispose()
 
 
         Catch ex As Exception
@@ -548,11 +549,13 @@ Partial Public Class frmDash_My
 
             Dim ldt_table As DataTable = clsDataStore.Access.FillStatement(ls_query)
             ' The LEFT JOIN to Product leaves the name NULL when a line's product has no match.
-            ' Such lines group into one row, which gets a caption here when it comes back first.
+            ' Such lines group into one row, which gets a caption here in any position.
             If ldt_table.Rows.Count > 0 Then
-                If ldt_table.Rows(0).IsNull("Product") Then
-                    ldt_table.Rows(0)("Product") = " - No-Product - "
-                End If
+                For Each ldr_Row As DataRow In ldt_table.Rows
+                    If ldr_Row.IsNull("Product") Then
+                        ldr_Row("Product") = " - No-Product - "
+                    End If
+                Next
             End If
 
             ucPieChartLead.DataSource = ldt_table

@@ -166,13 +166,15 @@ Partial Public Class frmDash_My
             ' clause. Adding it to BaseQuery instead would place the condition after GROUP BY.
             sSql += " GROUP BY usrChild.usrcName"
             Dim dt As DataTable = clsDataStore.Access.FillStatement(sSql)
-            ' An empty month returns no rows. Without this guard, Rows(0) would throw.
+            ' An empty month returns no rows, and the chart gets the empty table.
             If dt.Rows.Count > 0 Then
-                ' Only the first row is checked for the null group. A null name in any other row
-                ' keeps its null label.
-                If dt.Rows(0).IsNull("Lead Type") Then
-                    dt.Rows(0)("Lead Type") = " - No-Lead-Type - "
-                End If
+                ' Every row is checked for the null group, so a null name in any row gets the
+                ' label.
+                For Each ldr_Row As DataRow In dt.Rows
+                    If ldr_Row.IsNull("Lead Type") Then
+                        ldr_Row("Lead Type") = " - No-Lead-Type - "
+                    End If
+                Next
             End If
             Me.ucPieChartLead.DataSource = dt
             dt = Nothing
@@ -211,10 +213,12 @@ Partial Public Class frmDash_My
             sSql += " GROUP BY usrChild.usrcName"
             Dim dt As DataTable = clsDataStore.Access.FillStatement(sSql)
             If dt.Rows.Count > 0 Then
-                ' Only the first row is checked, as in the lead type chart.
-                If dt.Rows(0).IsNull("Region") Then
-                    dt.Rows(0)("Region") = " - No-Region - "
-                End If
+                ' Every row is checked, as in the lead type chart.
+                For Each ldr_Row As DataRow In dt.Rows
+                    If ldr_Row.IsNull("Region") Then
+                        ldr_Row("Region") = " - No-Region - "
+                    End If
+                Next
             End If
             Me.ucPieChartLead.DataSource = dt
             dt = Nothing
@@ -250,9 +254,11 @@ Partial Public Class frmDash_My
             sSql += " GROUP BY usrChild.usrcName"
             Dim dt As DataTable = clsDataStore.Access.FillStatement(sSql)
             If dt.Rows.Count > 0 Then
-                If dt.Rows(0).IsNull("Source") Then
-                    dt.Rows(0)("Source") = " - No-Source - "
-                End If
+                For Each ldr_Row As DataRow In dt.Rows
+                    If ldr_Row.IsNull("Source") Then
+                        ldr_Row("Source") = " - No-Source - "
+                    End If
+                Next
             End If
             Me.ucPieChartLead.DataSource = dt
             dt = Nothing
@@ -288,9 +294,11 @@ Partial Public Class frmDash_My
             sSql += " GROUP BY usrChild.usrcName"
             Dim dt As DataTable = clsDataStore.Access.FillStatement(sSql)
             If dt.Rows.Count > 0 Then
-                If dt.Rows(0).IsNull("Priority") Then
-                    dt.Rows(0)("Priority") = " - No-Priority - "
-                End If
+                For Each ldr_Row As DataRow In dt.Rows
+                    If ldr_Row.IsNull("Priority") Then
+                        ldr_Row("Priority") = " - No-Priority - "
+                    End If
+                Next
             End If
             Me.ucPieChartLead.DataSource = dt
             dt = Nothing
@@ -327,9 +335,11 @@ Partial Public Class frmDash_My
             sSql += " GROUP BY usrChild.usrcName"
             Dim dt As DataTable = clsDataStore.Access.FillStatement(sSql)
             If dt.Rows.Count > 0 Then
-                If dt.Rows(0).IsNull("Stage") Then
-                    dt.Rows(0)("Stage") = " - No-Stage - "
-                End If
+                For Each ldr_Row As DataRow In dt.Rows
+                    If ldr_Row.IsNull("Stage") Then
+                        ldr_Row("Stage") = " - No-Stage - "
+                    End If
+                Next
             End If
             Me.ucPieChartLead.DataSource = dt
             dt = Nothing
@@ -369,9 +379,11 @@ Partial Public Class frmDash_My
             sSql += " GROUP BY usrChild.usrcName"
             Dim dt As DataTable = clsDataStore.Access.FillStatement(sSql)
             If dt.Rows.Count > 0 Then
-                If dt.Rows(0).IsNull("Follow-up Type") Then
-                    dt.Rows(0)("Follow-up Type") = " - No-Follow-up-Type - "
-                End If
+                For Each ldr_Row As DataRow In dt.Rows
+                    If ldr_Row.IsNull("Follow-up Type") Then
+                        ldr_Row("Follow-up Type") = " - No-Follow-up-Type - "
+                    End If
+                Next
             End If
             Me.ucPieChartQuotations.DataSource = dt
             dt = Nothing
@@ -412,9 +424,11 @@ Partial Public Class frmDash_My
             If dt.Rows.Count > 0 Then
                 ' Given the syscID filter, a null here can only come from a matched status row
                 ' whose name is null.
-                If dt.Rows(0).IsNull("Status") Then
-                    dt.Rows(0)("Status") = " - No-Status - "
-                End If
+                For Each ldr_Row As DataRow In dt.Rows
+                    If ldr_Row.IsNull("Status") Then
+                        ldr_Row("Status") = " - No-Status - "
+                    End If
+                Next
             End If
             ' Closure, Won, Lost and Cancel all share ucPcClosure; each call replaces the previous
             ' data source.
@@ -455,10 +469,12 @@ Partial Public Class frmDash_My
             sSql += " GROUP BY usrChild.usrcName"
             Dim dt As DataTable = clsDataStore.Access.FillStatement(sSql)
             If dt.Rows.Count > 0 Then
-                ' Only the first row is checked for the null reason group.
-                If dt.Rows(0).IsNull("Won Reason") Then
-                    dt.Rows(0)("Won Reason") = " - No-Won-Reason - "
-                End If
+                ' Every row is checked for the null reason group.
+                For Each ldr_Row As DataRow In dt.Rows
+                    If ldr_Row.IsNull("Won Reason") Then
+                        ldr_Row("Won Reason") = " - No-Won-Reason - "
+                    End If
+                Next
             End If
             Me.ucPcClosure.DataSource = dt
             dt = Nothing

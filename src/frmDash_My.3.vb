@@ -49,11 +49,13 @@ Partial Public Class frmDash_My
             dt = clsDataStore.Access.FillStatement(sql)
 
             If dt.Rows.Count > 0 Then
-                ' Only row 0 is relabelled. A null reason in any other row of the grouped
-                ' result stays null in the chart.
-                If dt.Rows(0).IsNull("Lost Reason") Then
-                    dt.Rows(0)("Lost Reason") = " - No-Lost-Reason - "
-                End If
+                ' Every row is checked, so a null reason in any row of the grouped result is
+                ' relabelled.
+                For Each ldr_Row As DataRow In dt.Rows
+                    If ldr_Row.IsNull("Lost Reason") Then
+                        ldr_Row("Lost Reason") = " - No-Lost-Reason - "
+                    End If
+                Next
             End If
 
             ' The table is bound before the local reference is cleared, so setting dt to
@@ -104,9 +106,11 @@ Partial Public Class frmDash_My
             dt = clsDataStore.Access.FillStatement(sql)
 
             If dt.Rows.Count > 0 Then
-                If dt.Rows(0).IsNull("Cancel Reason") Then
-                    dt.Rows(0)("Cancel Reason") = " - No-Cancel-Reason - "
-                End If
+                For Each ldr_Row As DataRow In dt.Rows
+                    If ldr_Row.IsNull("Cancel Reason") Then
+                        ldr_Row("Cancel Reason") = " - No-Cancel-Reason - "
+                    End If
+                Next
             End If
 
             ucPcClosure.DataSource = dt
@@ -435,7 +439,7 @@ Partial Public Class frmDash_My
 
             Dim sql As String
             ' The LEFT JOIN keeps quotations with no type; they are grouped under a null name,
-            ' which becomes "-NONE-" only if it lands in row 0.
+            ' which becomes "-NONE-" in whatever row it lands.
             sql = " SELECT usrChild.usrcName AS [Quotation Type]," & _
                   "Count(QuotationHeader.qhID) AS [Count], 0.01 AS [%] " & _
                   "FROM QuotationHeader LEFT JOIN usrChild ON QuotationHeader.qhType_usrcID = usrChild.usrcID" & _
@@ -452,11 +456,13 @@ Partial Public Class frmDash_My
             Dim Dt As DataTable = clsDataStore.Access.FillStatement(sql)
 
             If Dt.Rows.Count > 0 Then
-                If Dt.Rows(0).IsNull("Quotation Type") Then
-                    ' "-NONE-" is only a display label on the bound table; the database row is
-                    ' not changed.
-                    Dt.Rows(0)("Quotation Type") = "-NONE-"
-                End If
+                For Each ldr_Row As DataRow In Dt.Rows
+                    If ldr_Row.IsNull("Quotation Type") Then
+                        ' "-NONE-" is only a display label on the bound table; the database row is
+                        ' not changed.
+                        ldr_Row("Quotation Type") = "-NONE-"
+                    End If
+                Next
             End If
 
             ucPieChartQuotations.DataSource = Dt
@@ -499,9 +505,11 @@ Partial Public Class frmDash_My
             Dim Dt As DataTable = clsDataStore.Access.FillStatement(sql)
 
             If Dt.Rows.Count > 0 Then
-                If Dt.Rows(0).IsNull("Product") Then
-                    Dt.Rows(0)("Product") = "-NONE-"
-                End If
+                For Each ldr_Row As DataRow In Dt.Rows
+                    If ldr_Row.IsNull("Product") Then
+                        ldr_Row("Product") = "-NONE-"
+                    End If
+                Next
             End If
 
             ucPieChartProducts.DataSource = Dt
@@ -545,9 +553,11 @@ Partial Public Class frmDash_My
             Dim Dt As DataTable = clsDataStore.Access.FillStatement(sql)
 
             If Dt.Rows.Count > 0 Then
-                If Dt.Rows(0).IsNull("Brand") Then
-                    Dt.Rows(0)("Brand") = "-NONE-"
-                End If
+                For Each ldr_Row As DataRow In Dt.Rows
+                    If ldr_Row.IsNull("Brand") Then
+                        ldr_Row("Brand") = "-NONE-"
+                    End If
+                Next
             End If
 
             ucPieChartQuotations.DataSource = Dt
@@ -590,9 +600,11 @@ Partial Public Class frmDash_My
             Dim Dt As DataTable = clsDataStore.Access.FillStatement(sql)
 
             If Dt.Rows.Count > 0 Then
-                If Dt.Rows(0).IsNull("Customer") Then
-                    Dt.Rows(0)("Customer") = "-NONE-"
-                End If
+                For Each ldr_Row As DataRow In Dt.Rows
+                    If ldr_Row.IsNull("Customer") Then
+                        ldr_Row("Customer") = "-NONE-"
+                    End If
+                Next
             End If
 
             ucPieChartQuotations.DataSource = Dt

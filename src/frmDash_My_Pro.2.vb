@@ -137,11 +137,13 @@ Partial Public Class frmDash_My_Pro
 
             ' An empty result skips the relabel and gives the chart an empty table.
             If wlDTProducts.Rows.Count > 0 Then
-                ' Only the first row is checked. If its name is NULL, it gets a readable label for
+                ' Every row is checked. If its name is NULL, it gets a readable label for
                 ' the chart legend.
-                If wlDTProducts.Rows(0).IsNull("Lead Type") Then
-                    wlDTProducts.Rows(0)("Lead Type") = " - No-Lead-Type - "
-                End If
+                For Each ldr_Row As DataRow In wlDTProducts.Rows
+                    If ldr_Row.IsNull("Lead Type") Then
+                        ldr_Row("Lead Type") = " - No-Lead-Type - "
+                    End If
+                Next
             End If
             ucPieChartProducts.DataSource = wlDTProducts
             ' This only clears the local reference. The chart still holds the table as its data
@@ -181,11 +183,13 @@ Partial Public Class frmDash_My_Pro
             wlstr += " GROUP BY usrChild.usrcName"
 
             wlDTProducts = clsDataStore.Access.FillStatement(wlstr)
-            ' The first row gets a readable label only when its region name is NULL.
+            ' Any row gets a readable label when its region name is NULL.
             If wlDTProducts.Rows.Count > 0 Then
-                If wlDTProducts.Rows(0).IsNull("Region") Then
-                    wlDTProducts.Rows(0)("Region") = " - No-Region - "
-                End If
+                For Each ldr_Row As DataRow In wlDTProducts.Rows
+                    If ldr_Row.IsNull("Region") Then
+                        ldr_Row("Region") = " - No-Region - "
+                    End If
+                Next
             End If
             ucPieChartProducts.DataSource = wlDTProducts
             wlDTProducts = Nothing

@@ -38,11 +38,13 @@ Partial Public Class frmDash_My_Pro
             lstr_query += " GROUP BY usrChild.usrcName"
             ldt_Result = clsDataStore.Access.FillStatement(lstr_query)
             If ldt_Result.Rows.Count > 0 Then
-                ' Only the first row is checked for a null name. A null group in any other row
-                ' keeps its null label.
-                If ldt_Result.Rows(0).IsNull("Source") = True Then
-                    ldt_Result.Rows(0).Item("Source") = " - No-Source - "
-                End If
+                ' Every row is checked for a null name, so a null group in any row gets the
+                ' label.
+                For Each ldr_Row As DataRow In ldt_Result.Rows
+                    If ldr_Row.IsNull("Source") = True Then
+                        ldr_Row.Item("Source") = " - No-Source - "
+                    End If
+                Next
             End If
             ' Every enquiry pie method binds to this same chart and label, so whichever method
             ' runs last decides what is shown.
@@ -81,9 +83,11 @@ Partial Public Class frmDash_My_Pro
             lstr_query += " GROUP BY usrChild.usrcName"
             ldt_Result = clsDataStore.Access.FillStatement(lstr_query)
             If ldt_Result.Rows.Count > 0 Then
-                If ldt_Result.Rows(0).IsNull("Priority") = True Then
-                    ldt_Result.Rows(0).Item("Priority") = " - No-Priority - "
-                End If
+                For Each ldr_Row As DataRow In ldt_Result.Rows
+                    If ldr_Row.IsNull("Priority") = True Then
+                        ldr_Row.Item("Priority") = " - No-Priority - "
+                    End If
+                Next
 
             End If
             ucPieChartProducts.DataSource = ldt_Result
@@ -118,9 +122,11 @@ Partial Public Class frmDash_My_Pro
             lstr_query += " GROUP BY usrChild.usrcName"
             ldt_Result = clsDataStore.Access.FillStatement(lstr_query)
             If ldt_Result.Rows.Count > 0 Then
-                If ldt_Result.Rows(0).IsNull("Stage") = True Then
-                    ldt_Result.Rows(0).Item("Stage") = " - No-Stage - "
-                End If
+                For Each ldr_Row As DataRow In ldt_Result.Rows
+                    If ldr_Row.IsNull("Stage") = True Then
+                        ldr_Row.Item("Stage") = " - No-Stage - "
+                    End If
+                Next
 
             End If
             ucPieChartProducts.DataSource = ldt_Result
@@ -162,9 +168,11 @@ Partial Public Class frmDash_My_Pro
 
             ldt_Result = clsDataStore.Access.FillStatement(lstr_query)
             If ldt_Result.Rows.Count > 0 Then
-                If ldt_Result.Rows(0).IsNull("Status") = True Then
-                    ldt_Result.Rows(0).Item("Status") = " - No-Status - "
-                End If
+                For Each ldr_Row As DataRow In ldt_Result.Rows
+                    If ldr_Row.IsNull("Status") = True Then
+                        ldr_Row.Item("Status") = " - No-Status - "
+                    End If
+                Next
 
             End If
             ucPcClosure.DataSource = ldt_Result
@@ -199,9 +207,11 @@ Partial Public Class frmDash_My_Pro
             lstr_query += " GROUP BY usrChild.usrcName"
             ldt_Result = clsDataStore.Access.FillStatement(lstr_query)
             If ldt_Result.Rows.Count > 0 Then
-                If ldt_Result.Rows(0).IsNull("Won Reason") = True Then
-                    ldt_Result.Rows(0).Item("Won Reason") = " - No-Won-Reason - "
-                End If
+                For Each ldr_Row As DataRow In ldt_Result.Rows
+                    If ldr_Row.IsNull("Won Reason") = True Then
+                        ldr_Row.Item("Won Reason") = " - No-Won-Reason - "
+                    End If
+                Next
             End If
             ucPieChartProducts.DataSource = ldt_Result
 
@@ -236,9 +246,11 @@ Partial Public Class frmDash_My_Pro
             lstr_query += " GROUP BY usrChild.usrcName"
             ldt_Result = clsDataStore.Access.FillStatement(lstr_query)
             If ldt_Result.Rows.Count > 0 Then
-                If ldt_Result.Rows(0).IsNull("Lost Reason") = True Then
-                    ldt_Result.Rows(0).Item("Lost Reason") = " - No-Lost-Reason - "
-                End If
+                For Each ldr_Row As DataRow In ldt_Result.Rows
+                    If ldr_Row.IsNull("Lost Reason") = True Then
+                        ldr_Row.Item("Lost Reason") = " - No-Lost-Reason - "
+                    End If
+                Next
             End If
             ucPieChartProducts.DataSource = ldt_Result
 
@@ -277,9 +289,11 @@ Partial Public Class frmDash_My_Pro
 
             ldt_Result = clsDataStore.Access.FillStatement(lstr_query)
             If ldt_Result.Rows.Count > 0 Then
-                If ldt_Result.Rows(0).IsNull("Cancel Reason") = True Then
-                    ldt_Result.Rows(0).Item("Cancel Reason") = " - No-Cancel-Reason - "
-                End If
+                For Each ldr_Row As DataRow In ldt_Result.Rows
+                    If ldr_Row.IsNull("Cancel Reason") = True Then
+                        ldr_Row.Item("Cancel Reason") = " - No-Cancel-Reason - "
+                    End If
+                Next
             End If
             ucPieChartProducts.DataSource = ldt_Result
 
@@ -447,11 +461,13 @@ Partial Public Class frmDash_My_Pro
             lstr_query += " GROUP BY usrChild.usrcName"
             ldt_Result = clsDataStore.Access.FillStatement(lstr_query)
             If ldt_Result.Rows.Count > 0 Then
-                If ldt_Result.Rows(0).IsNull("Quotation Type") = True Then
-                    ' A null type in the first row is shown as "-NONE-". This is the same wording
-                    ' the products pie uses.
-                    ldt_Result.Rows(0).Item("Quotation Type") = "-NONE-"
-                End If
+                For Each ldr_Row As DataRow In ldt_Result.Rows
+                    If ldr_Row.IsNull("Quotation Type") = True Then
+                        ' A null type in any row is shown as "-NONE-". This is the same wording
+                        ' the products pie uses.
+                        ldr_Row.Item("Quotation Type") = "-NONE-"
+                    End If
+                Next
             End If
             ucPieChartQuotationType.DataSource = ldt_Result
 
@@ -485,9 +501,11 @@ Partial Public Class frmDash_My_Pro
             lstr_query += " GROUP BY Product.prodName"
             ldt_Result = clsDataStore.Access.FillStatement(lstr_query)
             If ldt_Result.Rows.Count > 0 Then
-                If ldt_Result.Rows(0).IsNull("Product") = True Then
-                    ldt_Result.Rows(0).Item("Product") = "-NONE-"
-                End If
+                For Each ldr_Row As DataRow In ldt_Result.Rows
+                    If ldr_Row.IsNull("Product") = True Then
+                        ldr_Row.Item("Product") = "-NONE-"
+                    End If
+                Next
             End If
             ' This binds to the same chart as the enquiry pies and leaves the label unchanged, so
             ' the label still shows whatever an earlier call set.

@@ -74,16 +74,18 @@ Partial Public Class frmDash_Org_Bas
 
             ldt_Tbl = clsDataStore.Access.FillStatement(ls_SQL)
 
-            ' The row check keeps Rows(0) from throwing on a month with no enquiries. The empty
+            ' The row check skips the relabel on a month with no enquiries. The empty
             ' table is still bound, and the chart's InvalidDataReceived handler then shows "No
             ' Data.".
             If ldt_Tbl.Rows.Count > 0 Then
                 ' The LEFT JOIN keeps enquiries whose ID matches no usrChild row, and they group
-                ' under a null name. Only row 0 is checked, so that group gets the readable label
-                ' only when it comes back first.
-                If ldt_Tbl.Rows(0).IsNull("Lead Type") Then
-                    ldt_Tbl.Rows(0).Item("Lead Type") = " - No-Lead-Type - "
-                End If
+                ' under a null name. Every row is checked, so that group gets the readable label
+                ' in any position.
+                For Each ldr_Row As DataRow In ldt_Tbl.Rows
+                    If ldr_Row.IsNull("Lead Type") Then
+                        ldr_Row.Item("Lead Type") = " - No-Lead-Type - "
+                    End If
+                Next
             End If
 
             ' Binding replaces whatever grouping the chart showed before. The last
@@ -128,9 +130,11 @@ Partial Public Class frmDash_Org_Bas
             ldt_Tbl = clsDataStore.Access.FillStatement(ls_SQL)
 
             If ldt_Tbl.Rows.Count > 0 Then
-                If ldt_Tbl.Rows(0).IsNull("Region") Then
-                    ldt_Tbl.Rows(0).Item("Region") = " - No-Region - "
-                End If
+                For Each ldr_Row As DataRow In ldt_Tbl.Rows
+                    If ldr_Row.IsNull("Region") Then
+                        ldr_Row.Item("Region") = " - No-Region - "
+                    End If
+                Next
             End If
             ucPieChartLead.DataSource = ldt_Tbl
 
@@ -170,9 +174,11 @@ Partial Public Class frmDash_Org_Bas
             ldt_Tbl = clsDataStore.Access.FillStatement(ls_SQL)
 
             If ldt_Tbl.Rows.Count > 0 Then
-                If ldt_Tbl.Rows(0).IsNull("Source") Then
-                    ldt_Tbl.Rows(0).Item("Source") = " - No-Source - "
-                End If
+                For Each ldr_Row As DataRow In ldt_Tbl.Rows
+                    If ldr_Row.IsNull("Source") Then
+                        ldr_Row.Item("Source") = " - No-Source - "
+                    End If
+                Next
             End If
             ucPieChartLead.DataSource = ldt_Tbl
 
@@ -212,9 +218,11 @@ Partial Public Class frmDash_Org_Bas
             ldt_Tbl = clsDataStore.Access.FillStatement(ls_SQL)
 
             If ldt_Tbl.Rows.Count > 0 Then
-                If ldt_Tbl.Rows(0).IsNull("Priority") Then
-                    ldt_Tbl.Rows(0).Item("Priority") = " - No-Priority - "
-                End If
+                For Each ldr_Row As DataRow In ldt_Tbl.Rows
+                    If ldr_Row.IsNull("Priority") Then
+                        ldr_Row.Item("Priority") = " - No-Priority - "
+                    End If
+                Next
             End If
             ucPieChartLead.DataSource = ldt_Tbl
 
@@ -254,9 +262,11 @@ Partial Public Class frmDash_Org_Bas
             ldt_Tbl = clsDataStore.Access.FillStatement(ls_SQL)
 
             If ldt_Tbl.Rows.Count > 0 Then
-                If ldt_Tbl.Rows(0).IsNull("Stage") Then
-                    ldt_Tbl.Rows(0).Item("Stage") = " - No-Stage - "
-                End If
+                For Each ldr_Row As DataRow In ldt_Tbl.Rows
+                    If ldr_Row.IsNull("Stage") Then
+                        ldr_Row.Item("Stage") = " - No-Stage - "
+                    End If
+                Next
             End If
             ucPieChartLead.DataSource = ldt_Tbl
 

@@ -24,9 +24,11 @@ Partial Public Class frmDash_Org_Bas
             Qry = TmpQry & " GROUP BY prod.prodName"
 
             dtCnt = clsDataStore.Access.FillStatement(Qry)
-            ' Only the first row is checked, so only a null Product there is relabelled to " -
-            ' No-Product - "; any other null name is left as is.
-            If dtCnt.Rows.Count > 0 Then If (dtCnt.Rows(0).IsNull("Product")) Then dtCnt.Rows(0)("Product") = " - No-Product - "
+            ' Every row is checked, so a null Product is relabelled to " - No-Product - " in any
+            ' position.
+            For Each ldr_Row As DataRow In dtCnt.Rows
+                If (ldr_Row.IsNull("Product")) Then ldr_Row("Product") = " - No-Product - "
+            Next
 
             ucPieChartLead.DataSource = dtCnt
             dtCnt = Nothing
@@ -63,7 +65,9 @@ Partial Public Class frmDash_Org_Bas
             Qry = TmpQry & " GROUP BY sysChild.syscName"
 
             dtCnt = clsDataStore.Access.FillStatement(Qry)
-            If dtCnt.Rows.Count > 0 Then If (dtCnt.Rows(0).IsNull("Status")) Then dtCnt.Rows(0)("Status") = " - No-Status - "
+            For Each ldr_Row As DataRow In dtCnt.Rows
+                If (ldr_Row.IsNull("Status")) Then ldr_Row("Status") = " - No-Status - "
+            Next
 
             ucPcClosure.DataSource = dtCnt
             dtCnt = Nothing

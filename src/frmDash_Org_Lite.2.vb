@@ -230,11 +230,13 @@ Partial Public Class frmDash_Org_Lite
             Dim lo_Dt As DataTable = clsDataStore.Access.FillStatement(str)
 
             If lo_Dt.Rows.Count > 0 Then
-                ' Enquiry lines whose product has no Product row group under a null name. Only the
-                ' first row is checked and relabelled.
-                If lo_Dt.Rows(0).IsNull("Product") Then
-                    lo_Dt.Rows(0).Item("Product") = " - No-Product - "
-                End If
+                ' Enquiry lines whose product has no Product row group under a null name. Every
+                ' row is checked and relabelled.
+                For Each ldr_Row As DataRow In lo_Dt.Rows
+                    If ldr_Row.IsNull("Product") Then
+                        ldr_Row.Item("Product") = " - No-Product - "
+                    End If
+                Next
             End If
 
             ucPcLeadProducts.DataSource = lo_Dt

@@ -315,11 +315,13 @@ Partial Public Class frmDash_Org_Lite
             Dim dt As DataTable = clsDataStore.Access.FillStatement(sSql)
 
             If dt.Rows.Count > 0 Then
-                ' Only the first row is checked. A null status name there is given a visible label
+                ' Every row is checked. A null status name there is given a visible label
                 ' so its slice is not blank.
-                If dt.Rows(0).IsNull("Status") Then
-                    dt.Rows(0)("Status") = " - No-Status - "
-                End If
+                For Each ldr_Row As DataRow In dt.Rows
+                    If ldr_Row.IsNull("Status") Then
+                        ldr_Row("Status") = " - No-Status - "
+                    End If
+                Next
             End If
 
             ' An empty table is still assigned. The chart then raises InvalidDataReceived, and

@@ -88,11 +88,13 @@ Partial Public Class frmDash_Org_Pro
             ' before it in the SQL.
             mQuery += " GROUP BY prod.prodName"
             dta = clsDataStore.Access.FillStatement(mQuery)
-            ' This guard keeps Rows(0) from throwing when the month has no enquiries. An empty
+            ' This guard skips the relabel when the month has no enquiries. An empty
             ' table is still bound below.
             If dta.Rows.Count > 0 Then
                 'if any null value obtained
-                If dta.Rows(0).IsNull("Product") Then dta.Rows(0)("Product") = " - No-Product - "
+                For Each ldr_Row As DataRow In dta.Rows
+                    If ldr_Row.IsNull("Product") Then ldr_Row("Product") = " - No-Product - "
+                Next
             End If
             ucPieChartProducts.DataSource = dta
             dta = Nothing

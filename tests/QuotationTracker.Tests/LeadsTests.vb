@@ -328,4 +328,47 @@ Public Class LeadsTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub CustomerLink_SearchByName_InEdition7_ShowsTheCustomer()
+        Dim ls_Name = Unique("Seek")
+        Session.Login()
+        Dim ll_cusID As Long = clsDataStore.Access.InsertStatement("INSERT INTO Customer (cusName, cusAddress, cusIsActive) VALUES (@name, 'Main Road', @on)", {P("@name", ls_Name), P("@on", True)})
+        clsDataStore.Access.InsertStatement("INSERT INTO Customer (cusName, cusAddress, cusIsActive) VALUES (@name, 'Main Road', @on)", {P("@name", Unique("Other")), P("@on", True)})
+        Dim lo_Form = OpenLeads("Organization", 7)
+        Dim lo_Found As Object() = Nothing
+        Try
+            Dim lo_Msgs = Ui.Run(Sub() Click(lo_Form, "btnCustOpen"), DialogResult.OK,
+                   Sub(dlg)
+                       DirectCast(Member(dlg, "txtSearchCustomer"), TextBox).Text = ls_Name
+                       dlg.BeginInvoke(New Action(Sub()
+                                                      Invoke(dlg, "btnSearchCus_Click", Nothing, EventArgs.Empty)
+                                                      lo_Found = DirectCast(Member(dlg, "grdCustomer"), DataGridView).Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("cusID").Value).ToArray()
+                                                      dlg.Close()
+                                                  End Sub))
+                   End Sub)
+            Assert.Empty(lo_Msgs)
+            Assert.Equal({ll_cusID}, lo_Found.Select(Function(v) CLng(v)).ToArray())
+        Finally
+            lo_Form.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub OpenLeads_ShowAll_IgnoresATypedLeadNumber()
+        Session.Login()
+        If og_License Is Nothing Then BasCommon.gf_SetLicenseObject()
+        modLogin.lg_Edition = 3
+        Dim lo_Form As New frmEnquiryStatus With {.CallingFrm = "Organization", .MdiParent = BasCommon.ow_Main}
+        Ui.Run(Sub() lo_Form.Show(), DialogResult.OK)
+        Try
+            Dim ll_ID = SavedLead(Unique("All"))
+            DirectCast(Member(lo_Form, "txtSEnqNo"), TextBox).Text = "abc"
+            Assert.Empty(Ui.Run(Sub() Invoke(lo_Form, "btnSearchAllEC_Click", Nothing, EventArgs.Empty), DialogResult.OK))
+            Dim lo_Grid = DirectCast(Member(lo_Form, "grdOpenEnquiry"), DataGridView)
+            Assert.Contains(lo_Grid.Rows.Cast(Of DataGridViewRow)(), Function(r) CLng(r.Cells(0).Value) = ll_ID)
+        Finally
+            lo_Form.Close()
+        End Try
+    End Sub
+
 End Class

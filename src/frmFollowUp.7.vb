@@ -231,8 +231,8 @@ Partial Public Class frmFollowUp
             dt_FollowupLink.Columns().Add().ColumnName = "elID" : dt_FollowupLink.Columns("elID").DataType = System.Type.GetType("System.Int64") : dt_FollowupLink.Columns("elID").DefaultValue = 0
             dt_FollowupLink.Columns().Add().ColumnName = "enqID" : dt_FollowupLink.Columns("enqID").DataType = System.Type.GetType("System.Int64") : dt_FollowupLink.Columns("enqID").DefaultValue = 0
             dt_FollowupLink.Columns().Add().ColumnName = "elDate" : dt_FollowupLink.Columns("elDate").DataType = System.Type.GetType("System.DateTime")
-            dt_FollowupLink.Columns().Add().ColumnName = "elFilePath" : dt_FollowupLink.Columns("elFilePath").DataType = System.Type.GetType("System.String") : dt_FollowupLink.Columns("elFilePath").DefaultValue = 0
-            dt_FollowupLink.Columns().Add().ColumnName = "elFileName" : dt_FollowupLink.Columns("elFileName").DataType = System.Type.GetType("System.String") : dt_FollowupLink.Columns("elFileName").DefaultValue = 0
+            dt_FollowupLink.Columns().Add().ColumnName = "elFilePath" : dt_FollowupLink.Columns("elFilePath").DataType = System.Type.GetType("System.String") : dt_FollowupLink.Columns("elFilePath").DefaultValue = ""
+            dt_FollowupLink.Columns().Add().ColumnName = "elFileName" : dt_FollowupLink.Columns("elFileName").DataType = System.Type.GetType("System.String") : dt_FollowupLink.Columns("elFileName").DefaultValue = ""
             dt_FollowupLink.Columns().Add().ColumnName = "elType_usrcID" : dt_FollowupLink.Columns("elType_usrcID").DataType = System.Type.GetType("System.Int64") : dt_FollowupLink.Columns("elType_usrcID").DefaultValue = 0
             dt_FollowupLink.Columns().Add().ColumnName = "elRemarks" : dt_FollowupLink.Columns("elRemarks").DataType = System.Type.GetType("System.String") : dt_FollowupLink.Columns("elRemarks").DefaultValue = ""
 
@@ -249,7 +249,7 @@ Partial Public Class frmFollowUp
             dt_FollowupFTP.Columns().Add().ColumnName = "efID" : dt_FollowupFTP.Columns("efID").DataType = System.Type.GetType("System.Int64") : dt_FollowupFTP.Columns("efID").DefaultValue = 0
             dt_FollowupFTP.Columns().Add().ColumnName = "enqID" : dt_FollowupFTP.Columns("enqID").DataType = System.Type.GetType("System.Int64") : dt_FollowupFTP.Columns("enqID").DefaultValue = 0
             dt_FollowupFTP.Columns().Add().ColumnName = "efDate" : dt_FollowupFTP.Columns("efDate").DataType = System.Type.GetType("System.DateTime")
-            dt_FollowupFTP.Columns().Add().ColumnName = "efFileName" : dt_FollowupFTP.Columns("efFileName").DataType = System.Type.GetType("System.String") : dt_FollowupFTP.Columns("efFileName").DefaultValue = 0
+            dt_FollowupFTP.Columns().Add().ColumnName = "efFileName" : dt_FollowupFTP.Columns("efFileName").DataType = System.Type.GetType("System.String") : dt_FollowupFTP.Columns("efFileName").DefaultValue = ""
             dt_FollowupFTP.Columns().Add().ColumnName = "efType_usrcID" : dt_FollowupFTP.Columns("efType_usrcID").DataType = System.Type.GetType("System.Int64") : dt_FollowupFTP.Columns("efType_usrcID").DefaultValue = 0
             dt_FollowupFTP.Columns().Add().ColumnName = "efRemarks" : dt_FollowupFTP.Columns("efRemarks").DataType = System.Type.GetType("System.String") : dt_FollowupFTP.Columns("efRemarks").DefaultValue = ""
             dt_FollowupFTP.Columns().Add().ColumnName = "IsDeleted" : dt_FollowupFTP.Columns("IsDeleted").DataType = System.Type.GetType("System.Boolean") : dt_FollowupFTP.Columns("IsDeleted").DefaultValue = False

@@ -247,10 +247,10 @@ Partial Public Class frmLeadDetails
             wodt_FollowupLink.Columns("elDate").DataType = Type.GetType("System.DateTime")
             wodt_FollowupLink.Columns.Add.ColumnName = "elFilePath"
             wodt_FollowupLink.Columns("elFilePath").DataType = Type.GetType("System.String")
-            wodt_FollowupLink.Columns("elFilePath").DefaultValue = 0
+            wodt_FollowupLink.Columns("elFilePath").DefaultValue = ""
             wodt_FollowupLink.Columns.Add.ColumnName = "elFileName"
             wodt_FollowupLink.Columns("elFileName").DataType = Type.GetType("System.String")
-            wodt_FollowupLink.Columns("elFileName").DefaultValue = 0
+            wodt_FollowupLink.Columns("elFileName").DefaultValue = ""
             wodt_FollowupLink.Columns.Add.ColumnName = "elType_usrcID"
             wodt_FollowupLink.Columns("elType_usrcID").DataType = Type.GetType("System.Int64")
             wodt_FollowupLink.Columns("elType_usrcID").DefaultValue = 0
@@ -277,7 +277,7 @@ Partial Public Class frmLeadDetails
             wodt_FollowupFTP.Columns("efDate").DataType = Type.GetType("System.DateTime")
             wodt_FollowupFTP.Columns.Add.ColumnName = "efFileName"
             wodt_FollowupFTP.Columns("efFileName").DataType = Type.GetType("System.String")
-            wodt_FollowupFTP.Columns("efFileName").DefaultValue = 0
+            wodt_FollowupFTP.Columns("efFileName").DefaultValue = ""
             wodt_FollowupFTP.Columns.Add.ColumnName = "efType_usrcID"
             wodt_FollowupFTP.Columns("efType_usrcID").DataType = Type.GetType("System.Int64")
             wodt_FollowupFTP.Columns("efType_usrcID").DefaultValue = 0

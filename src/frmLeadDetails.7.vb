@@ -498,9 +498,9 @@ Partial Public Class frmLeadDetails
         Me.Cursor = Cursors.WaitCursor
         Dim dr_Lead As DataRow
         Dim ll_pos As Long
-        ' The lookup uses wl_enqID, the form's own lead ID, and needs a primary key on
+        ' The lookup uses the lead ID it is given, and needs a primary key on
         ' ObjectForm.dt_followup.
-        dr_Lead = ObjectForm.dt_followup.Rows.Find(wl_enqID)
+        dr_Lead = ObjectForm.dt_followup.Rows.Find(enqID)
         ' IndexOf returns -1 when Find returned Nothing, so Delete runs only when a matching row
         ' exists.
         ll_pos = ObjectForm.dt_followup.Rows.IndexOf(dr_Lead)

@@ -287,7 +287,6 @@ Partial Public Class frmMain
                         If lb_CanView = True Then
                             utmMenu.Tools("mnuAdhocEnquiryHistory").SharedProps.Enabled = True
                         End If
-                        'Issue 5165
                     Case PR_Modules.ORG_MIS
                         If lb_CanView = True Then
                             utmMenu.Tools("mnuOrgMIS").SharedProps.Enabled = True
@@ -308,13 +307,11 @@ Partial Public Class frmMain
                             utmMenu.Tools("mnuSysadminEncrypt").SharedProps.Enabled = True
                         End If
 
-                        'Issue 5333
                     Case PR_Modules.TEAM_DASHBOARD
                         If lb_CanView = True Then
                             utmMenu.Tools("mnuTeamDashboard").SharedProps.Enabled = True
                         End If
 
-                        'Issue 5351
                     Case PR_Modules.MY_UPLOAD
                         If lb_CanView = True Then
                             utmMenu.Tools("mnuMyUploadEnquiry").SharedProps.Enabled = True
@@ -331,10 +328,8 @@ Partial Public Class frmMain
                         If lb_CanView = True Then
                             utmMenu.Tools("mnuOrgMonthlyReport").SharedProps.Enabled = True
                         End If
-                        'End 5351
 
 
-                        'Issue : 5301
                     Case PR_Modules.CHECK_ADMIN_TANK
                         If lb_CanView = True Then
                             utmMenu.Tools("mnuForceLogout").SharedProps.Enabled = True

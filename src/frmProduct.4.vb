@@ -440,7 +440,6 @@ Partial Public Class frmProduct
                 ObjectForm.ObjFrmParameter = New frmParameter
                 ObjectForm.ObjFrmParameter.MdiParent = BasCommon.ow_Main
                 ObjectForm.ObjFrmParameter.Show()
-                'bug 4807 
                 ObjectForm.ObjFrmParameter.cboParaType.SelectedValue = modLogin.eUsrParent.ProductType
                 ObjectForm.ObjFrmParameter.TxtParameterName.Focus()
             Else

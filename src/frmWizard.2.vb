@@ -6,7 +6,7 @@ Partial Public Class frmWizard
 
     End Function
 
-    'SOS [B-00054] For easy import and checks
+    ' For easy import and checks
     Private Sub wp_Add() Implements ITransaction.wp_Add
         Dim lvi_counter As Integer
         Dim lvl_EmplCount, lvl_Loop, lvl_getEmplID, lvl_TeamID As Long
@@ -225,7 +225,6 @@ Partial Public Class frmWizard
             lvs_command = "UPDATE SystemSettingsChild SET sscYesNo1= " & ClsValueParser.BooleanValue(False) & " WHERE sscID= " & eSystemSettingsChild.Show_Wizard
             OTrans.UpdateStatement(lvs_command)
 
-            'SOS [B-000986/B-000987]
             Dim lvs_BusName As String = ""
             Dim lvs_BusAdd As String = ""
             Dim lvs_BusContact As String = ""
@@ -260,7 +259,6 @@ Partial Public Class frmWizard
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
         End Try
     End Sub
-    'EOS [B-00054] 
 
     Private Sub wp_Clear() Implements ITransaction.wp_Clear
 

@@ -1,4 +1,4 @@
-' Issue 17: the Control Panel (frmCpNew) and the services behind it (clsApp, clsControlPanel), the mail/SMS/WhatsApp
+' The Control Panel (frmCpNew) and the services behind it (clsApp, clsControlPanel), the mail/SMS/WhatsApp
 ' dialogs, the database-creation screen and the first-run wizard.
 Imports System.IO
 

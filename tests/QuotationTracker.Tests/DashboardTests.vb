@@ -1,4 +1,4 @@
-' Issue 14: the dashboards (frmDash_*), their drill-down grid (frmZoomDetails) and chart zoom (frmMISZoom).
+' The dashboards (frmDash_*), their drill-down grid (frmZoomDetails) and chart zoom (frmMISZoom).
 ' Rows are typed into the database as the lead and quotation screens write them; the organisation figures are
 ' read before and after (other tests share the database), the team figures on a team of the test's own.
 Imports System.Data.SqlClient

@@ -1,4 +1,4 @@
-' Issue 4: the rules the data layer rests on (clsDataStore, ClsConditionBuilder, QT_ClsCommon), run against the
+' The rules the data layer rests on (clsDataStore, ClsConditionBuilder, QT_ClsCommon), run against the
 ' stand-in database.
 Imports System.Data.SqlClient
 Imports QT_ClsCommon

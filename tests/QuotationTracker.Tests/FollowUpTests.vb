@@ -1,4 +1,4 @@
-' Issue 12: follow-ups, attachments, assigning, re-assigning, re-opening and closing leads, reminders.
+' Follow-ups, attachments, assigning, re-assigning, re-opening and closing leads, reminders.
 Imports System.Data.SqlClient
 Imports System.IO
 

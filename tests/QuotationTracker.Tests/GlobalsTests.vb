@@ -1,4 +1,4 @@
-' Issue 5: the shared helpers of BasCommon and modLogin: module rights from ProfileRights, the search-combo row
+' The shared helpers of BasCommon and modLogin: module rights from ProfileRights, the search-combo row
 ' removal and the search-text check.
 Public Class GlobalsTests
 

@@ -1,4 +1,4 @@
-' Issue 11: leads (frmNewEnquiry, frmLeadDetails and the dialogs they open).
+' Leads (frmNewEnquiry, frmLeadDetails and the dialogs they open).
 Public Class LeadsTests
 
     ''' <summary>Opens the lead screen in a scope the way the main menu does (slot + CallingFrm, MDI child).</summary>

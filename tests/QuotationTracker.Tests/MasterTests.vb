@@ -1,4 +1,4 @@
-' Issue 9: the simple masters (brand, product, parameter, tax, terms, priority, lead stage, last numbers,
+' The simple masters (brand, product, parameter, tax, terms, priority, lead stage, last numbers,
 ' encrypt, change password).
 Public Class MasterTests
 

@@ -1,4 +1,4 @@
-' Issue 8: the main menu (frmMain.utmMenu) reaches its screens through the one ToolClick handler.
+' The main menu (frmMain.utmMenu) reaches its screens through the one ToolClick handler.
 Imports Infragistics.Win.UltraWinToolbars
 
 Public Class MenuTests

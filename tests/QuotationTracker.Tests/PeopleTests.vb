@@ -1,4 +1,4 @@
-' Issue 10: customers with contact persons, employees with login, teams, profile rights, activation
+' Customers with contact persons, employees with login, teams, profile rights, activation
 ' and deactivation, force logout.
 Public Class PeopleTests
 

@@ -1,4 +1,4 @@
-' Issue 13: quotations (frmQuotation and the dialogs it opens: products, tax, customer, reverse calculator, report).
+' Quotations (frmQuotation and the dialogs it opens: products, tax, customer, reverse calculator, report).
 Imports System.Data.SqlClient
 Imports Infragistics.Win.UltraWinToolbars
 

@@ -1,4 +1,4 @@
-' Issue 15: the report screens (Smart Report, MIS, Lead History, Monthly Report), opened through the main menu.
+' The report screens (Smart Report, MIS, Lead History, Monthly Report), opened through the main menu.
 Public Class ReportsTests
 
     Private Shared Function NewName(ByVal ps_Prefix As String) As String

@@ -1,4 +1,4 @@
-' Issue 2: the start chain (splash -> login -> main window).
+' The start chain (splash -> login -> main window).
 Public Class StartupTests
 
     <Fact>

@@ -1,4 +1,4 @@
-' Issue 16: uploads from Excel. The header check reads the workbook through the Excel stand-in; the rows are read
+' Uploads from Excel. The header check reads the workbook through the Excel stand-in; the rows are read
 ' through Jet OLEDB, which can't run here, so the tests hand the grid the table that read yields and go on from there.
 Imports System.IO
 Imports System.IO.Compression

@@ -1,4 +1,4 @@
-' Issue 17: the first-run wizard (frmWizard), opened as frmMain does (its default instance).
+' The first-run wizard (frmWizard), opened as frmMain does (its default instance).
 Public Class WizardTests
 
     <Fact>

@@ -1,4 +1,4 @@
-' Issue 7: the zip helper handed on through the job that uses it, the attachment backup of the main menu.
+' The zip helper handed on through the job that uses it, the attachment backup of the main menu.
 Imports System.Data.SqlClient
 Imports System.IO
 Imports System.IO.Compression

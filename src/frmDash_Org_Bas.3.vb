@@ -304,15 +304,15 @@ Partial Public Class frmDash_Org_Bas
             clsApp.DatePeriod.Current.Month(zdt_FromDate, zdt_ToDate)
 
 
-            Dim ls_Did As String = "SELECT COUNT(enqID) FROM Enquiry "
-            ocWhere.BaseQuery = ls_Did
+            Dim ls_Query As String = "SELECT COUNT(enqID) FROM Enquiry "
+            ocWhere.BaseQuery = ls_Query
 
             ocWhere.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, zdt_FromDate, zdt_ToDate, True)
 
-            ls_Did = ocWhere.GetQuery
+            ls_Query = ocWhere.GetQuery
 
             ' The result is converted to Int64 on assignment.
-            ll_LeadCount = clsDataStore.Access.GetSingleValue(ls_Did)
+            ll_LeadCount = clsDataStore.Access.GetSingleValue(ls_Query)
 
             ocWhere = Nothing
 
@@ -320,16 +320,16 @@ Partial Public Class frmDash_Org_Bas
             ocWhere = New ClsConditionBuilder
             ' FieldIsNull turns the null SUM of an empty month into 0. COUNT above already returns
             ' 0 on no rows.
-            ls_Did = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqAmount)", 0) & " FROM Enquiry "
-            ocWhere.BaseQuery = ls_Did
+            ls_Query = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqAmount)", 0) & " FROM Enquiry "
+            ocWhere.BaseQuery = ls_Query
 
             ocWhere.Add("enqDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, zdt_FromDate, zdt_ToDate, True)
 
-            ls_Did = ocWhere.GetQuery
+            ls_Query = ocWhere.GetQuery
 
             ' The summed amount is converted to Int64 with banker's rounding, so 1234.5 shows as
             ' 1234 and 1235.5 as 1236.
-            ll_LeadAmount = clsDataStore.Access.GetSingleValue(ls_Did)
+            ll_LeadAmount = clsDataStore.Access.GetSingleValue(ls_Query)
 
             '-----
             lblNewLeads.Text = ll_LeadCount
@@ -364,23 +364,23 @@ Partial Public Class frmDash_Org_Bas
 
             ' Open leads have no date condition, so this counts every enquiry with status 0, not
             ' only this month's.
-            Dim ls_Did As String = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = 0"
-            ocWhere.BaseQuery = ls_Did
+            Dim ls_Query As String = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = 0"
+            ocWhere.BaseQuery = ls_Query
 
-            ls_Did = ocWhere.GetQuery
+            ls_Query = ocWhere.GetQuery
 
-            ll_LeadCount = clsDataStore.Access.GetSingleValue(ls_Did)
+            ll_LeadCount = clsDataStore.Access.GetSingleValue(ls_Query)
 
             ocWhere = Nothing
 
 
             '----------
             ocWhere = New ClsConditionBuilder
-            ls_Did = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqAmount)", 0) & " FROM Enquiry WHERE enqStatus_syscID = 0 "
-            ocWhere.BaseQuery = ls_Did
-            ls_Did = ocWhere.GetQuery
+            ls_Query = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqAmount)", 0) & " FROM Enquiry WHERE enqStatus_syscID = 0 "
+            ocWhere.BaseQuery = ls_Query
+            ls_Query = ocWhere.GetQuery
 
-            ll_LeadAmount = clsDataStore.Access.GetSingleValue(ls_Did)
+            ll_LeadAmount = clsDataStore.Access.GetSingleValue(ls_Query)
 
             lblOpenLeads.Text = ll_LeadCount
             lblOpenAmount.Text = Format(ll_LeadAmount, "##,##,##,###")
@@ -411,30 +411,30 @@ Partial Public Class frmDash_Org_Bas
 
             clsApp.DatePeriod.Current.Month(zdt_FromDate, zdt_ToDate)
 
-            Dim ls_Did As String = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = " & 1
+            Dim ls_Query As String = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = " & 1
 
-            ocWhere.BaseQuery = ls_Did
+            ocWhere.BaseQuery = ls_Query
             ' Won, Lost and Cancelled filter on enqStatusDate, not enqDate. A lead created in an
             ' earlier month counts here if its status changed this month.
             ocWhere.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, zdt_FromDate, zdt_ToDate, True)
 
-            ls_Did = ocWhere.GetQuery
+            ls_Query = ocWhere.GetQuery
 
-            ll_LeadCount = clsDataStore.Access.GetSingleValue(ls_Did)
+            ll_LeadCount = clsDataStore.Access.GetSingleValue(ls_Query)
 
             ocWhere = Nothing
             '----------
             ocWhere = New ClsConditionBuilder
             ' Won sums enqBookedAmount, while New, Open, Lost and Cancelled sum enqAmount.
-            ls_Did = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqBookedAmount)", 0) & " FROM Enquiry WHERE enqStatus_syscID =  " & 1 & ""
+            ls_Query = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqBookedAmount)", 0) & " FROM Enquiry WHERE enqStatus_syscID =  " & 1 & ""
 
-            ocWhere.BaseQuery = ls_Did
+            ocWhere.BaseQuery = ls_Query
 
             ocWhere.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, zdt_FromDate, zdt_ToDate, True)
 
-            ls_Did = ocWhere.GetQuery
+            ls_Query = ocWhere.GetQuery
 
-            ll_LeadAmount = clsDataStore.Access.GetSingleValue(ls_Did)
+            ll_LeadAmount = clsDataStore.Access.GetSingleValue(ls_Query)
             '-----
             lblWonLeads.Text = ll_LeadCount
             lblWonAmount.Text = Format(ll_LeadAmount, "##,##,##,###")
@@ -469,28 +469,28 @@ Partial Public Class frmDash_Org_Bas
 
             clsApp.DatePeriod.Current.Month(zdt_FromDate, zdt_ToDate)
 
-            Dim ls_Did As String = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID =  " & 2 & ""
+            Dim ls_Query As String = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID =  " & 2 & ""
 
 
-            ocWhere.BaseQuery = ls_Did
+            ocWhere.BaseQuery = ls_Query
             ocWhere.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, zdt_FromDate, zdt_ToDate, True)
 
-            ls_Did = ocWhere.GetQuery
+            ls_Query = ocWhere.GetQuery
 
-            ll_LeadCount = clsDataStore.Access.GetSingleValue(ls_Did)
+            ll_LeadCount = clsDataStore.Access.GetSingleValue(ls_Query)
 
             ocWhere = Nothing
             '----------
             ocWhere = New ClsConditionBuilder
-            ls_Did = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqAmount)", 0) & " FROM Enquiry WHERE enqStatus_syscID =  " & 2 & ""
+            ls_Query = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqAmount)", 0) & " FROM Enquiry WHERE enqStatus_syscID =  " & 2 & ""
 
 
-            ocWhere.BaseQuery = ls_Did
+            ocWhere.BaseQuery = ls_Query
             ocWhere.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, zdt_FromDate, zdt_ToDate, True)
 
-            ls_Did = ocWhere.GetQuery
+            ls_Query = ocWhere.GetQuery
 
-            ll_LeadAmount = clsDataStore.Access.GetSingleValue(ls_Did)
+            ll_LeadAmount = clsDataStore.Access.GetSingleValue(ls_Query)
             '-----
 
 
@@ -524,29 +524,29 @@ Partial Public Class frmDash_Org_Bas
 
             clsApp.DatePeriod.Current.Month(zdt_FromDate, zdt_ToDate)
 
-            Dim ls_Did As String = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = " & 3 & ""
+            Dim ls_Query As String = "SELECT COUNT(enqID) FROM Enquiry WHERE enqStatus_syscID = " & 3 & ""
 
 
-            ocWhere.BaseQuery = ls_Did
+            ocWhere.BaseQuery = ls_Query
             ocWhere.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, zdt_FromDate, zdt_ToDate, True)
 
-            ls_Did = ocWhere.GetQuery
+            ls_Query = ocWhere.GetQuery
 
-            ll_LeadCount = clsDataStore.Access.GetSingleValue(ls_Did)
+            ll_LeadCount = clsDataStore.Access.GetSingleValue(ls_Query)
 
             ocWhere = Nothing
             ocWhere = New ClsConditionBuilder
 
             '----------
-            ls_Did = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqAmount)", 0) & " FROM Enquiry WHERE enqStatus_syscID =  " & 3 & ""
+            ls_Query = "SELECT " & ClsFieldParser.FieldIsNull("SUM(enqAmount)", 0) & " FROM Enquiry WHERE enqStatus_syscID =  " & 3 & ""
 
 
-            ocWhere.BaseQuery = ls_Did
+            ocWhere.BaseQuery = ls_Query
             ocWhere.Add("enqStatusDate", ClsConditionBuilder.ComparisionOperator.Between, ClsConditionBuilder.DataType.DateType, zdt_FromDate, zdt_ToDate, True)
 
-            ls_Did = ocWhere.GetQuery
+            ls_Query = ocWhere.GetQuery
 
-            ll_LeadAmount = clsDataStore.Access.GetSingleValue(ls_Did)
+            ll_LeadAmount = clsDataStore.Access.GetSingleValue(ls_Query)
             '-----
 
 

@@ -10,10 +10,10 @@ Partial Public Class frmReports
     Private Function wf_Query_1202() As String
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         Dim ls_SQL As String = ""
-        Dim dverem As Object = New ClsConditionBuilder
-        Dim wlab As Object = String.Empty
+        Dim lObj_ConditionBuilder As Object = New ClsConditionBuilder
+        Dim FinalQuery As Object = String.Empty
         Dim wl_Query_1202 As String
-        Dim dveleadstage As New ClsConditionBuilder
+        Dim lObj_NextFollowupCondition As New ClsConditionBuilder
         Try
             ' Edition 5 picks the filter from the calling screen. Other editions filter by
             ' employee only when one is selected (empID > 0) and never by team.
@@ -86,7 +86,7 @@ Partial Public Class frmReports
                 End If
             End If
             'Query created as per selected value from Title Bar.     
-            wlab = "SELECT Enquiry.enqID AS [Lead No], Enquiry.enqDate AS [Lead Date], " _
+            FinalQuery = "SELECT Enquiry.enqID AS [Lead No], Enquiry.enqDate AS [Lead Date], " _
                   & " " & ClsFieldParser.FormatTimeField("enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & " AS [Lead Time], " _
                   & " Customer.cusName AS [Customer],Enquiry.enqName AS [Name], " _
                   & " Enquiry.enqContactPerson AS [Contact Person], Enquiry.enqAddress AS [Address], Enquiry.enqTelephone as [Telephone No], Enquiry.enqMoblie AS [Mobile No], " _
@@ -106,21 +106,21 @@ Partial Public Class frmReports
                   & "LEFT JOIN usrChild AS Priority ON Enquiry.enqPriority_usrcID = Priority.usrcID) " _
                   & "LEFT JOIN Team AS T1 ON T1.tID = Enquiry.tID " _
                  & " WHERE Enquiry.enqStatus_syscID=0 AND Enquiry.empID >0 " & ls_SQL
-            ' No conditions are added to dverem, so the query it returns is built from the base
+            ' No conditions are added to lObj_ConditionBuilder, so the query it returns is built from the base
             ' query alone.
-            dverem.BaseQuery = wlab
-            wlab = dverem.GetQuery
+            lObj_ConditionBuilder.BaseQuery = FinalQuery
+            FinalQuery = lObj_ConditionBuilder.GetQuery
             ' The due-date test uses its own builder so it can be wrapped in parentheses with the
             ' IS NULL test. A bare OR would let undated leads skip the status, employee and team
             ' filters. Now.Date drops the time of day, so the test is against the start of today.
-            dveleadstage.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.LesserThanEquals, ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
-            wl_Query_1202 = dveleadstage.GetQuery
+            lObj_NextFollowupCondition.Add("Enquiry.enqNextFupDate", ClsConditionBuilder.ComparisionOperator.LesserThanEquals, ClsConditionBuilder.DataType.DateType, Now.Date, Nothing, True)
+            wl_Query_1202 = lObj_NextFollowupCondition.GetQuery
             ' Example result: " AND (<date condition> Or Enquiry.enqNextFupDate Is Null) ".
             wl_Query_1202 = " AND (" & wl_Query_1202 & " Or Enquiry.enqNextFupDate Is Null) "
 
             ' ORDER BY must come last, after every WHERE condition has been appended.
-            wlab = wlab & wl_Query_1202 & " ORDER BY Enquiry.enqNextFupDate ASC"
-            Return CStr(wlab)
+            FinalQuery = FinalQuery & wl_Query_1202 & " ORDER BY Enquiry.enqNextFupDate ASC"
+            Return CStr(FinalQuery)
 
         Catch ex As Exception
             ' Callers get Nothing here and must not run the query.
@@ -138,10 +138,10 @@ Partial Public Class frmReports
     Private Function wf_Query_1203() As String
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         Dim ls_SQL As String = ""
-        Dim dverem As Object = New ClsConditionBuilder
-        Dim wlab As Object = String.Empty
+        Dim lObj_ConditionBuilder As Object = New ClsConditionBuilder
+        Dim FinalQuery As Object = String.Empty
         Dim wl_Query_1203 As String
-        Dim dveleadstage As New ClsConditionBuilder
+        Dim lObj_NextFollowupCondition As New ClsConditionBuilder
         Try
             ' Same branch rules as wf_Query_1202, and fragments again start with AND because the
             ' base query has its own WHERE.
@@ -204,7 +204,7 @@ Partial Public Class frmReports
                 End If
             End If
             'Query created as per selected value from Title Bar. 
-            wlab = "SELECT Enquiry.enqID AS [Lead No], Enquiry.enqDate AS [Lead Date], " _
+            FinalQuery = "SELECT Enquiry.enqID AS [Lead No], Enquiry.enqDate AS [Lead Date], " _
                   & " " & ClsFieldParser.FormatTimeField("enqTime", ClsFieldParser.TimeFormat.hhmm, ":") & " AS [Lead Time], " _
                   & " Customer.cusName AS [Customer],Enquiry.enqName AS [Name], " _
                   & " Enquiry.enqContactPerson AS [Contact Person], Enquiry.enqAddress AS [Address], Enquiry.enqTelephone as [Telephone No], Enquiry.enqMoblie AS [Mobile No], " _
@@ -223,12 +223,12 @@ Partial Public Class frmReports
                   & "LEFT JOIN usrChild AS Priority ON Enquiry.enqPriority_usrcID = Priority.usrcID) " _
                   & "LEFT JOIN Team AS T1 ON T1.tID = Enquiry.tID " _
                   & " WHERE Enquiry.enqStatus_syscID=0 AND Enquiry.enqNextFupDate Is Null AND Enquiry.empID >0 " & ls_SQL
-            ' dverem gets no conditions, so the base query with ls_SQL comes back as built.
-            dverem.BaseQuery = wlab
-            wlab = dverem.GetQuery
+            ' lObj_ConditionBuilder gets no conditions, so the base query with ls_SQL comes back as built.
+            lObj_ConditionBuilder.BaseQuery = FinalQuery
+            FinalQuery = lObj_ConditionBuilder.GetQuery
 
-            wlab = wlab & " ORDER BY Enquiry.enqNextFupDate ASC"
-            Return CStr(wlab)
+            FinalQuery = FinalQuery & " ORDER BY Enquiry.enqNextFupDate ASC"
+            Return CStr(FinalQuery)
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")
@@ -244,10 +244,10 @@ Partial Public Class frmReports
     Private Function wf_Query_1204() As String
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
         Dim ls_SQL As String = ""
-        Dim dverem As Object = New ClsConditionBuilder
-        Dim wlab As Object = String.Empty
+        Dim lObj_ConditionBuilder As Object = New ClsConditionBuilder
+        Dim FinalQuery As Object = String.Empty
         Dim wl_Query_1204 As String
-        Dim dveleadstage As New ClsConditionBuilder
+        Dim lObj_NextFollowupCondition As New ClsConditionBuilder
 
         Try
 
@@ -316,7 +316,7 @@ Partial Public Class frmReports
                 End If
             End If
             'Query created as per selected value from Title Bar. 
-            wlab = "SELECT EnquiryAttachment.enqID AS [Lead No],enqName AS [Customer]," _
+            FinalQuery = "SELECT EnquiryAttachment.enqID AS [Lead No],enqName AS [Customer]," _
                   & " EnquiryAttachment.eaFileName AS [File Name], " _
                   & " EnquiryAttachment.eaDate As [Date], usrChild.usrcName As [Document Type], " _
                   & " EnquiryAttachment.eaRemarks AS [Notes],T1.tName AS [Team], emp.empName AS [Attached By] " _
@@ -325,29 +325,29 @@ Partial Public Class frmReports
                   & "LEFT JOIN Employee AS emp ON Enquiry.empID=emp.empID)  " _
                   & "LEFT JOIN Team AS T1 ON T1.tID = Enquiry.tID " & ls_SQL
 
-            dverem.BaseQuery = wlab
+            lObj_ConditionBuilder.BaseQuery = FinalQuery
             ' Each end of the date range applies only when its picker is checked, and both ends
             ' are inclusive. With neither checked, no date limit is added.
             If dtpFromDate.Checked = True And dtpToDate.Checked = False Then
-                dverem.Add("eaDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, Me.dtpFromDate.Value)
+                lObj_ConditionBuilder.Add("eaDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, Me.dtpFromDate.Value)
             End If
             If dtpFromDate.Checked = True And dtpToDate.Checked = True Then
-                dverem.Add("eaDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, Me.dtpFromDate.Value)
-                dverem.Add("eaDate", ClsConditionBuilder.ComparisionOperator.LesserThanEquals, ClsConditionBuilder.DataType.DateType, Me.dtpToDate.Value)
+                lObj_ConditionBuilder.Add("eaDate", ClsConditionBuilder.ComparisionOperator.GreaterThanEquals, ClsConditionBuilder.DataType.DateType, Me.dtpFromDate.Value)
+                lObj_ConditionBuilder.Add("eaDate", ClsConditionBuilder.ComparisionOperator.LesserThanEquals, ClsConditionBuilder.DataType.DateType, Me.dtpToDate.Value)
             End If
             If dtpFromDate.Checked = False And dtpToDate.Checked = True Then
-                dverem.Add("eaDate", ClsConditionBuilder.ComparisionOperator.LesserThanEquals, ClsConditionBuilder.DataType.DateType, Me.dtpToDate.Value)
+                lObj_ConditionBuilder.Add("eaDate", ClsConditionBuilder.ComparisionOperator.LesserThanEquals, ClsConditionBuilder.DataType.DateType, Me.dtpToDate.Value)
             End If
 
 
             ' The date conditions are added to the builder after BaseQuery is set, so they are
             ' part of the text returned here.
-            wlab = dverem.GetQuery
+            FinalQuery = lObj_ConditionBuilder.GetQuery
 
             ' Newest lead numbers come first, with all attachments of one lead grouped together.
-            wlab &= " order by EnquiryAttachment.enqID desc"
+            FinalQuery &= " order by EnquiryAttachment.enqID desc"
 
-            Return CStr(wlab)
+            Return CStr(FinalQuery)
 
 
         Catch ex As Exception

@@ -40,7 +40,7 @@ Public Class frmAdhocEmployee
         Dim odr_AdhocEmployee As DataRow = odt_Employee.NewRow
         Try
             ' Safe to cast here only because wp_Ok has already refused a Nothing value.
-            Dim wl_EmployeeID As Long = CType(CType(cboTeam.SelectedValue, Object), Long)
+            Dim wl_EmployeeID As Long = cboTeam.SelectedValue
             For Each odr_AdhocEmployee In odt_Employee.Rows
 
                 ' Only rows not flagged IsDeleted count as duplicates, so an employee removed
@@ -87,7 +87,7 @@ Public Class frmAdhocEmployee
             ' Rows.Find needs a primary key on the table; StaticID must equal the key value of the
             ' row being edited.
             odr_AdhocEmployee = odt_Employee.Rows.Find(wl_AdhocEmployeeID)
-            Dim wl_EmployeeID As Long = CType(CType(cboTeam.SelectedValue, Object), Long)
+            Dim wl_EmployeeID As Long = cboTeam.SelectedValue
             For Each odr_Other As DataRow In odt_Employee.Rows
                 If odr_Other IsNot odr_AdhocEmployee AndAlso odr_Other.Item("empID") = wl_EmployeeID AndAlso odr_Other("IsDeleted") = False Then
                     errProvider.SetError(cboTeam, "The employee already exists")

@@ -628,14 +628,14 @@ Public Class frmEnquiryStatus
             Me.Cursor = Cursors.WaitCursor
             Select Case CallingFrm
                 Case "My"
-                    wl_ModID = 39
+                    wl_ModID = PR_Modules.MY_CLOSURE
                 Case "Team"
-                    wl_ModID = 46
+                    wl_ModID = PR_Modules.TEAM_CLOSURE
                 Case "Organization"
-                    wl_ModID = 11
+                    wl_ModID = PR_Modules.ORG_CLOSURE
             End Select
             Select Case wl_ModID
-                Case 39
+                Case PR_Modules.MY_CLOSURE
                     ls_Sql = "SELECT Enquiry.enqID, Enquiry.enqDate," & _
                       FormatTimeField("Enquiry.enqTime", TimeFormat.hhmm, ":") & ",Enquiry.enqName, " & _
                       " Enquiry.enqAddress, Enquiry.enqTelephone, Enquiry.enqEmail, usrChild.usrcName " & _
@@ -643,7 +643,7 @@ Public Class frmEnquiryStatus
                       " LEFT JOIN usrChild ON Enquiry.enqCustType_usrcID = usrChild.usrcID)" & _
                       " LEFT JOIN Employee ON Employee.empID = Enquiry.empID " & _
                       " WHERE Enquiry.enqStatus_syscID = 0 AND Enquiry.Empid=" & gl_EmpID
-                Case 11
+                Case PR_Modules.ORG_CLOSURE
                     ls_Sql = "SELECT Enquiry.enqID, Enquiry.enqDate," & _
                       FormatTimeField("Enquiry.enqTime", TimeFormat.hhmm, ":") & ",Enquiry.enqName," & _
                       "Employee.empName, " & _
@@ -652,7 +652,7 @@ Public Class frmEnquiryStatus
                       " LEFT JOIN usrChild ON Enquiry.enqCustType_usrcID = usrChild.usrcID)" & _
                       " LEFT JOIN Employee ON Employee.empID = Enquiry.empID " & _
                       " WHERE Enquiry.enqStatus_syscID = 0 "
-                Case 46
+                Case PR_Modules.TEAM_CLOSURE
                     ls_Sql = "SELECT Enquiry.enqID, Enquiry.enqDate," & _
                      FormatTimeField("Enquiry.enqTime", TimeFormat.hhmm, ":") & ", Enquiry.enqName, " & _
                      " Employee.empName,Enquiry.enqAddress, Enquiry.enqTelephone, Enquiry.enqEmail, usrChild.usrcName " & _
@@ -723,14 +723,14 @@ Public Class frmEnquiryStatus
             Me.Cursor = Cursors.WaitCursor
             Select Case CallingFrm
                 Case "My"
-                    wl_ModID = 39
+                    wl_ModID = PR_Modules.MY_CLOSURE
                 Case "Team"
-                    wl_ModID = 46
+                    wl_ModID = PR_Modules.TEAM_CLOSURE
                 Case "Organization"
-                    wl_ModID = 11
+                    wl_ModID = PR_Modules.ORG_CLOSURE
             End Select
             Select Case wl_ModID
-                Case 39
+                Case PR_Modules.MY_CLOSURE
                     ls_Sql = "SELECT Enquiry.enqID, Enquiry.enqDate," & _
                      FormatTimeField("Enquiry.enqTime", TimeFormat.hhmm, ":") & ", Enquiry.enqName, " & _
                      " Enquiry.enqAddress, Enquiry.enqTelephone, Enquiry.enqEmail, usrChild.usrcName " & _
@@ -739,7 +739,7 @@ Public Class frmEnquiryStatus
                      " LEFT JOIN Employee ON Employee.empID = Enquiry.empID " & _
                      " WHERE Enquiry.enqStatus_syscID = 0 AND Enquiry.Empid = " & gl_EmpID & _
                      " ORDER BY Enquiry.enqID DESC"
-                Case 11
+                Case PR_Modules.ORG_CLOSURE
                     ls_Sql = "SELECT Enquiry.enqID, Enquiry.enqDate," & _
                      FormatTimeField("Enquiry.enqTime", TimeFormat.hhmm, ":") & ", Enquiry.enqName, " & _
                      " Employee.empName,Enquiry.enqAddress, Enquiry.enqTelephone, Enquiry.enqEmail, usrChild.usrcName " & _
@@ -748,7 +748,7 @@ Public Class frmEnquiryStatus
                      " LEFT JOIN Employee ON Employee.empID = Enquiry.empID " & _
                      " WHERE Enquiry.enqStatus_syscID = 0 " & _
                      " ORDER BY Enquiry.enqID DESC"
-                Case 46
+                Case PR_Modules.TEAM_CLOSURE
                     ls_Sql = "SELECT Enquiry.enqID, Enquiry.enqDate," & _
                      FormatTimeField("Enquiry.enqTime", TimeFormat.hhmm, ":") & ", Enquiry.enqName, " & _
                      " Employee.empName,Enquiry.enqAddress, Enquiry.enqTelephone, Enquiry.enqEmail, usrChild.usrcName " & _

@@ -35,6 +35,16 @@ Public Module BasCommon
         Next
     End Sub
 
+    ''' <summary>Labels a chart table's NULL group (a LEFT JOIN without a match) in whichever row it
+    ''' comes back; the table in memory only.</summary>
+    Public Sub gp_LabelNullGroup(ByVal po_Table As DataTable, ByVal ps_Column As String, ByVal ps_Label As String)
+        For Each ldr_Row As DataRow In po_Table.Rows
+            If ldr_Row.IsNull(ps_Column) Then
+                ldr_Row(ps_Column) = ps_Label
+            End If
+        Next
+    End Sub
+
     ''' <summary>True when a search text holds any of ' * [ ].</summary>
     Public Function HasSpecialChr(ByVal ps_Text As String) As Boolean
         If ps_Text Is Nothing Then Return False

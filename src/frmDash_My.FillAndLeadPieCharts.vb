@@ -170,11 +170,7 @@ Partial Public Class frmDash_My
             If dt.Rows.Count > 0 Then
                 ' Every row is checked for the null group, so a null name in any row gets the
                 ' label.
-                For Each ldr_Row As DataRow In dt.Rows
-                    If ldr_Row.IsNull("Lead Type") Then
-                        ldr_Row("Lead Type") = " - No-Lead-Type - "
-                    End If
-                Next
+                gp_LabelNullGroup(dt, "Lead Type", " - No-Lead-Type - ")
             End If
             Me.ucPieChartLead.DataSource = dt
             dt = Nothing
@@ -214,11 +210,7 @@ Partial Public Class frmDash_My
             Dim dt As DataTable = clsDataStore.Access.FillStatement(sSql)
             If dt.Rows.Count > 0 Then
                 ' Every row is checked, as in the lead type chart.
-                For Each ldr_Row As DataRow In dt.Rows
-                    If ldr_Row.IsNull("Region") Then
-                        ldr_Row("Region") = " - No-Region - "
-                    End If
-                Next
+                gp_LabelNullGroup(dt, "Region", " - No-Region - ")
             End If
             Me.ucPieChartLead.DataSource = dt
             dt = Nothing
@@ -254,11 +246,7 @@ Partial Public Class frmDash_My
             sSql += " GROUP BY usrChild.usrcName"
             Dim dt As DataTable = clsDataStore.Access.FillStatement(sSql)
             If dt.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In dt.Rows
-                    If ldr_Row.IsNull("Source") Then
-                        ldr_Row("Source") = " - No-Source - "
-                    End If
-                Next
+                gp_LabelNullGroup(dt, "Source", " - No-Source - ")
             End If
             Me.ucPieChartLead.DataSource = dt
             dt = Nothing
@@ -294,11 +282,7 @@ Partial Public Class frmDash_My
             sSql += " GROUP BY usrChild.usrcName"
             Dim dt As DataTable = clsDataStore.Access.FillStatement(sSql)
             If dt.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In dt.Rows
-                    If ldr_Row.IsNull("Priority") Then
-                        ldr_Row("Priority") = " - No-Priority - "
-                    End If
-                Next
+                gp_LabelNullGroup(dt, "Priority", " - No-Priority - ")
             End If
             Me.ucPieChartLead.DataSource = dt
             dt = Nothing
@@ -335,11 +319,7 @@ Partial Public Class frmDash_My
             sSql += " GROUP BY usrChild.usrcName"
             Dim dt As DataTable = clsDataStore.Access.FillStatement(sSql)
             If dt.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In dt.Rows
-                    If ldr_Row.IsNull("Stage") Then
-                        ldr_Row("Stage") = " - No-Stage - "
-                    End If
-                Next
+                gp_LabelNullGroup(dt, "Stage", " - No-Stage - ")
             End If
             Me.ucPieChartLead.DataSource = dt
             dt = Nothing
@@ -379,11 +359,7 @@ Partial Public Class frmDash_My
             sSql += " GROUP BY usrChild.usrcName"
             Dim dt As DataTable = clsDataStore.Access.FillStatement(sSql)
             If dt.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In dt.Rows
-                    If ldr_Row.IsNull("Follow-up Type") Then
-                        ldr_Row("Follow-up Type") = " - No-Follow-up-Type - "
-                    End If
-                Next
+                gp_LabelNullGroup(dt, "Follow-up Type", " - No-Follow-up-Type - ")
             End If
             Me.ucPieChartQuotations.DataSource = dt
             dt = Nothing
@@ -424,11 +400,7 @@ Partial Public Class frmDash_My
             If dt.Rows.Count > 0 Then
                 ' Given the syscID filter, a null here can only come from a matched status row
                 ' whose name is null.
-                For Each ldr_Row As DataRow In dt.Rows
-                    If ldr_Row.IsNull("Status") Then
-                        ldr_Row("Status") = " - No-Status - "
-                    End If
-                Next
+                gp_LabelNullGroup(dt, "Status", " - No-Status - ")
             End If
             ' Closure, Won, Lost and Cancel all share ucPcClosure; each call replaces the previous
             ' data source.
@@ -470,11 +442,7 @@ Partial Public Class frmDash_My
             Dim dt As DataTable = clsDataStore.Access.FillStatement(sSql)
             If dt.Rows.Count > 0 Then
                 ' Every row is checked for the null reason group.
-                For Each ldr_Row As DataRow In dt.Rows
-                    If ldr_Row.IsNull("Won Reason") Then
-                        ldr_Row("Won Reason") = " - No-Won-Reason - "
-                    End If
-                Next
+                gp_LabelNullGroup(dt, "Won Reason", " - No-Won-Reason - ")
             End If
             Me.ucPcClosure.DataSource = dt
             dt = Nothing

@@ -551,11 +551,7 @@ Partial Public Class frmDash_My
             ' The LEFT JOIN to Product leaves the name NULL when a line's product has no match.
             ' Such lines group into one row, which gets a caption here in any position.
             If ldt_table.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In ldt_table.Rows
-                    If ldr_Row.IsNull("Product") Then
-                        ldr_Row("Product") = " - No-Product - "
-                    End If
-                Next
+                gp_LabelNullGroup(ldt_table, "Product", " - No-Product - ")
             End If
 
             ucPieChartLead.DataSource = ldt_table

@@ -51,11 +51,7 @@ Partial Public Class frmDash_My
             If dt.Rows.Count > 0 Then
                 ' Every row is checked, so a null reason in any row of the grouped result is
                 ' relabelled.
-                For Each ldr_Row As DataRow In dt.Rows
-                    If ldr_Row.IsNull("Lost Reason") Then
-                        ldr_Row("Lost Reason") = " - No-Lost-Reason - "
-                    End If
-                Next
+                gp_LabelNullGroup(dt, "Lost Reason", " - No-Lost-Reason - ")
             End If
 
             ' The table is bound before the local reference is cleared, so setting dt to
@@ -106,11 +102,7 @@ Partial Public Class frmDash_My
             dt = clsDataStore.Access.FillStatement(sql)
 
             If dt.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In dt.Rows
-                    If ldr_Row.IsNull("Cancel Reason") Then
-                        ldr_Row("Cancel Reason") = " - No-Cancel-Reason - "
-                    End If
-                Next
+                gp_LabelNullGroup(dt, "Cancel Reason", " - No-Cancel-Reason - ")
             End If
 
             ucPcClosure.DataSource = dt
@@ -456,13 +448,9 @@ Partial Public Class frmDash_My
             Dim Dt As DataTable = clsDataStore.Access.FillStatement(sql)
 
             If Dt.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In Dt.Rows
-                    If ldr_Row.IsNull("Quotation Type") Then
-                        ' "-NONE-" is only a display label on the bound table; the database row is
-                        ' not changed.
-                        ldr_Row("Quotation Type") = "-NONE-"
-                    End If
-                Next
+                ' "-NONE-" is only a display label on the bound table; the database row is
+                ' not changed.
+                gp_LabelNullGroup(Dt, "Quotation Type", "-NONE-")
             End If
 
             ucPieChartQuotations.DataSource = Dt
@@ -505,11 +493,7 @@ Partial Public Class frmDash_My
             Dim Dt As DataTable = clsDataStore.Access.FillStatement(sql)
 
             If Dt.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In Dt.Rows
-                    If ldr_Row.IsNull("Product") Then
-                        ldr_Row("Product") = "-NONE-"
-                    End If
-                Next
+                gp_LabelNullGroup(Dt, "Product", "-NONE-")
             End If
 
             ucPieChartProducts.DataSource = Dt
@@ -553,11 +537,7 @@ Partial Public Class frmDash_My
             Dim Dt As DataTable = clsDataStore.Access.FillStatement(sql)
 
             If Dt.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In Dt.Rows
-                    If ldr_Row.IsNull("Brand") Then
-                        ldr_Row("Brand") = "-NONE-"
-                    End If
-                Next
+                gp_LabelNullGroup(Dt, "Brand", "-NONE-")
             End If
 
             ucPieChartQuotations.DataSource = Dt
@@ -600,11 +580,7 @@ Partial Public Class frmDash_My
             Dim Dt As DataTable = clsDataStore.Access.FillStatement(sql)
 
             If Dt.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In Dt.Rows
-                    If ldr_Row.IsNull("Customer") Then
-                        ldr_Row("Customer") = "-NONE-"
-                    End If
-                Next
+                gp_LabelNullGroup(Dt, "Customer", "-NONE-")
             End If
 
             ucPieChartQuotations.DataSource = Dt

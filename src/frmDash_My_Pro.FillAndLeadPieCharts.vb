@@ -139,11 +139,7 @@ Partial Public Class frmDash_My_Pro
             If wlDTProducts.Rows.Count > 0 Then
                 ' Every row is checked. If its name is NULL, it gets a readable label for
                 ' the chart legend.
-                For Each ldr_Row As DataRow In wlDTProducts.Rows
-                    If ldr_Row.IsNull("Lead Type") Then
-                        ldr_Row("Lead Type") = " - No-Lead-Type - "
-                    End If
-                Next
+                gp_LabelNullGroup(wlDTProducts, "Lead Type", " - No-Lead-Type - ")
             End If
             ucPieChartProducts.DataSource = wlDTProducts
             ' This only clears the local reference. The chart still holds the table as its data
@@ -185,11 +181,7 @@ Partial Public Class frmDash_My_Pro
             wlDTProducts = clsDataStore.Access.FillStatement(wlstr)
             ' Any row gets a readable label when its region name is NULL.
             If wlDTProducts.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In wlDTProducts.Rows
-                    If ldr_Row.IsNull("Region") Then
-                        ldr_Row("Region") = " - No-Region - "
-                    End If
-                Next
+                gp_LabelNullGroup(wlDTProducts, "Region", " - No-Region - ")
             End If
             ucPieChartProducts.DataSource = wlDTProducts
             wlDTProducts = Nothing

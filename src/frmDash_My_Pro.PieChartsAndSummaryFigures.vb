@@ -40,11 +40,7 @@ Partial Public Class frmDash_My_Pro
             If ldt_Result.Rows.Count > 0 Then
                 ' Every row is checked for a null name, so a null group in any row gets the
                 ' label.
-                For Each ldr_Row As DataRow In ldt_Result.Rows
-                    If ldr_Row.IsNull("Source") = True Then
-                        ldr_Row.Item("Source") = " - No-Source - "
-                    End If
-                Next
+                gp_LabelNullGroup(ldt_Result, "Source", " - No-Source - ")
             End If
             ' Every enquiry pie method binds to this same chart and label, so whichever method
             ' runs last decides what is shown.
@@ -83,11 +79,7 @@ Partial Public Class frmDash_My_Pro
             lstr_query += " GROUP BY usrChild.usrcName"
             ldt_Result = clsDataStore.Access.FillStatement(lstr_query)
             If ldt_Result.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In ldt_Result.Rows
-                    If ldr_Row.IsNull("Priority") = True Then
-                        ldr_Row.Item("Priority") = " - No-Priority - "
-                    End If
-                Next
+                gp_LabelNullGroup(ldt_Result, "Priority", " - No-Priority - ")
 
             End If
             ucPieChartProducts.DataSource = ldt_Result
@@ -122,11 +114,7 @@ Partial Public Class frmDash_My_Pro
             lstr_query += " GROUP BY usrChild.usrcName"
             ldt_Result = clsDataStore.Access.FillStatement(lstr_query)
             If ldt_Result.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In ldt_Result.Rows
-                    If ldr_Row.IsNull("Stage") = True Then
-                        ldr_Row.Item("Stage") = " - No-Stage - "
-                    End If
-                Next
+                gp_LabelNullGroup(ldt_Result, "Stage", " - No-Stage - ")
 
             End If
             ucPieChartProducts.DataSource = ldt_Result
@@ -168,11 +156,7 @@ Partial Public Class frmDash_My_Pro
 
             ldt_Result = clsDataStore.Access.FillStatement(lstr_query)
             If ldt_Result.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In ldt_Result.Rows
-                    If ldr_Row.IsNull("Status") = True Then
-                        ldr_Row.Item("Status") = " - No-Status - "
-                    End If
-                Next
+                gp_LabelNullGroup(ldt_Result, "Status", " - No-Status - ")
 
             End If
             ucPcClosure.DataSource = ldt_Result
@@ -207,11 +191,7 @@ Partial Public Class frmDash_My_Pro
             lstr_query += " GROUP BY usrChild.usrcName"
             ldt_Result = clsDataStore.Access.FillStatement(lstr_query)
             If ldt_Result.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In ldt_Result.Rows
-                    If ldr_Row.IsNull("Won Reason") = True Then
-                        ldr_Row.Item("Won Reason") = " - No-Won-Reason - "
-                    End If
-                Next
+                gp_LabelNullGroup(ldt_Result, "Won Reason", " - No-Won-Reason - ")
             End If
             ucPieChartProducts.DataSource = ldt_Result
 
@@ -246,11 +226,7 @@ Partial Public Class frmDash_My_Pro
             lstr_query += " GROUP BY usrChild.usrcName"
             ldt_Result = clsDataStore.Access.FillStatement(lstr_query)
             If ldt_Result.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In ldt_Result.Rows
-                    If ldr_Row.IsNull("Lost Reason") = True Then
-                        ldr_Row.Item("Lost Reason") = " - No-Lost-Reason - "
-                    End If
-                Next
+                gp_LabelNullGroup(ldt_Result, "Lost Reason", " - No-Lost-Reason - ")
             End If
             ucPieChartProducts.DataSource = ldt_Result
 
@@ -289,11 +265,7 @@ Partial Public Class frmDash_My_Pro
 
             ldt_Result = clsDataStore.Access.FillStatement(lstr_query)
             If ldt_Result.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In ldt_Result.Rows
-                    If ldr_Row.IsNull("Cancel Reason") = True Then
-                        ldr_Row.Item("Cancel Reason") = " - No-Cancel-Reason - "
-                    End If
-                Next
+                gp_LabelNullGroup(ldt_Result, "Cancel Reason", " - No-Cancel-Reason - ")
             End If
             ucPieChartProducts.DataSource = ldt_Result
 
@@ -461,13 +433,9 @@ Partial Public Class frmDash_My_Pro
             lstr_query += " GROUP BY usrChild.usrcName"
             ldt_Result = clsDataStore.Access.FillStatement(lstr_query)
             If ldt_Result.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In ldt_Result.Rows
-                    If ldr_Row.IsNull("Quotation Type") = True Then
-                        ' A null type in any row is shown as "-NONE-". This is the same wording
-                        ' the products pie uses.
-                        ldr_Row.Item("Quotation Type") = "-NONE-"
-                    End If
-                Next
+                ' A null type in any row is shown as "-NONE-". This is the same wording
+                ' the products pie uses.
+                gp_LabelNullGroup(ldt_Result, "Quotation Type", "-NONE-")
             End If
             ucPieChartQuotationType.DataSource = ldt_Result
 
@@ -501,11 +469,7 @@ Partial Public Class frmDash_My_Pro
             lstr_query += " GROUP BY Product.prodName"
             ldt_Result = clsDataStore.Access.FillStatement(lstr_query)
             If ldt_Result.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In ldt_Result.Rows
-                    If ldr_Row.IsNull("Product") = True Then
-                        ldr_Row.Item("Product") = "-NONE-"
-                    End If
-                Next
+                gp_LabelNullGroup(ldt_Result, "Product", "-NONE-")
             End If
             ' This binds to the same chart as the enquiry pies and leaves the label unchanged, so
             ' the label still shows whatever an earlier call set.

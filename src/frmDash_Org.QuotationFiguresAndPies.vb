@@ -435,11 +435,7 @@ Partial Public Class frmDash_Org
             ' A LEFT JOIN without a match produces a group with a NULL name. Every row is
             ' checked and relabelled "-NONE-", and the change is made in the in-memory table only.
             If dtb.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In dtb.Rows
-                    If ldr_Row.IsNull("Quotation Type") Then
-                        ldr_Row("Quotation Type") = "-NONE-"
-                    End If
-                Next
+                gp_LabelNullGroup(dtb, "Quotation Type", "-NONE-")
             End If
             ucPieChartQuotation.DataSource = dtb
 
@@ -477,11 +473,7 @@ Partial Public Class frmDash_Org
             Dim dtb As DataTable = clsDataStore.Access.FillStatement(strQuery)
 
             If dtb.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In dtb.Rows
-                    If ldr_Row.IsNull("Product") Then
-                        ldr_Row("Product") = "-NONE-"
-                    End If
-                Next
+                gp_LabelNullGroup(dtb, "Product", "-NONE-")
             End If
             ucPieChartProducts.DataSource = dtb
 
@@ -517,11 +509,7 @@ Partial Public Class frmDash_Org
             Dim dtb As DataTable = clsDataStore.Access.FillStatement(strQuery)
 
             If dtb.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In dtb.Rows
-                    If ldr_Row.IsNull("Brand") Then
-                        ldr_Row("Brand") = "-NONE-"
-                    End If
-                Next
+                gp_LabelNullGroup(dtb, "Brand", "-NONE-")
             End If
             ucPieChartQuotation.DataSource = dtb
 
@@ -557,11 +545,7 @@ Partial Public Class frmDash_Org
             Dim dtb As DataTable = clsDataStore.Access.FillStatement(strQuery)
 
             If dtb.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In dtb.Rows
-                    If ldr_Row.IsNull("Customer") Then
-                        ldr_Row("Customer") = "-NONE-"
-                    End If
-                Next
+                gp_LabelNullGroup(dtb, "Customer", "-NONE-")
             End If
             ucPieChartQuotation.DataSource = dtb
 
@@ -640,11 +624,7 @@ Partial Public Class frmDash_Org
             Dim dtb As DataTable = clsDataStore.Access.FillStatement(strQuery)
 
             If dtb.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In dtb.Rows
-                    If ldr_Row.IsNull("Employee") Then
-                        ldr_Row("Employee") = "-NONE-"
-                    End If
-                Next
+                gp_LabelNullGroup(dtb, "Employee", "-NONE-")
             End If
             ucPieChartEmployee.DataSource = dtb
 

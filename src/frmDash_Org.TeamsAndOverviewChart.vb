@@ -94,9 +94,7 @@ Partial Public Class frmDash_Org
             strSQL = strSQL & " GROUP BY Team.tName"
             dt = clsDataStore.Access.FillStatement(strSQL)
             ' Every row is checked, so a null Team gets the label in any position.
-            For Each ldr_Row As DataRow In dt.Rows
-                If ldr_Row.IsNull("Team") Then ldr_Row.Item("Team") = "-NONE-"
-            Next
+            gp_LabelNullGroup(dt, "Team", "-NONE-")
 
             ucPieChartTeams.DataSource = dt
             ' This only drops the local reference; the chart stays bound to the table.

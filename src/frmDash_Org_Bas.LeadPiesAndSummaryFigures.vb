@@ -81,11 +81,7 @@ Partial Public Class frmDash_Org_Bas
                 ' The LEFT JOIN keeps enquiries whose ID matches no usrChild row, and they group
                 ' under a null name. Every row is checked, so that group gets the readable label
                 ' in any position.
-                For Each ldr_Row As DataRow In ldt_Tbl.Rows
-                    If ldr_Row.IsNull("Lead Type") Then
-                        ldr_Row.Item("Lead Type") = " - No-Lead-Type - "
-                    End If
-                Next
+                gp_LabelNullGroup(ldt_Tbl, "Lead Type", " - No-Lead-Type - ")
             End If
 
             ' Binding replaces whatever grouping the chart showed before. The last
@@ -130,11 +126,7 @@ Partial Public Class frmDash_Org_Bas
             ldt_Tbl = clsDataStore.Access.FillStatement(ls_SQL)
 
             If ldt_Tbl.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In ldt_Tbl.Rows
-                    If ldr_Row.IsNull("Region") Then
-                        ldr_Row.Item("Region") = " - No-Region - "
-                    End If
-                Next
+                gp_LabelNullGroup(ldt_Tbl, "Region", " - No-Region - ")
             End If
             ucPieChartLead.DataSource = ldt_Tbl
 
@@ -174,11 +166,7 @@ Partial Public Class frmDash_Org_Bas
             ldt_Tbl = clsDataStore.Access.FillStatement(ls_SQL)
 
             If ldt_Tbl.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In ldt_Tbl.Rows
-                    If ldr_Row.IsNull("Source") Then
-                        ldr_Row.Item("Source") = " - No-Source - "
-                    End If
-                Next
+                gp_LabelNullGroup(ldt_Tbl, "Source", " - No-Source - ")
             End If
             ucPieChartLead.DataSource = ldt_Tbl
 
@@ -218,11 +206,7 @@ Partial Public Class frmDash_Org_Bas
             ldt_Tbl = clsDataStore.Access.FillStatement(ls_SQL)
 
             If ldt_Tbl.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In ldt_Tbl.Rows
-                    If ldr_Row.IsNull("Priority") Then
-                        ldr_Row.Item("Priority") = " - No-Priority - "
-                    End If
-                Next
+                gp_LabelNullGroup(ldt_Tbl, "Priority", " - No-Priority - ")
             End If
             ucPieChartLead.DataSource = ldt_Tbl
 
@@ -262,11 +246,7 @@ Partial Public Class frmDash_Org_Bas
             ldt_Tbl = clsDataStore.Access.FillStatement(ls_SQL)
 
             If ldt_Tbl.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In ldt_Tbl.Rows
-                    If ldr_Row.IsNull("Stage") Then
-                        ldr_Row.Item("Stage") = " - No-Stage - "
-                    End If
-                Next
+                gp_LabelNullGroup(ldt_Tbl, "Stage", " - No-Stage - ")
             End If
             ucPieChartLead.DataSource = ldt_Tbl
 

@@ -26,9 +26,7 @@ Partial Public Class frmDash_Org_Bas
             dtCnt = clsDataStore.Access.FillStatement(Qry)
             ' Every row is checked, so a null Product is relabelled to " - No-Product - " in any
             ' position.
-            For Each ldr_Row As DataRow In dtCnt.Rows
-                If (ldr_Row.IsNull("Product")) Then ldr_Row("Product") = " - No-Product - "
-            Next
+            gp_LabelNullGroup(dtCnt, "Product", " - No-Product - ")
 
             ucPieChartLead.DataSource = dtCnt
             dtCnt = Nothing
@@ -65,9 +63,7 @@ Partial Public Class frmDash_Org_Bas
             Qry = TmpQry & " GROUP BY sysChild.syscName"
 
             dtCnt = clsDataStore.Access.FillStatement(Qry)
-            For Each ldr_Row As DataRow In dtCnt.Rows
-                If (ldr_Row.IsNull("Status")) Then ldr_Row("Status") = " - No-Status - "
-            Next
+            gp_LabelNullGroup(dtCnt, "Status", " - No-Status - ")
 
             ucPcClosure.DataSource = dtCnt
             dtCnt = Nothing

@@ -232,11 +232,7 @@ Partial Public Class frmDash_Org_Lite
             If lo_Dt.Rows.Count > 0 Then
                 ' Enquiry lines whose product has no Product row group under a null name. Every
                 ' row is checked and relabelled.
-                For Each ldr_Row As DataRow In lo_Dt.Rows
-                    If ldr_Row.IsNull("Product") Then
-                        ldr_Row.Item("Product") = " - No-Product - "
-                    End If
-                Next
+                gp_LabelNullGroup(lo_Dt, "Product", " - No-Product - ")
             End If
 
             ucPcLeadProducts.DataSource = lo_Dt

@@ -317,11 +317,7 @@ Partial Public Class frmDash_Org_Lite
             If dt.Rows.Count > 0 Then
                 ' Every row is checked. A null status name there is given a visible label
                 ' so its slice is not blank.
-                For Each ldr_Row As DataRow In dt.Rows
-                    If ldr_Row.IsNull("Status") Then
-                        ldr_Row("Status") = " - No-Status - "
-                    End If
-                Next
+                gp_LabelNullGroup(dt, "Status", " - No-Status - ")
             End If
 
             ' An empty table is still assigned. The chart then raises InvalidDataReceived, and

@@ -84,11 +84,7 @@ Partial Public Class frmDash_Org_Pro
             dtReport = clsDataStore.Access.FillStatement(lcsql)
             If dtReport.Rows.Count > 0 Then
                 ' Every row with a null name is relabelled "-NONE-".
-                For Each ldr_Row As DataRow In dtReport.Rows
-                    If ldr_Row.IsNull("Quotation Type") Then
-                        ldr_Row.Item("Quotation Type") = "-NONE-"
-                    End If
-                Next
+                gp_LabelNullGroup(dtReport, "Quotation Type", "-NONE-")
             End If
 
             ucPieChartQuotationType.DataSource = dtReport
@@ -161,11 +157,7 @@ Partial Public Class frmDash_Org_Pro
 
             dtReport = clsDataStore.Access.FillStatement(lcsql)
             If dtReport.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In dtReport.Rows
-                    If ldr_Row.IsNull("Employee") Then
-                        ldr_Row.Item("Employee") = "-NONE-"
-                    End If
-                Next
+                gp_LabelNullGroup(dtReport, "Employee", "-NONE-")
             End If
             ucPieChartEmployees.DataSource = dtReport
             dtReport = Nothing
@@ -201,11 +193,7 @@ Partial Public Class frmDash_Org_Pro
 
             dtReport = clsDataStore.Access.FillStatement(lcsql)
             If dtReport.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In dtReport.Rows
-                    If ldr_Row.IsNull("Product") Then
-                        ldr_Row.Item("Product") = "-NONE-"
-                    End If
-                Next
+                gp_LabelNullGroup(dtReport, "Product", "-NONE-")
             End If
             ucPieChartProducts.DataSource = dtReport
             dtReport = Nothing
@@ -240,11 +228,7 @@ Partial Public Class frmDash_Org_Pro
 
             dtReport = clsDataStore.Access.FillStatement(lcsql)
             If dtReport.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In dtReport.Rows
-                    If ldr_Row.IsNull("Customer") Then
-                        ldr_Row.Item("Customer") = "-NONE-"
-                    End If
-                Next
+                gp_LabelNullGroup(dtReport, "Customer", "-NONE-")
             End If
             ucPcCustomers.DataSource = dtReport
             dtReport = Nothing

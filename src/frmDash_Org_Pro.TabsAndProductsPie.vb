@@ -92,9 +92,7 @@ Partial Public Class frmDash_Org_Pro
             ' table is still bound below.
             If dta.Rows.Count > 0 Then
                 'if any null value obtained
-                For Each ldr_Row As DataRow In dta.Rows
-                    If ldr_Row.IsNull("Product") Then ldr_Row("Product") = " - No-Product - "
-                Next
+                gp_LabelNullGroup(dta, "Product", " - No-Product - ")
             End If
             ucPieChartProducts.DataSource = dta
             dta = Nothing

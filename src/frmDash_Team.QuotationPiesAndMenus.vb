@@ -163,11 +163,7 @@ Partial Public Class frmDash_Team
             lo_Table = clsDataStore.Access.FillStatement(ls_Sql)
             ' Every row is checked, so a null group gets the label in any position.
             If lo_Table.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In lo_Table.Rows
-                    If ldr_Row.IsNull("Quotation Type") Then
-                        ldr_Row.Item("Quotation Type") = "-NONE-"
-                    End If
-                Next
+                gp_LabelNullGroup(lo_Table, "Quotation Type", "-NONE-")
             End If
             Me.ucPieChartQuotation.DataSource = lo_Table
             ' This only clears the local reference. The chart keeps the table as its DataSource,
@@ -210,11 +206,7 @@ Partial Public Class frmDash_Team
             ls_Sql = ls_Sql & " GROUP BY Product.prodName"
             lo_Table = clsDataStore.Access.FillStatement(ls_Sql)
             If lo_Table.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In lo_Table.Rows
-                    If ldr_Row.IsNull("Product") Then
-                        ldr_Row.Item("Product") = "-NONE-"
-                    End If
-                Next
+                gp_LabelNullGroup(lo_Table, "Product", "-NONE-")
             End If
             Me.ucPieChartProducts.DataSource = lo_Table
             lo_Table = Nothing
@@ -255,11 +247,7 @@ Partial Public Class frmDash_Team
             Dim lo_Table As DataTable
             lo_Table = clsDataStore.Access.FillStatement(ls_Sql)
             If lo_Table.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In lo_Table.Rows
-                    If ldr_Row.IsNull("Brand") Then
-                        ldr_Row.Item("Brand") = "-NONE-"
-                    End If
-                Next
+                gp_LabelNullGroup(lo_Table, "Brand", "-NONE-")
             End If
             ' Brand shares ucPieChartQuotation with the quotation type and customer fills, so
             ' whichever fill runs last replaces the chart's data.
@@ -299,11 +287,7 @@ Partial Public Class frmDash_Team
             Dim lo_Table As DataTable
             lo_Table = clsDataStore.Access.FillStatement(ls_Sql)
             If lo_Table.Rows.Count > 0 Then
-                For Each ldr_Row As DataRow In lo_Table.Rows
-                    If ldr_Row.IsNull("Customer") Then
-                        ldr_Row.Item("Customer") = "-NONE-"
-                    End If
-                Next
+                gp_LabelNullGroup(lo_Table, "Customer", "-NONE-")
             End If
             Me.ucPieChartQuotation.DataSource = lo_Table
             lo_Table = Nothing

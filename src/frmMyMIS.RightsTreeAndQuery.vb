@@ -351,71 +351,43 @@ Partial Public Class frmMyMIS
             ' Every row is checked for a null label, so a null group gets it in any position.
             If tvMIS.SelectedNode.Name = "1001" Then
                 If dtDataSource.Rows.Count > 0 Then
-                    For Each ldr_Row As DataRow In dtDataSource.Rows
-                        If ldr_Row.IsNull("Quotation Type") Then
-                            ldr_Row.Item("Quotation Type") = "-NONE-"
-                        End If
-                    Next
+                    gp_LabelNullGroup(dtDataSource, "Quotation Type", "-NONE-")
                 End If
             End If
 
             If tvMIS.SelectedNode.Name = "1002" Then
                 If dtDataSource.Rows.Count > 0 Then
-                    For Each ldr_Row As DataRow In dtDataSource.Rows
-                        If ldr_Row.IsNull("Employee") Then
-                            ldr_Row.Item("Employee") = "-NONE-"
-                        End If
-                    Next
+                    gp_LabelNullGroup(dtDataSource, "Employee", "-NONE-")
                 End If
             End If
 
             If tvMIS.SelectedNode.Name = "1003" Then
                 If dtDataSource.Rows.Count > 0 Then
-                    For Each ldr_Row As DataRow In dtDataSource.Rows
-                        If ldr_Row.IsNull("Team") Then
-                            ldr_Row.Item("Team") = "-NONE-"
-                        End If
-                    Next
+                    gp_LabelNullGroup(dtDataSource, "Team", "-NONE-")
                 End If
             End If
 
             If tvMIS.SelectedNode.Name = "1004" Then
                 If dtDataSource.Rows.Count > 0 Then
-                    For Each ldr_Row As DataRow In dtDataSource.Rows
-                        If ldr_Row.IsNull("Product") Then
-                            ldr_Row.Item("Product") = "-NONE-"
-                        End If
-                    Next
+                    gp_LabelNullGroup(dtDataSource, "Product", "-NONE-")
                 End If
             End If
 
             If tvMIS.SelectedNode.Name = "100401" Then
                 If dtDataSource.Rows.Count > 0 Then
-                    For Each ldr_Row As DataRow In dtDataSource.Rows
-                        If ldr_Row.IsNull("Product") Then
-                            ldr_Row.Item("Product") = "-NONE-"
-                        End If
-                    Next
+                    gp_LabelNullGroup(dtDataSource, "Product", "-NONE-")
                 End If
             End If
 
             If tvMIS.SelectedNode.Name = "100402" Then
                 If dtDataSource.Rows.Count > 0 Then
-                    For Each ldr_Row As DataRow In dtDataSource.Rows
-                        If ldr_Row.IsNull("Product Type") Then
-                            ldr_Row.Item("Product Type") = "-NONE-"
-                        End If
-                    Next
+                    gp_LabelNullGroup(dtDataSource, "Product Type", "-NONE-")
                 End If
             End If
 
             If tvMIS.SelectedNode.Name = "1005" Then
                 If dtDataSource.Rows.Count > 0 Then
-                    For Each ldr_Row As DataRow In dtDataSource.Rows
-                        If ldr_Row.IsNull("Brand") Then
-                            ldr_Row.Item("Brand") = "-NONE-"
-                        End If
-                    Next
+                    gp_LabelNullGroup(dtDataSource, "Brand", "-NONE-")
                 End If
             End If
 
@@ -423,32 +395,20 @@ Partial Public Class frmMyMIS
             If lg_Edition = 4 Or lg_Edition = 7 Then
                 If tvMIS.SelectedNode.Name = "1006" Then
                     If dtDataSource.Rows.Count > 0 Then
-                        For Each ldr_Row As DataRow In dtDataSource.Rows
-                            If ldr_Row.IsNull("Customer") Then
-                                ldr_Row.Item("Customer") = "-NONE-"
-                            End If
-                        Next
+                        gp_LabelNullGroup(dtDataSource, "Customer", "-NONE-")
                     End If
                 End If
             End If
 
             If tvMIS.SelectedNode.Name = "100601" Then
                 If dtDataSource.Rows.Count > 0 Then
-                    For Each ldr_Row As DataRow In dtDataSource.Rows
-                        If ldr_Row.IsNull("Customer") Then
-                            ldr_Row.Item("Customer") = "-NONE-"
-                        End If
-                    Next
+                    gp_LabelNullGroup(dtDataSource, "Customer", "-NONE-")
                 End If
             End If
 
             If tvMIS.SelectedNode.Name = "100602" Then
                 If dtDataSource.Rows.Count > 0 Then
-                    For Each ldr_Row As DataRow In dtDataSource.Rows
-                        If ldr_Row.IsNull("Customer Type") Then
-                            ldr_Row.Item("Customer Type") = "-NONE-"
-                        End If
-                    Next
+                    gp_LabelNullGroup(dtDataSource, "Customer Type", "-NONE-")
                 End If
             End If
 

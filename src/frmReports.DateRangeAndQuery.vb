@@ -185,9 +185,7 @@ Partial Public Class frmReports
         Dim dtpTo As Date = New Date
         Try
             ' Last week
-            clsApp.DatePeriod.Current.Week(dtpFrom, dtpTo)
-            dtpFrom = dtpFrom.AddDays(-7)
-            dtpTo = dtpTo.AddDays(-7)
+            clsApp.DatePeriod.Previous.Week(dtpFrom, dtpTo)
             dtpFromDate.Checked = True
             dtpToDate.Checked = True
 
@@ -208,8 +206,7 @@ Partial Public Class frmReports
         Dim dtpTo As Date = New Date
         Try
             'This month
-            dtpFrom = New Date(Date.Today.Year, Date.Today.Month, 1)
-            dtpTo = dtpFrom.AddMonths(1).AddDays(-1)
+            clsApp.DatePeriod.Current.Month(dtpFrom, dtpTo)
             dtpFromDate.Checked = True
             dtpToDate.Checked = True
             dtpFromDate.Value = dtpFrom
@@ -230,8 +227,7 @@ Partial Public Class frmReports
         Dim dtpFrom As Date = New Date
         Dim dtpTo As Date = New Date
         Try
-            dtpFrom = New Date(Date.Today.Year, Date.Today.Month, 1).AddMonths(-1)
-            dtpTo = dtpFrom.AddMonths(1).AddDays(-1)
+            clsApp.DatePeriod.Previous.Month(dtpFrom, dtpTo)
             dtpFromDate.Checked = True
             dtpToDate.Checked = True
             dtpFromDate.Value = dtpFrom
@@ -251,8 +247,7 @@ Partial Public Class frmReports
         Dim dtpFrom As Date = New Date
         Dim dtpTo As Date = New Date
         Try
-            dtpFrom = New Date(Date.Today.Year, 1, 1)
-            dtpTo = New Date(Date.Today.Year, 12, 31)
+            clsApp.DatePeriod.Current.Year(dtpFrom, dtpTo)
             dtpFromDate.Checked = True
             dtpToDate.Checked = True
             dtpFromDate.Value = dtpFrom
@@ -272,8 +267,7 @@ Partial Public Class frmReports
         Dim dtpFrom As Date = New Date
         Dim dtpTo As Date = New Date
         Try
-            dtpFrom = New Date(Date.Today.Year - 1, 1, 1)
-            dtpTo = New Date(Date.Today.Year - 1, 12, 31)
+            clsApp.DatePeriod.Previous.Year(dtpFrom, dtpTo)
             dtpFromDate.Checked = True
             dtpToDate.Checked = True
             dtpFromDate.Value = dtpFrom

@@ -152,7 +152,6 @@ Public Class frmTerms
 
         Dim lo_Key As Keys
         Dim ll_result As Long
-        Dim lb_CtlKey As Boolean = True
 
         Try
 

@@ -317,16 +317,16 @@ Partial Public Class frmLeadDetails
                 End If
             Next
 
-            Dim ls_Amount As String = Math.Round(ld_TotalAmount, 2)
+            Dim ld_Amount As Double = Math.Round(ld_TotalAmount, 2)
             ' The rounded text is written, so the stored enqAmount equals what is shown.
-            Dim ls_Update As String = "UPDATE Enquiry SET enqAmount= " & Math.Round(ld_TotalAmount, 2).ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE enqID=" & wl_enqID
+            Dim ls_Update As String = "UPDATE Enquiry SET enqAmount= " & ld_Amount.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE enqID=" & wl_enqID
             otrans.UpdateStatement(ls_Update)
 
             ' The commit comes after both statements, so the delete and the new amount are saved
             ' together.
             otrans.CommitTransaction()
             wodt_ProductDetail.Rows.Remove(wodt_ProductDetail.Rows.Find(ll_EpId))
-            Me.txtAmount.Text = ls_Amount
+            Me.txtAmount.Text = ld_Amount
 
             If lg_Edition = 5 Then
                 wp_TotalCount()

@@ -355,11 +355,8 @@ Public Class LeadsTests
 
     <Fact>
     Public Sub OpenLeads_ShowAll_IgnoresATypedLeadNumber()
-        Session.Login()
         If og_License Is Nothing Then BasCommon.gf_SetLicenseObject()
-        modLogin.lg_Edition = 3
-        Dim lo_Form As New frmEnquiryStatus With {.CallingFrm = "Organization", .MdiParent = BasCommon.ow_Main}
-        Ui.Run(Sub() lo_Form.Show(), DialogResult.OK)
+        Dim lo_Form = OpenChild(New frmEnquiryStatus With {.CallingFrm = "Organization"})
         Try
             Dim ll_ID = SavedLead(Unique("All"))
             DirectCast(Member(lo_Form, "txtSEnqNo"), TextBox).Text = "abc"

@@ -1,4 +1,4 @@
-' Helpers of the master and people tests (issues 9 and 10): open a screen as the main menu does, fill
+' Helpers of the master and people tests: open a screen as the main menu does, fill
 ' its boxes, pick a grid row as a click does, and read the database with parameters.
 Imports System.Data.SqlClient
 

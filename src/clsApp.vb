@@ -1372,7 +1372,6 @@ Partial Public Class clsApp
         Public Sub New()
             Dim ls_sql As String
             Try
-                MsgBox("Galbetia dev" & vbNewLine & "Invalid Procedure", MsgBoxStyle.Critical, gc_ApplicationName)
                 ' Settings are read only when the license is not Free and the edition is
                 ' SQLEnterprise; Not applies to the first comparison only. In every other case the
                 ' path is empty and attachments are disabled.

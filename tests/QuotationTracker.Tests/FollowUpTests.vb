@@ -195,6 +195,24 @@ Public Class FollowUpTests
     End Sub
 
     <Fact>
+    Public Sub Link_Deleted_IsRemovedWithoutAMessage()
+        Dim ll_ID = NewLead(Unique("Link"))
+        clsDataStore.Access.InsertStatement("INSERT INTO EnquiryLink (enqID, elFilePath, elFileName, elDate, elType_usrcID, elRemarks) VALUES (@id, 'Docs', 'offer.pdf', @date, 0, '')",
+            {New SqlParameter("@id", ll_ID), New SqlParameter("@date", Today)})
+        Dim lo_Form = Open(New frmFollowUp With {.CallingFrm = "My"}, 2)
+        Dim lo_Grid = Grid(lo_Form, "grdEnquiry")
+        Try
+            Ui.Run(Sub() Invoke(lo_Form, "grdEnquiry_CellClick", lo_Grid, New DataGridViewCellEventArgs(0, SelectRow(lo_Grid, "Lead No", ll_ID).Index)), DialogResult.OK)
+            Dim lo_Links = Grid(lo_Form, "grdFollowupLink")
+            lo_Links.CurrentCell = lo_Links.Rows(0).Cells("elFileName")
+            Assert.Empty(Ui.Run(Sub() Click(lo_Form, "tsmDeleteLinkFile"), DialogResult.OK))
+            Assert.Equal(0L, CLng(Value("SELECT COUNT(*) FROM EnquiryLink WHERE enqID = @id", ll_ID)))
+        Finally
+            lo_Form.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Attachment_WithoutAFile_IsRefused()
         Session.Login()
         Dim lo_Dialog As New frmFollowupAttacment With {.pEnquiryID = 1, .dt_FollowUpEnqAttachment = New DataTable}

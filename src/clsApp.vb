@@ -1301,11 +1301,12 @@ Partial Public Class clsApp
         End Sub
 
         ''' <summary>
-        ''' Only SQLEnterprise is refused here; every other edition goes to the Access restore.
+        ''' SQLEnterprise and Enterprise, whose data Backup takes from SQL Server, are refused here;
+        ''' every other edition goes to the Access restore.
         ''' </summary>
         Public Sub Restore()
             Try
-                If lg_Edition = GALBETIA_PRODUCT.Edition.SQLEnterprise Then
+                If lg_Edition = GALBETIA_PRODUCT.Edition.SQLEnterprise Or lg_Edition = GALBETIA_PRODUCT.Edition.Enterprise Then
                     MsgBox("Restore option is not available in current edition." & vbNewLine & "Kindly Contact Administrator.", MsgBoxStyle.Critical, gc_ApplicationName)
                 Else
                     wp_Restore_Access()

@@ -734,32 +734,33 @@ Partial Public Class clsApp
                             Exit Sub
                         End If
 
-                        Dim mailMessage As New MailMessage()
-                        Dim objSMTPClient As SmtpClient = New SmtpClient()
+                        ' Using closes the attached file and the connection whether or not the send succeeds.
+                        ' The attachments are named too: Mono's MailMessage.Dispose leaves them open.
+                        Using mailMessage As New MailMessage(), lo_Attachments As AttachmentCollection = mailMessage.Attachments, objSMTPClient As SmtpClient = New SmtpClient()
+                            objSMTPClient.Host = ws_cpHostName
+                            objSMTPClient.Port = wl_Port
+                            objSMTPClient.Credentials = New System.Net.NetworkCredential(ws_cpEmail, ws_cpPassword)
+                            objSMTPClient.EnableSsl = True
 
-                        objSMTPClient.Host = ws_cpHostName
-                        objSMTPClient.Port = wl_Port
-                        objSMTPClient.Credentials = New System.Net.NetworkCredential(ws_cpEmail, ws_cpPassword)
-                        objSMTPClient.EnableSsl = True
+                            Dim fromAddress As New MailAddress(ws_cpEmail)
+                            Dim sender As New MailAddress(ws_cpEmail) ' Set this to any address
 
-                        Dim fromAddress As New MailAddress(ws_cpEmail)
-                        Dim sender As New MailAddress(ws_cpEmail) ' Set this to any address
+                            mailMessage.To.Add(EmailId)
+                            mailMessage.From = fromAddress
+                            mailMessage.Sender = sender
+                            mailMessage.Subject = EmailSubject
+                            mailMessage.Body = EmailMessage
+                            mailMessage.IsBodyHtml = IsHTML
 
-                        mailMessage.To.Add(EmailId)
-                        mailMessage.From = fromAddress
-                        mailMessage.Sender = sender
-                        mailMessage.Subject = EmailSubject
-                        mailMessage.Body = EmailMessage
-                        mailMessage.IsBodyHtml = IsHTML
+                            ' The attachment is added only for a non-empty path. A missing file throws
+                            ' here; the error is shown and nothing is sent.
+                            If AttachmetFile <> "" Then
+                                Dim attachment = New System.Net.Mail.Attachment(AttachmetFile)
+                                mailMessage.Attachments.Add(attachment)
 
-                        ' The attachment is added only for a non-empty path. A missing file throws
-                        ' here; the error is shown and nothing is sent.
-                        If AttachmetFile <> "" Then
-                            Dim attachment = New System.Net.Mail.Attachment(AttachmetFile)
-                            mailMessage.Attachments.Add(attachment)
-
-                        End If
-                        objSMTPClient.Send(mailMessage)
+                            End If
+                            objSMTPClient.Send(mailMessage)
+                        End Using
                     Catch ex As Exception
                         MsgBox(ex.Message, MsgBoxStyle.Critical, gc_ApplicationName)
                     End Try

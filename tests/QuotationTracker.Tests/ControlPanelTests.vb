@@ -227,6 +227,22 @@ Public Class ControlPanelTests
     End Sub
 
     <Fact>
+    Public Sub CustomerMail_WithAnAttachment_LeavesTheFileFree()
+        Session.Login()
+        Dim ls_File = Path.Combine(TempFolder(), "offer.txt")
+        File.WriteAllText(ls_File, "offer")
+        Using lo_Smtp As New SmtpSink
+            clsDataStore.Access.UpdateStatement("UPDATE SystemSettingsChild SET sscText2 = 'sales@localhost', sscText3 = 'localhost', sscNumber1 = @port, sscText4 = '', sscYesNo1 = @on WHERE sscID = 8",
+                                                {New SqlClient.SqlParameter("@port", lo_Smtp.Port), New SqlClient.SqlParameter("@on", True)})
+            Dim lo_Mail As New clsApp.Utility.Mail.Customer
+            Assert.Empty(Ui.Run(Sub() lo_Mail.SendMail("buyer@localhost", "Offer", "Attached", False, ls_File), DialogResult.OK))
+            Assert.Contains("offer.txt", lo_Smtp.Messages.Single())
+        End Using
+        Using lo_Stream As New FileStream(ls_File, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EmailDialog_WithoutAnAddress_IsRefused()
         Session.Login()
         Dim lo_Mail As New frmEmail With {.EmailName = "Boss", .MailID = "", .Subject = "S", .Message = "M", .p_CallingFrm = "Employee", .pCanSendMail = False}

@@ -149,7 +149,7 @@ Public Class clsControlPanel
         End If
 
         ls_Sql = "Update SystemSettingsChild SET " & _
-        "sscNumber3= " & ld_DiskUsed & " " & _
+        "sscNumber3= " & ld_DiskUsed.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & _
         "WHERE sscID= " & 2
 
         clsDataStore.Access.UpdateStatement(ls_Sql)
@@ -579,7 +579,7 @@ ByVal FileName As String)
         End If
 
         ls_Sql = "Update SystemSettingsChild SET " & _
-        "sscNumber3= " & ld_DiskUsed & " " & _
+        "sscNumber3= " & ld_DiskUsed.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & _
         "WHERE sscID= " & 3
 
         clsDataStore.Access.UpdateStatement(ls_Sql)

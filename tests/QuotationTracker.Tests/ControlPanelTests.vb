@@ -176,6 +176,35 @@ Public Class ControlPanelTests
     End Sub
 
     <Fact>
+    Public Sub DiskUsed_IsStored_WhereTheDecimalSeparatorIsAComma()
+        Session.Login()
+        ' One more file in each attachment table brings its total to n*1000 + 500, stored as n.5 (what exit does).
+        Dim lf_AddHalf = Function(ps_Table As String, ps_Size As String) As Double()
+                             Dim lo_Sum = clsDataStore.Access.GetSingleValue("SELECT SUM(" & ps_Size & ") FROM " & ps_Table)
+                             Dim ld_Sum = If(IsDBNull(lo_Sum), 0.0, CDbl(lo_Sum))
+                             Dim ll_Key As Long = clsDataStore.Access.InsertStatement("INSERT INTO " & ps_Table & " (" & ps_Size & ", enqID) VALUES (@size, 0)",
+                                                                                     {New SqlClient.SqlParameter("@size", 1500 - ld_Sum Mod 1000)})
+                             Return {ll_Key, Math.Round((ld_Sum + 1500 - ld_Sum Mod 1000) / 1000, 2)}
+                         End Function
+        Dim ld_Local = lf_AddHalf("EnquiryAttachment", "eaFileSize")
+        Dim ld_Ftp = lf_AddHalf("EnquiryFTP", "efFileSize")
+        Dim lo_Culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Assert.Empty(Ui.Run(Sub()
+                                    Call New clsControlPanel.Attachment().wp_Update_DiskUsed()
+                                    Call New clsControlPanel.AttachmentS().wp_Update_DiskUsed()
+                                End Sub, DialogResult.OK))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = lo_Culture
+            clsDataStore.Access.UpdateStatement("DELETE FROM EnquiryAttachment WHERE eaID = " & CLng(ld_Local(0)))
+            clsDataStore.Access.UpdateStatement("DELETE FROM EnquiryFTP WHERE efID = " & CLng(ld_Ftp(0)))
+        End Try
+        Assert.Equal(ld_Local(1), CDbl(Setting(2, "sscNumber3")))
+        Assert.Equal(ld_Ftp(1), CDbl(Setting(3, "sscNumber3")))
+    End Sub
+
+    <Fact>
     Public Sub SystemCheck_ListsTheDatabaseAsOK()
         Dim lo_Cp = OpenControlPanel()
         Ui.Run(Sub() Press(lo_Cp, "btnSystemCheck"), DialogResult.OK)

@@ -188,17 +188,17 @@ Public Class clsControlPanel
           Exit Sub
         End If
 
-        If Not System.IO.Directory.Exists("C:\Temp\QT_DMS") Then
-          System.IO.Directory.CreateDirectory("C:\Temp\QT_DMS".Replace("\"c, IO.Path.DirectorySeparatorChar))
+        If Not System.IO.Directory.Exists("C:\Temp\QT_DMS\Enquiry\" & ID) Then
+          System.IO.Directory.CreateDirectory(("C:\Temp\QT_DMS\Enquiry\" & ID).Replace("\"c, IO.Path.DirectorySeparatorChar))
         End If
 
-        ' The local copy is keyed by file name only. An existing copy of that name is opened as is
-        ' and not refreshed from the attachment folder.
-        If System.IO.File.Exists("C:\Temp\QT_DMS\" & FileName) Then
-          System.Diagnostics.Process.Start("C:\Temp\QT_DMS\" & FileName)
+        ' The local copy is kept per enquiry, as in the attachment folder, so a file of the same name
+        ' in another enquiry is not taken for it. An existing copy is opened as is.
+        If System.IO.File.Exists("C:\Temp\QT_DMS\Enquiry\" & ID & "\" & FileName) Then
+          System.Diagnostics.Process.Start("C:\Temp\QT_DMS\Enquiry\" & ID & "\" & FileName)
         Else
-          System.IO.File.Copy(ls_attchpath, "C:\Temp\QT_DMS\" & FileName)
-          System.Diagnostics.Process.Start("C:\Temp\QT_DMS\" & FileName)
+          System.IO.File.Copy(ls_attchpath, "C:\Temp\QT_DMS\Enquiry\" & ID & "\" & FileName)
+          System.Diagnostics.Process.Start("C:\Temp\QT_DMS\Enquiry\" & ID & "\" & FileName)
         End If
 
       Catch Excpt As Exception
@@ -600,9 +600,9 @@ ByVal FileName As String)
       Dim ls_fullpath As String
 
       Try
-        ' Serves the cached copy in C:\Temp\QT_DMS when present, keyed by file name only;
-        ' otherwise it downloads first.
-        ls_fullpath = "C:\Temp\QT_DMS\" & FileName
+        ' Serves the cached copy in C:\Temp\QT_DMS\Enquiry\<ID> when present, as the download writes
+        ' it; otherwise it downloads first.
+        ls_fullpath = "C:\Temp\QT_DMS\Enquiry\" & ID & "\" & FileName
 
         If System.IO.File.Exists(ls_fullpath) Then
           System.Diagnostics.Process.Start(ls_fullpath)
@@ -642,12 +642,12 @@ ByVal FileName As String)
         ' The literal "Not Defined" in any of the three settings blocks the transfer and shows the
         ' settings prompt.
         If ls_UserID <> "Not Defined" And ls_Password <> "Not Defined" And ls_FTPSite <> "Not Defined" Then
-          If Not System.IO.Directory.Exists("C:\Temp\QT_DMS") Then
-            System.IO.Directory.CreateDirectory("C:\Temp\QT_DMS".Replace("\"c, IO.Path.DirectorySeparatorChar))
+          If Not System.IO.Directory.Exists("C:\Temp\QT_DMS\Enquiry\" & ID) Then
+            System.IO.Directory.CreateDirectory(("C:\Temp\QT_DMS\Enquiry\" & ID).Replace("\"c, IO.Path.DirectorySeparatorChar))
           End If
 
-          If System.IO.File.Exists("C:\Temp\QT_DMS\" & ViewFileName) Then
-            System.Diagnostics.Process.Start("C:\Temp\QT_DMS\" & ViewFileName)
+          If System.IO.File.Exists("C:\Temp\QT_DMS\Enquiry\" & ID & "\" & ViewFileName) Then
+            System.Diagnostics.Process.Start("C:\Temp\QT_DMS\Enquiry\" & ID & "\" & ViewFileName)
             Exit Sub
           End If
 
@@ -664,7 +664,7 @@ ByVal FileName As String)
           lo_Response = lo_FTPRequest.GetResponse()
           lo_ReqStream = lo_Response.GetResponseStream()
 
-          lo_DownStream = System.IO.File.Create("C:\Temp\QT_DMS\" & ViewFileName)
+          lo_DownStream = System.IO.File.Create("C:\Temp\QT_DMS\Enquiry\" & ID & "\" & ViewFileName)
 
           ' ReDim with upper bound 1024 gives a 1025-byte buffer. Read returns 0 only at end of
           ' stream, which ends the loop.
@@ -682,7 +682,7 @@ ByVal FileName As String)
 
           ' The local file is closed before Process.Start so the viewer can open it.
           lo_DownStream.Close()
-          System.Diagnostics.Process.Start("C:\Temp\QT_DMS\" & ViewFileName)
+          System.Diagnostics.Process.Start("C:\Temp\QT_DMS\Enquiry\" & ID & "\" & ViewFileName)
         Else
           MsgBox("Please verify the settings for" & vbCrLf & _
                         " - UserID" & vbCrLf & _

@@ -1418,18 +1418,19 @@ Partial Public Class clsApp
                     Exit Sub
                 End If
                 'here create a Dir path too show  file
-                If Not System.IO.Directory.Exists("C:\Temp\QT_DMS") Then
-                    System.IO.Directory.CreateDirectory("C:\Temp\QT_DMS".Replace("\"c, IO.Path.DirectorySeparatorChar))
+                If Not System.IO.Directory.Exists("C:\Temp\QT_DMS\Enquiry\" & ID) Then
+                    System.IO.Directory.CreateDirectory(("C:\Temp\QT_DMS\Enquiry\" & ID).Replace("\"c, IO.Path.DirectorySeparatorChar))
                 End If
-                ' The local copy in C:\Temp\QT_DMS is keyed by file name alone. When one exists it
-                ' is opened as is, and the stored file is not copied again.
-                If System.IO.File.Exists("C:\Temp\QT_DMS\" & FileName) Then
+                ' The local copy in C:\Temp\QT_DMS\Enquiry\<ID> is kept per enquiry, as the stored
+                ' file is, so a file of the same name in another enquiry is not taken for it. When one
+                ' exists it is opened as is, and the stored file is not copied again.
+                If System.IO.File.Exists("C:\Temp\QT_DMS\Enquiry\" & ID & "\" & FileName) Then
                     ' Process.Start on a document path opens it with the program associated with
                     ' its extension.
-                    Process.Start("C:\Temp\QT_DMS\" & FileName)
+                    Process.Start("C:\Temp\QT_DMS\Enquiry\" & ID & "\" & FileName)
                 Else
-                    System.IO.File.Copy(ls_FilePath, "C:\Temp\QT_DMS\" & FileName)
-                    Process.Start("C:\Temp\QT_DMS\" & FileName)
+                    System.IO.File.Copy(ls_FilePath, "C:\Temp\QT_DMS\Enquiry\" & ID & "\" & FileName)
+                    Process.Start("C:\Temp\QT_DMS\Enquiry\" & ID & "\" & FileName)
                 End If
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical, gc_ApplicationName)
@@ -1815,13 +1816,14 @@ Partial Public Class clsApp
             End If
         End Sub
         ''' <summary>
-        ''' Opens the local copy in C:\Temp\QT_DMS when one with that name exists; otherwise the
-        ''' file is downloaded first. An existing local copy is never refreshed from the server.
+        ''' Opens the local copy in C:\Temp\QT_DMS\Enquiry\&lt;ID&gt; when one with that name exists;
+        ''' otherwise the file is downloaded first. An existing local copy is never refreshed from the
+        ''' server.
         ''' </summary>
         Public Sub ViewFile(ByVal FileName As String, ByVal ModuleName As eAttachmentModule, ByVal ID As Long)
 
             Try
-                Dim ls_FilePath As String = "C:\Temp\QT_DMS\" & FileName
+                Dim ls_FilePath As String = "C:\Temp\QT_DMS\Enquiry\" & ID & "\" & FileName
                 If System.IO.File.Exists(ls_FilePath) Then
                     Process.Start(ls_FilePath)
                 Else
@@ -1853,12 +1855,12 @@ Partial Public Class clsApp
                 ' "Not Defined" marks a setting that was never entered; the download is skipped
                 ' when any of the three carries it.
                 If ls_UserID <> "Not Defined" And ls_Password <> "Not Defined" And ls_ServerPath <> "Not Defined" Then
-                    If Not System.IO.Directory.Exists("C:\Temp\QT_DMS") Then
-                        System.IO.Directory.CreateDirectory("C:\Temp\QT_DMS".Replace("\"c, IO.Path.DirectorySeparatorChar))
+                    If Not System.IO.Directory.Exists("C:\Temp\QT_DMS\Enquiry\" & ID) Then
+                        System.IO.Directory.CreateDirectory(("C:\Temp\QT_DMS\Enquiry\" & ID).Replace("\"c, IO.Path.DirectorySeparatorChar))
                     End If
 
-                    If System.IO.File.Exists("C:\Temp\QT_DMS\" & ViewFileName) Then
-                        Process.Start("C:\Temp\QT_DMS\" & ViewFileName)
+                    If System.IO.File.Exists("C:\Temp\QT_DMS\Enquiry\" & ID & "\" & ViewFileName) Then
+                        Process.Start("C:\Temp\QT_DMS\Enquiry\" & ID & "\" & ViewFileName)
                     Else
                         Select Case ModuleName
                             Case eAttachmentModule.Lead
@@ -1875,7 +1877,7 @@ Partial Public Class clsApp
 
                         objResponseStream = objFtpWebRespons.GetResponseStream()
                         ' File.Create overwrites any local file with the same name.
-                        fsFtpServerStream = System.IO.File.Create("C:\Temp\QT_DMS\" & ViewFileName)
+                        fsFtpServerStream = System.IO.File.Create("C:\Temp\QT_DMS\Enquiry\" & ID & "\" & ViewFileName)
                         While True
                             reading_SizeStream = objResponseStream.Read(lby, 0, lby.Length)
                             If reading_SizeStream = 0 Then
@@ -1885,7 +1887,7 @@ Partial Public Class clsApp
                         End While
                         fsFtpServerStream.Flush()
                         fsFtpServerStream.Close()
-                        Process.Start("C:\Temp\QT_DMS\" & ViewFileName)
+                        Process.Start("C:\Temp\QT_DMS\Enquiry\" & ID & "\" & ViewFileName)
                     End If
                 Else
                     MsgBox("Please verify the settings for" & vbNewLine & " - UserID" & vbNewLine & " - Password" & vbNewLine & " - Download Path", MsgBoxStyle.Information, gc_ApplicationName)

@@ -880,7 +880,10 @@ ByVal FileName As String)
       Try
         ls_UserID = ws_UserID
         ls_Pwd = ws_Password
-        lo_FtpRequest = CType(System.Net.WebRequest.Create(DirPath), System.Net.FtpWebRequest)
+        ' The trailing "/" makes the request change into the folder itself and list it; without it
+        ' the last segment is listed as a name in the parent, which some servers answer with an
+        ' empty listing, not an error, when the folder is missing.
+        lo_FtpRequest = CType(System.Net.WebRequest.Create(DirPath & "/"), System.Net.FtpWebRequest)
         lo_FtpRequest.Credentials = New System.Net.NetworkCredential(ls_UserID, ls_Pwd)
         ' A listing, not PWD: Mono sends PWD without changing to the path first, so PWD alone proves nothing.
         lo_FtpRequest.Method = System.Net.WebRequestMethods.Ftp.ListDirectory

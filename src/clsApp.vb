@@ -2217,8 +2217,10 @@ Partial Public Class clsApp
         End Function
 
         ''' <summary>
-        ''' Uses the same rule as wf_CheckDirectoryOnFTPDel, but sends a print-working-directory
-        ''' request instead of a listing. Any exception reads as missing.
+        ''' Uses the same rule as wf_CheckDirectoryOnFTPDel, but lists the folder itself: the trailing
+        ''' "/" makes the request change into it, where a listing of the last segment as a name in the
+        ''' parent is answered by some servers with an empty listing when the folder is missing. Any
+        ''' exception reads as missing.
         ''' </summary>
         Private Function wf_CheckDirectoryOnFTP(ByVal DirPath As String) As Boolean
             'There is No way With File System Object Function - DirectoryExist
@@ -2231,7 +2233,7 @@ Partial Public Class clsApp
                 ls_Password = ws_Password
 
                 Dim objWebRequest As System.Net.FtpWebRequest
-                objWebRequest = System.Net.WebRequest.Create(DirPath)
+                objWebRequest = System.Net.WebRequest.Create(DirPath & "/")
                 objWebRequest.Credentials = New System.Net.NetworkCredential(ls_UserNess, ls_Password)
                 objWebRequest.Method = System.Net.WebRequestMethods.Ftp.ListDirectory ' a listing: Mono sends PWD without changing to the path first
                 objFtpWebresponse = objWebRequest.GetResponse()

@@ -201,8 +201,9 @@ Partial Public Class frmCpNew
 	End Sub
 
 	''' <summary>
-	''' Returns True only when a PWD request on DirPath gets a reply. Any failure (bad URI, rejected
-	''' login, network error, missing path) gives False, so callers cannot tell these apart.
+	''' Returns True only when a listing of the folder DirPath itself (trailing "/") gets a reply. Any
+	''' failure (bad URI, rejected login, network error, missing path) gives False, so callers cannot
+	''' tell these apart.
 	''' </summary>
 	Private Function wf_CheckDirectoryOnFTP(ByVal DirPath As String) As Boolean
 		Dim result As Boolean = True
@@ -215,10 +216,10 @@ Partial Public Class frmCpNew
 			ls_UserID = txtFTPUserID.Text
 			ls_Password = txtFTPPass.Text
 
-			Dim ftpReq As System.Net.FtpWebRequest = System.Net.WebRequest.Create(DirPath)
+			Dim ftpReq As System.Net.FtpWebRequest = System.Net.WebRequest.Create(DirPath & "/")
 
 			ftpReq.Credentials = New System.Net.NetworkCredential(ls_UserID, ls_Password)
-			ftpReq.Method = "PWD"
+			ftpReq.Method = "NLST" ' not PWD: Mono sends PWD without changing to the path first
 			ftpResponse = ftpReq.GetResponse()
 
 		Catch ex As Exception
@@ -484,7 +485,8 @@ Partial Public Class frmCpNew
 	End Sub
 
 	''' <summary>
-	''' Same contract as wf_CheckDirectoryOnFTP, but it uses NLST, so it also works on a file path.
+	''' Same contract as wf_CheckDirectoryOnFTP, but it lists DirPath as given (no trailing "/"), so it
+	''' also works on a file path.
 	''' It returns False when listing is not permitted.
 	''' </summary>
 	Private Function wf_CheckDirectoryOnFTPDel(ByVal DirPath As String) As Boolean

@@ -176,6 +176,28 @@ Public Class ControlPanelTests
     End Sub
 
     <Fact>
+    Public Sub AttachmentServer_ScreenUpload_MakesTheMissingTempFolderFirst()
+        Dim lo_Cp = OpenControlPanel()
+        Using lo_Ftp As New FtpServer
+            Directory.CreateDirectory(Path.Combine(lo_Ftp.Folder, "QT_DMS")) ' no DMSTemp yet
+            Ctl(Of TextBox)(lo_Cp, "txtFTPUrl").Text = "ftp://localhost:" & lo_Ftp.Port
+            Ctl(Of TextBox)(lo_Cp, "txtFTPUserID").Text = "qtftp"
+            Ctl(Of TextBox)(lo_Cp, "txtFTPPass").Text = "secret"
+            ' The screen's own upload of its check file C:\temp\QT_DMS\QT.txt, here below a scratch working folder.
+            Dim ls_Cwd = Environment.CurrentDirectory
+            Environment.CurrentDirectory = TempFolder()
+            Try
+                File.WriteAllText(Directory.CreateDirectory(Path.Combine("C:", "temp", "QT_DMS")).FullName & "/QT.txt", "ST DMS")
+                Ui.Run(Sub() Invoke(lo_Cp, "wp_Upload_File_On_FTP", "QT.txt"), DialogResult.OK)
+            Finally
+                Environment.CurrentDirectory = ls_Cwd
+            End Try
+            Assert.True(File.Exists(Path.Combine(lo_Ftp.Folder, "QT_DMS", "DMSTemp", "QT.txt")))
+        End Using
+        lo_Cp.Close()
+    End Sub
+
+    <Fact>
     Public Sub DiskUsed_IsStored_WhereTheDecimalSeparatorIsAComma()
         Session.Login()
         ' One more file in each attachment table brings its total to n*1000 + 500, stored as n.5 (what exit does).

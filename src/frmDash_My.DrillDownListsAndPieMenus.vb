@@ -176,7 +176,7 @@ Partial Public Class frmDash_My
         Try
             Dim ls_Select As String
             Dim lb_ConditionBuilder As New ClsConditionBuilder
-            If CType(lblDiscountAmount.Text, Double) = 0 Then
+            If wl_NoOfFup = 0 Then
                 MsgBox("No Contacted Follow ups.", MsgBoxStyle.Exclamation, "QuotationTracker")
                 Exit Sub
             End If

@@ -309,9 +309,7 @@ Partial Public Class frmDash_My
             sql = condBuilder.GetQuery
             ws_noOfFup = clsDataStore.Access.GetSingleValue(sql)
 
-            ' The follow-up count is written to the same label that wp_Fill_Discount_Amount
-            ' writes to, so whichever of the two runs last sets its text.
-            lblDiscountAmount.Text = ws_noOfFup
+            wl_NoOfFup = ws_noOfFup
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "QuotationTracker")

@@ -58,5 +58,6 @@ Partial Public Class frmDash_My
     Private ws_PieChartTitle_Lead As String
     Private ws_PieChartTitle_Quotation As String
     Private ws_PieChartTitle_Closure As String
+    Private wl_NoOfFup As Long
 
 End Class

@@ -348,7 +348,7 @@ Partial Public Class frmDash_My
         Try
             Dim ls_Select As String
             Dim lb_ConditionBuilder As New ClsConditionBuilder
-            If lblDiscountAmount.Text = "" Then
+            If lblTaxAmount.Text = "" Then
                 MsgBox("No Tax.", MsgBoxStyle.Exclamation, "QuotationTracker")
                 Exit Try
             End If

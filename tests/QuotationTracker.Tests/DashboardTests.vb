@@ -211,6 +211,36 @@ Public Class DashboardTests
     End Sub
 
     <Fact>
+    Public Sub MyDashboard_ContactedFollowUpsDiscountAndTax_EachGateTheirOwnDrillDown()
+        Dim lo_Form = OpenByMenu("mnuMyDashboard", 5)
+        Dim ll_Admin = ObjectForm.gl_EmpID
+        Try
+            ' an employee of the test's own: a lead contacted today and a quotation with tax 95 and no discount
+            Dim ls_Tag = Tag()
+            Dim ll_Emp = clsDataStore.Access.InsertStatement("INSERT INTO Employee (empName, empIsActive, empAssignLeads, profID) VALUES (@n, 1, 1, 1)", {P("@n", "Emp " & ls_Tag)})
+            Dim ll_enqID = clsDataStore.Access.InsertStatement("INSERT INTO Enquiry (enqName, empID, tID, enqDate, enqStatus_syscID) VALUES (@n, @e, 0, @d, 0)", {P("@n", "Lead " & ls_Tag), P("@e", ll_Emp), P("@d", Today)})
+            clsDataStore.Access.InsertStatement("INSERT INTO Followup (enqID, empID, fupDate, fupTime, fupRemarks, fupNextDate, fupNextTime) VALUES (@q, @e, @d, '10:30 AM', 'called', @d, '11:00 AM')", {P("@q", ll_enqID), P("@e", ll_Emp), P("@d", Today)})
+            Dim ll_qhID = clsDataStore.Access.InsertStatement("INSERT INTO QuotationHeader (qhName, empID, tID, qhDate, qhgrossamount, qhtaxamount, qhNetAmount, qhNo) VALUES (@n, @e, 0, @d, 1000, 95, 1095, 1)", {P("@n", "Quot " & ls_Tag), P("@e", ll_Emp), P("@d", Today)})
+            clsDataStore.Access.InsertStatement("INSERT INTO QuotationDetails (qhID, prodID, qdQty, qdRate, qdDiscountAmount, qdAmount) VALUES (@q, 0, 4, 250, 0, 1000)", {P("@q", ll_qhID)})
+            clsDataStore.Access.InsertStatement("INSERT INTO QuotationTax (qhID, taxID, qtaxAmount, qtaxPercentage, qtaxTaxableAmount) VALUES (@q, 0, 95, 10, 950)", {P("@q", ll_qhID)})
+            ObjectForm.gl_EmpID = ll_Emp
+            Ui.Run(Sub() Invoke(lo_Form, "picRefresh_Click", Nothing, EventArgs.Empty), DialogResult.OK)
+            Assert.Equal(0D, Figure(lo_Form, "lblDiscountAmount"))
+            Assert.Equal(95D, Figure(lo_Form, "lblTaxAmount"))
+            Assert.Equal("Lead " & ls_Tag, CStr(DrillDown(lo_Form, "lblContactLeads_DoubleClick").Rows.Cast(Of DataRow)().Single()("Name")))
+            Assert.Equal(95D, CDec(DrillDown(lo_Form, "lblTaxAmount_Click").Rows.Cast(Of DataRow)().Single()("Tax Amount")))
+            ' the quotation now discounted: the discount figure shows it and the follow-ups still open on their own count
+            clsDataStore.Access.UpdateStatement("UPDATE QuotationDetails SET qdDiscountAmount = 50 WHERE qhID = @q", {P("@q", ll_qhID)})
+            Ui.Run(Sub() Invoke(lo_Form, "picRefresh_Click", Nothing, EventArgs.Empty), DialogResult.OK)
+            Assert.Equal(50D, Figure(lo_Form, "lblDiscountAmount"))
+            Assert.Equal("Lead " & ls_Tag, CStr(DrillDown(lo_Form, "lblContactLeads_DoubleClick").Rows.Cast(Of DataRow)().Single()("Name")))
+        Finally
+            ObjectForm.gl_EmpID = ll_Admin
+            CloseAll()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub MyProDashboard_ShowsMyQuotations_AndZoomsTheProducts()
         Dim lo_Form = OpenByMenu("mnuMyDashboard", 4)
         Try

@@ -271,7 +271,7 @@ Partial Public Class frmLeadDetails
                                 End If
                             Case 7
                                 frmTemp.ReportName = "Quote_Pre_SQL.rpt"
-                            Case 6
+                            Case 5
                                 frmTemp.ReportName = "Quote_Ent_SQL.rpt"
                         End Select
                 End Select

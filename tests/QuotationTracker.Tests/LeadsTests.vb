@@ -251,6 +251,30 @@ Public Class LeadsTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub LeadDetails_QuotationView_InEdition5_OpensTheEnterpriseReport()
+        Dim ll_ID = SavedLead(Unique("QView"))
+        Dim ll_qhID As Long = clsDataStore.Access.InsertStatement("INSERT INTO QuotationHeader (qhName, empID, tID, enqID, qhDate, qhNetAmount, qhNo) VALUES (@n, 1, 0, @enq, GETDATE(), 10, 1)",
+            {P("@n", Unique("QView")), P("@enq", ll_ID)})
+        Dim lo_Form = OpenDetails(ll_ID)
+        Try
+            Dim lo_Grid = DirectCast(Member(lo_Form, "grdQuotation"), DataGridView)
+            lo_Grid.CurrentCell = lo_Grid(1, 0)
+            Invoke(lo_Form, "grdQuotation_CellClick", lo_Grid, New DataGridViewCellEventArgs(1, 0))
+            Dim lo_Report As frmReport = Nothing
+            Ui.Run(Sub() Invoke(lo_Form, "tsmQuoView_Click", Nothing, EventArgs.Empty), DialogResult.OK,
+                   Sub(dlg)
+                       lo_Report = TryCast(dlg, frmReport)
+                       dlg.Close()
+                   End Sub)
+            Assert.NotNull(lo_Report)
+            Assert.Equal("Quote_Ent_SQL.rpt", lo_Report.ReportName)
+            Assert.Equal("{QuotationHeader.qhId}=" & ll_qhID, lo_Report.SelectionFormula)
+        Finally
+            lo_Form.Close()
+        End Try
+    End Sub
+
 
     <Fact>
     Public Sub NewLead_WithALink_IsSavedWithIt()
